@@ -1,0 +1,4 @@
+Partial Class frmTIMECLOCK
+    Inherits System.Windows.Forms.Form
+
+End Class
