@@ -621,4 +621,11 @@ Module basMAIN
             MsgBox(ex.Message, , "Error: Cannot Run Query!" & p_sql)
         End Try
 	End Sub
+
+	''' <summary>
+	''' True when another process of this program (g_exe) is already running.
+	''' </summary>
+	Function PrevInstance() As Boolean
+		Return Process.GetProcessesByName(g_exe).Length > 1
+	End Function
 End Module

@@ -1,0 +1,9 @@
+# Sourced by the start and test scripts: gives them an X display, starting Xvfb on :99
+# when DISPLAY is unset.
+if [ -z "${DISPLAY:-}" ]; then
+  export DISPLAY=:99
+  if ! [ -e /tmp/.X11-unix/X99 ]; then
+    Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+    for i in $(seq 1 50); do [ -e /tmp/.X11-unix/X99 ] && break; sleep 0.2; done
+  fi
+fi
