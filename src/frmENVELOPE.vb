@@ -57,7 +57,16 @@ Friend Class frmENVELOPE
             MsgBox("Feature not available in Demo!")
             Exit Sub
         End If
-
+        Dim X As New frmPRINT
+        X.myreportname = IIf(optENVELOPE.Checked, "ENVELOPE", "MAILINGLABELS")
+        X.myenv_name = txtNAME.Text
+        X.myenv_attention = IIf(chkSHOWATT.CheckState = 1, txtATTENTION.Text, "")
+        X.myenv_address1 = txtADDRESS1.Text
+        X.myenv_address2 = txtADDRESS2.Text
+        X.myenv_csz = txtCSZ.Text
+        X.myenv_mycompany = chkMYCOMPANY_PRINT_LABEL.Checked
+        X.myenv_all = chkPRINT_LABEL_ALL.Checked
+        X.ShowDialog()
     End Sub
 
     Private Sub frmENVELOPE_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated

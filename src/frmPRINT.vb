@@ -59,6 +59,17 @@ Public Class frmPRINT
     Public mytc_opt As String
     Public mytc_opt2 As String
     Public mytc_workedon As String
+    Public myenv_name As String
+    Public myenv_attention As String
+    Public myenv_address1 As String
+    Public myenv_address2 As String
+    Public myenv_csz As String
+    Public myenv_mycompany As Boolean
+    Public myenv_all As Boolean
+    ''' <summary>
+    ''' The lines of each mailing label to print; currow is the next one.
+    ''' </summary>
+    Private mylabels As New List(Of String())
     ''' <summary>
     ''' Resets the page counter each time the contact sheet is printed or previewed.
     ''' </summary>
@@ -828,10 +839,19 @@ Public Class frmPRINT
                     Else
                         pdTIMECLOCK.Print()
                     End If
-                ' These report names are accepted but print nothing.
-                Case "ENVELOPE"
-
-                Case "MAILINGLABELS"
+                Case "ENVELOPE", "MAILINGLABELS"
+                    If myprintername <> "" Then pdMAILINGLABELS.PrinterSettings.PrinterName = myprintername
+                    If myreportname = "ENVELOPE" Then
+                        ' No.10 envelope, 4-1/8 x 9-1/2 inches, fed sideways.
+                        pdMAILINGLABELS.DefaultPageSettings.PaperSize = New System.Drawing.Printing.PaperSize("No.10", 413, 950)
+                        pdMAILINGLABELS.DefaultPageSettings.Landscape = True
+                    End If
+                    If mypreview = True Then
+                        PrintPreviewDialog1.Document = pdMAILINGLABELS
+                        PrintPreviewDialog1.ShowDialog()
+                    Else
+                        pdMAILINGLABELS.Print()
+                    End If
             End Select
         Catch ex As Exception
             ' Any print error is shown as a message, and the form still closes.
@@ -1158,6 +1178,72 @@ Public Class frmPRINT
                 End If
             End If
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Builds the label list: the company's address from the settings, every active contact, or
+    ''' the dialog's address, 30 labels to a page.
+    ''' </summary>
+    Private Sub pdMAILINGLABELS_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pdMAILINGLABELS.BeginPrint
+        Dim i As Integer
+        currow = 0
+        mylabels.Clear()
+        If myreportname = "ENVELOPE" Then Exit Sub
+        If myenv_all Then
+            dt.Clear()
+            da.SelectCommand.Connection.ConnectionString = g_database_name
+            da.SelectCommand.CommandText = "SELECT * FROM CONTACTS WHERE INACTIVE IS NULL OR INACTIVE<>? ORDER BY LASTNAME, FIRSTNAME"
+            da.SelectCommand.Parameters.Clear()
+            da.SelectCommand.Parameters.AddWithValue("INACTIVE", "Y")
+            da.Fill(dt)
+            da.SelectCommand.Parameters.Clear()
+            For Each dr In dt.Rows
+                ' Named as the envelope dialog names a contact: the company for type "B".
+                If FN(dr("TYPE")) = "B" Then
+                    mylabels.Add(New String() {FN(dr("COMPANY")), FN(dr("ADDRESS1")), FN(dr("ADDRESS2")), FN(dr("CITY")) & " " & FN(dr("STATE")) & " " & FN(dr("ZIP"))})
+                Else
+                    mylabels.Add(New String() {FN(dr("FIRSTNAME")) & " " & FN(dr("LASTNAME")), FN(dr("ADDRESS1")), FN(dr("ADDRESS2")), FN(dr("CITY")) & " " & FN(dr("STATE")) & " " & FN(dr("ZIP"))})
+                End If
+            Next
+        Else
+            For i = 1 To 30
+                If myenv_mycompany Then
+                    mylabels.Add(New String() {g_my_company, g_my_address, g_my_city & " " & g_my_state & " " & g_my_zip})
+                Else
+                    mylabels.Add(New String() {myenv_name, myenv_attention, myenv_address1, myenv_address2, myenv_csz})
+                End If
+            Next
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The envelope: the return address at the top left and the recipient in the middle. Labels:
+    ''' a Standard 10 x 3 sheet, labels 2-5/8 x 1 inch from half an inch down, three across.
+    ''' </summary>
+    Private Sub pdMAILINGLABELS_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdMAILINGLABELS.PrintPage
+        Dim line As String
+        Dim i As Integer
+        P_SETFONT("Arial")
+        If myreportname = "ENVELOPE" Then
+            P_PRINT(e, g_my_company, 40, 30, 10, "")
+            P_PRINT(e, g_my_address, 40, mycurrenty, 10, "")
+            P_PRINT(e, g_my_city & " " & g_my_state & " " & g_my_zip, 40, mycurrenty, 10, "")
+            mycurrenty = 180
+            For Each line In New String() {myenv_name, myenv_attention, myenv_address1, myenv_address2, myenv_csz}
+                If FN(line).Trim <> "" Then P_PRINT(e, line, 400, mycurrenty, 12, "")
+            Next
+            e.HasMorePages = False
+            Exit Sub
+        End If
+        For i = 0 To 29
+            If currow >= mylabels.Count Then Exit For
+            mycurrenty = 60 + Int(i / 3) * 100
+            For Each line In mylabels(currow)
+                If FN(line).Trim <> "" Then P_PRINT(e, line, 30 + (i Mod 3) * 275, mycurrenty, 9, "")
+            Next
+            currow += 1
+        Next
+        e.HasMorePages = currow < mylabels.Count
     End Sub
 
     ''' <summary>
