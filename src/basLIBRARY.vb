@@ -149,13 +149,13 @@ Module basLIBRARY
         Dim i As Long
         Dim ch As String
         GET_FILE_FROM_PATH = ""
-        ' Only backslashes count: "C:\jobs\a.ini" gives "a.ini", while no backslash or a trailing
-        ' one gives "".
+        ' Backslashes and this machine's separator count: "C:\jobs\a.ini" gives "a.ini", while no
+        ' separator or a trailing one gives "".
         If Len(f1) > 0 Then
             i = Len(f1)
             While i >= 1
                 ch = Mid(f1, i, 1)
-                If ch = "\" Then
+                If ch = "\" Or ch = IO.Path.DirectorySeparatorChar Then
                     GET_FILE_FROM_PATH = Mid(f1, i + 1, Len(f1))
                     Exit While
                 End If
