@@ -2,6 +2,8 @@
 ''' Every window of the program is built from its designer, icons and images included.
 ''' </summary>
 Public Class FormTests
+    Inherits JobTest
+
     <Fact>
     Public Sub EveryFormCanBeCreated()
         Dim forms = GetType(basMAIN).Assembly.GetTypes().Where(Function(t) t.IsSubclassOf(GetType(Form)) AndAlso Not t.IsAbstract).ToList()
