@@ -34,4 +34,32 @@ Public MustInherit Class JobTest
         da.Fill(dt)
         Return dt
     End Function
+
+    ''' <summary>
+    ''' Runs a print action (its modal windows answered by Modal.Run) and returns the text of the
+    ''' PDF that the cups-pdf printer leaves in $HOME/PDF; "" when none comes.
+    ''' </summary>
+    Protected Shared Function PrintedText(ByVal action As Action, Optional ByVal answer As Func(Of Form, Boolean) = Nothing) As String
+        Dim pdfdir As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim before As New List(Of String)
+        If IO.Directory.Exists(pdfdir) Then before.AddRange(IO.Directory.GetFiles(pdfdir, "*.pdf"))
+        Modal.Run(action, answer)
+        Dim found As String = Nothing
+        For i As Integer = 1 To 150
+            If IO.Directory.Exists(pdfdir) Then found = IO.Directory.GetFiles(pdfdir, "*.pdf").FirstOrDefault(Function(f) Not before.Contains(f))
+            If found IsNot Nothing Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        If found Is Nothing Then Return ""
+        ' cups-pdf writes the file in place: wait until it stops growing.
+        Dim size As Long = -1
+        While size <> New IO.FileInfo(found).Length
+            size = New IO.FileInfo(found).Length
+            Threading.Thread.Sleep(500)
+        End While
+        Dim p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & found & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim text As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return text
+    End Function
 End Class

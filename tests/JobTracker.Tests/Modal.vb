@@ -12,7 +12,7 @@ Friend Class Modal
     ''' <summary>
     ''' Runs action. Each modal window that opens meanwhile goes first to answer, when given; when
     ''' answer returns False or is not given, a message box gets Yes or OK, the print dialog gets
-    ''' OK for the chosen printer, and any other window is closed.
+    ''' OK for the chosen printer, and the print preview is closed.
     ''' </summary>
     Public Shared Sub Run(ByVal action As Action, Optional ByVal answer As Func(Of Form, Boolean) = Nothing)
         Dim seen As New List(Of Form)
@@ -24,9 +24,11 @@ Friend Class Modal
                     If Not f.Modal OrElse Not f.Visible OrElse seen.Contains(f) Then Continue For
                     seen.Add(f)
                     If answer IsNot Nothing AndAlso answer(f) Then Continue For
+                    ' The program's own dialogs do their own work; only Windows Forms' are answered.
+                    If f.GetType().Assembly IsNot GetType(Form).Assembly Then Continue For
                     Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                     If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(f)))
-                    Dim ok As Button = Buttons(f).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK)
+                    Dim ok As Button = Buttons(f).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK OrElse b.Text = "OK")
                     If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
                 Next
             End Sub
