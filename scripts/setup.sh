@@ -2,7 +2,7 @@
 # Installs what Job Tracker needs to build, run and print here (Debian packages), then makes
 # sure the PDF printer stand-in is up: cupsd running and the cups-pdf printer "PDF" added.
 set -e
-packages="mono-devel libmono-system-windows-forms4.0-cil libmono-sqlite4.0-cil libmono-system-xml-linq4.0-cil xvfb xauth cups printer-driver-cups-pdf poppler-utils openbox"
+packages="mono-devel libmono-system-windows-forms4.0-cil libmono-sqlite4.0-cil libmono-system-xml-linq4.0-cil xvfb xauth cups printer-driver-cups-pdf poppler-utils openbox xdotool"
 missing=""
 for p in $packages; do
   dpkg -s "$p" >/dev/null 2>&1 || missing="$missing $p"

@@ -1,0 +1,84 @@
+''' <summary>
+''' The start, the main window's list of upcoming special dates, its hot keys and hiding.
+''' </summary>
+Public Class MainTests
+    Inherits JobTest
+
+    Private Shared Sub AddSpecialDate(ByVal occasion As String, ByVal name As String, ByVal d As Date)
+        basMAIN.execute_sql("INSERT INTO CONTACTS_DATE (CONTACT_ID, SPECIAL_OCCASION, SPECIAL_NAME, SPECIAL_MONTH, SPECIAL_DAY) VALUES (3, '" & occasion & "', '" & name & "', " & d.Month & ", " & d.Day & ")")
+    End Sub
+
+    ''' <summary>
+    ''' Pumps messages until the condition holds or five seconds pass.
+    ''' </summary>
+    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
+        For i As Integer = 1 To 100
+            Application.DoEvents()
+            If condition() Then Return True
+            Threading.Thread.Sleep(50)
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub StartReadsTheSettingsAndListsTheNext19DaysOfSpecialDates()
+        INI_SAVE(basMAIN.g_inifile, "MYCOMPANY", "COMPANY_NAME", "Acme Barns")
+        INI_SAVE(basMAIN.g_inifile, "CONFIG", "DATABASE_PATH", dir & "\START.MDB")
+        basMAIN.g_database_name = basMAIN.g_access_cnx & dir & "\START.MDB"
+        basMAIN.execute_sql("INSERT INTO CONTACTS (CONTACT_ID, FIRSTNAME, LASTNAME) VALUES (3, 'Jane', 'Doe')")
+        AddSpecialDate("Birthday", "Jane", Today.AddDays(2))
+        AddSpecialDate("Anniversary", "Wedding", Today.AddDays(18))
+        AddSpecialDate("Anniversary", "Too late", Today.AddDays(19))
+        basMAIN.g_database_name = ""
+
+        Dim listed As New List(Of String)
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick,
+            Sub()
+                Dim main As frmMAIN = Application.OpenForms.OfType(Of frmMAIN)().FirstOrDefault()
+                If main Is Nothing OrElse Not main.Visible Then Exit Sub
+                timer.Stop()
+                listed.AddRange(main.lstBDAY.Items.Cast(Of Object)().Select(Function(o) o.ToString()))
+                main.Close()
+            End Sub
+        timer.Start()
+        ' MAIN runs the main window until it closes; its closing question is answered Yes.
+        Modal.Run(Sub() basMAIN.MAIN())
+
+        Assert.Equal("Acme Barns", basMAIN.g_my_company)
+        Assert.Equal(basMAIN.g_access_cnx & dir & "\START.MDB", basMAIN.g_database_name)
+        ' Sorted by month and day, so the order turns at the end of the year; a name heads its
+        ' contact's other dates.
+        Assert.Equal(3, listed.Count)
+        Assert.Contains("Birthday - Jane - " & Today.AddDays(2).Month & "/" & Today.AddDays(2).Day, listed)
+        Assert.Equal("    Anniversary - Wedding - " & Today.AddDays(18).Month & "/" & Today.AddDays(18).Day, listed(listed.IndexOf("Jane Doe") + 1))
+        Assert.Equal({"Are you sure you want to close Job Tracker?"}, Modal.Messages.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub HotKeysOpenTheirWindowsAndExitHidesTheMainWindow()
+        Dim main As New frmMAIN
+        Dim opened As New List(Of String)
+        Dim hiddentop As Integer
+        Dim steps As New Queue(Of Action)
+        ' Real keys (xdotool) reach the main window's message loop, as when the program runs.
+        steps.Enqueue(Sub() Process.Start("xdotool", "key F4"))
+        steps.Enqueue(Sub() Process.Start("xdotool", "key F2"))
+        steps.Enqueue(Sub() opened.AddRange(Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name)))
+        steps.Enqueue(Sub() main.cmdEXIT.PerformClick())
+        steps.Enqueue(Sub()
+                          hiddentop = main.Top
+                          main.Close()
+                      End Sub)
+        Dim timer As New Timer With {.Interval = 1500}
+        AddHandler timer.Tick, Sub() If steps.Count > 0 Then steps.Dequeue()()
+        timer.Start()
+        Modal.Run(Sub() Application.Run(main))
+        timer.Stop()
+
+        Assert.Contains("frmTIMECLOCK", opened)
+        Assert.Contains("frmCONTACTS", opened)
+        ' The window manager keeps the frame's edge on the screen; the window's inside is above it.
+        Assert.True(hiddentop <= -main.ClientSize.Height)
+    End Sub
+End Class
