@@ -32,6 +32,7 @@ Public Class MainTests
         basMAIN.g_database_name = ""
 
         Dim listed As New List(Of String)
+        Dim opened As String = Nothing
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick,
             Sub()
@@ -39,6 +40,10 @@ Public Class MainTests
                 If main Is Nothing OrElse Not main.Visible Then Exit Sub
                 timer.Stop()
                 listed.AddRange(main.lstBDAY.Items.Cast(Of Object)().Select(Function(o) o.ToString()))
+                ' A double-click on a line opens that contact.
+                main.lstBDAY.SelectedIndex = listed.IndexOf("Jane Doe")
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(main.lstBDAY, {EventArgs.Empty})
+                opened = Application.OpenForms.OfType(Of frmCONTACTS)().Select(Function(f) f.txtFIRSTNAME.Text).FirstOrDefault()
                 main.Close()
             End Sub
         timer.Start()
@@ -52,7 +57,28 @@ Public Class MainTests
         Assert.Equal(3, listed.Count)
         Assert.Contains("Birthday - Jane - " & Today.AddDays(2).Month & "/" & Today.AddDays(2).Day, listed)
         Assert.Equal("    Anniversary - Wedding - " & Today.AddDays(18).Month & "/" & Today.AddDays(18).Day, listed(listed.IndexOf("Jane Doe") + 1))
+        Assert.Equal("Jane", opened)
         Assert.Equal({"Are you sure you want to close Job Tracker?"}, Modal.Messages.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ASecondStartEndsAtOnce()
+        Dim bin As String = IO.Path.GetDirectoryName(GetType(basMAIN).Assembly.Location)
+        For Each f As String In IO.Directory.GetFiles(bin).Where(Function(x) x.EndsWith(".dll") OrElse x.EndsWith(".sql") OrElse x.EndsWith("JobTracker.exe"))
+            IO.File.Copy(f, IO.Path.Combine(dir, IO.Path.GetFileName(f)))
+        Next
+        Dim start As New ProcessStartInfo("mono", "JobTracker.exe") With {.WorkingDirectory = dir, .UseShellExecute = False}
+        Using first As Process = Process.Start(start)
+            Threading.Thread.Sleep(4000)
+            Using second As Process = Process.Start(start)
+                Dim ended As Boolean = second.WaitForExit(10000)
+                If Not ended Then second.Kill()
+                Assert.True(ended)
+            End Using
+            Assert.False(first.HasExited)
+            first.Kill()
+        End Using
+        Assert.True(IO.File.Exists(dir & "/JTDATA.MDB"))
     End Sub
 
     <Fact>
