@@ -414,9 +414,9 @@ Module basMAIN
         Catch ex As Exception
             mindt = Now
         End Try
-        Dim mydday As Integer = Now.DayOfWeek
+        Dim mydday As Integer = Weekday(Now)
         Dim mydday2 As Integer
-        '0:Sunday, 1:Monday, 2:Tuesday, 3:Wednesday, 4:Thursday, 5:Friday, 6:Saturday
+        '1:Sunday, 2:Monday, 3:Tuesday, 4:Wednesday, 5:Thursday, 6:Friday, 7:Saturday
         Select Case p_weekrange
             Case "Sat - Fri"
                 If mydday = 7 Then

@@ -36,7 +36,7 @@ Partial Friend Class frmTIMECLOCK
 
         'IS a project already open
 
-        Dim l_sql0 = "SELECT * FROM TIMECLOCK WHERE PROJECT = '<open>'"
+        Dim l_sql0 = "SELECT * FROM TIMECLOCK WHERE PROJECT_PHASE = '<open>'"
 
         dt.Clear()
         da.SelectCommand.Connection.ConnectionString = g_database_name
@@ -124,7 +124,10 @@ Partial Friend Class frmTIMECLOCK
 
         dr("INVNO") = 0
 
+        ' Mono's DataGrid fails when a row comes into an empty list it shows, so it lets go meanwhile.
+        DataGrid1.DataSource = Nothing
         dtTIMECLOCK.Rows.Add(dr)
+        DataGrid1.DataSource = dtTIMECLOCK
         DataGrid1.CurrentRowIndex = dtTIMECLOCK.Rows.Count - 1
 
         'Set the build command
@@ -145,7 +148,7 @@ Partial Friend Class frmTIMECLOCK
 
         'go to the last row
 
-        DataGrid1.CurrentRowIndex = dtTIMECLOCK.Rows.Count - 1
+        If dtTIMECLOCK.Rows.Count > 0 Then DataGrid1.CurrentRowIndex = dtTIMECLOCK.Rows.Count - 1
         cboPROJECT.Text = l_project
 
         '----------------------------------------------------'
@@ -475,6 +478,8 @@ Partial Friend Class frmTIMECLOCK
 
             'create sql on master selection criteria (BASED ON CONTACT_ID)
 
+            ' Mono's DataGrid fails when the list it shows is emptied and filled, so it lets go meanwhile.
+            DataGrid1.DataSource = Nothing
             dtTIMECLOCK.Columns.Clear()
             dtTIMECLOCK.Clear()
             da.SelectCommand.Connection.ConnectionString = g_database_name
@@ -488,8 +493,8 @@ Partial Friend Class frmTIMECLOCK
             'jump to the last row based on selection criteria
 
             If p_work_id = -1 Then
-                ' With no rows this sets -1, which leaves no row selected.
-                DataGrid1.CurrentRowIndex = dtTIMECLOCK.Rows.Count - 1
+                ' Not with no rows: Mono's DataGrid fails on -1 and then ignores every later row.
+                If dtTIMECLOCK.Rows.Count > 0 Then DataGrid1.CurrentRowIndex = dtTIMECLOCK.Rows.Count - 1
             Else
                 Dim l_ctr As Long
                 l_ctr = 0
@@ -536,6 +541,8 @@ Partial Friend Class frmTIMECLOCK
 
         ' -1 when no row is selected, and the day totals then use today's date.
         l_row = DataGrid1.CurrentRowIndex
+        ' Mono's DataGrid gives 0, not -1, for an empty list.
+        If l_row >= dtTIMECLOCK.Rows.Count Then l_row = -1
 
         Dim m_date As Date = Today
 
