@@ -310,6 +310,8 @@ Friend Class frmTIMECLOCK_PROJECTS
         'fill data grid -- change of project
         Dim intPOS As Integer = dbcPROJECTS.SelectedIndex
         If intPOS < 0 Then Exit Sub
+        ' Mono's DataGrid fails when the list it shows is emptied and filled, so it lets go meanwhile.
+        dgPROJECT_PHASES.DataSource = Nothing
 
         If intPOS = 0 Then
             'Add New Project

@@ -106,6 +106,106 @@ Public Class TimeClockTests
     End Sub
 
     <Fact>
+    Public Sub ReportPrintsTheHoursPerPhase()
+        AddProject()
+        execute_sql("INSERT INTO TIMECLOCK (WORK_ID, CONTACT_ID, PROJECT, PROJECT_PHASE, WORK_TIME, DATE_WORKED, DATE_DOW, TIME_START, TIME_END, WORK_COMPLETED, RATE_PER_HOUR, HOURS) VALUES (1, 7, 'Barn roof', 'Framing', '2026113008:00', #11/30/2026#, 'Mon', '08:00 AM', '10:00 AM', 'Set rafters', 40, 2)")
+        execute_sql("INSERT INTO TIMECLOCK (WORK_ID, CONTACT_ID, PROJECT, PROJECT_PHASE, WORK_TIME, DATE_WORKED, DATE_DOW, TIME_START, TIME_END, WORK_COMPLETED, RATE_PER_HOUR, HOURS) VALUES (2, 7, 'Barn roof', 'Framing', '2026120108:00', #12/1/2026#, 'Tue', '08:00 AM', '09:30 AM', 'Braced walls', 40, 1.5)")
+        execute_sql("INSERT INTO TIMECLOCK (WORK_ID, CONTACT_ID, PROJECT, PROJECT_PHASE, WORK_TIME, DATE_WORKED, DATE_DOW, TIME_START, TIME_END, WORK_COMPLETED, RATE_PER_HOUR, HOURS) VALUES (3, 7, 'Barn roof', 'Roofing', '2026120208:00', #12/2/2026#, 'Wed', '08:00 AM', '10:15 AM', 'Shingles', 50, 2.25)")
+        Dim f As New frmTIMECLOCK
+        f.Show()
+        Application.DoEvents()
+        Modal.Run(Sub() f.cmdSELECTCUST.PerformClick(), Pick(7))
+        f.cboPROJECT.SelectedIndex = 0
+        f.optDATERANGE.Checked = True
+        f.txtDATEFROM.Text = "12/1/2026"
+        f.txtDATETO.Text = "12/31/2026"
+        f.cmdGET.PerformClick()
+        Dim text As String = PrintedText(Sub() f.cmdPRINT.PerformClick(),
+            Function(d As Form)
+                Dim p As frmTIMECLOCK_PRINT = TryCast(d, frmTIMECLOCK_PRINT)
+                If p Is Nothing Then Return False
+                p.cboPROJECT_PHASE.Text = "Framing"
+                p.BeginInvoke(Sub()
+                                  p.cmdPRINT.PerformClick()
+                                  p.Close()
+                              End Sub)
+                Return True
+            End Function)
+        ' Only December's Framing entry; its phase line holds the range's hours, then all hours
+        ' and the quoted ones.
+        text = System.Text.RegularExpressions.Regex.Replace(text, " +", " ")
+        Assert.Contains("Services Performed for Date Range:12/01/2026 - 12/31/2026", text)
+        Assert.Contains("Framing 12/01 Tue 08:00 AM 09:30 AM 1.50 Braced walls", text)
+        Assert.DoesNotContain("Set rafters", text)
+        Assert.DoesNotContain("Shingles", text)
+        Assert.Contains("Framing 1.50 3.50 10.00", text)
+        Assert.Contains("TOTAL HOURS: 1.50 3.50 10.00", text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ProjectsAreAddedReorderedRenamedAndDeleted()
+        ' As the main window's Quotes button opens it, for the contact last picked.
+        basMAIN.g_contact_id = 7
+        Dim f As New frmTIMECLOCK_PROJECTS
+        f.lblCONTACT_ID.Text = basMAIN.g_contact_id
+        f.Show()
+        f.Activate()
+        While f.dbcPROJECTS.Items.Count = 0
+            Application.DoEvents()
+        End While
+        Assert.Equal("Project Quotes For: Doe, Jane", f.Text)
+
+        ' A new project with three phases; the cost is hours times rate on leaving the rate.
+        f.txtPROJECT.Text = "Barn roof"
+        For Each phase As String In {"Framing 10 40", "Roofing 10 50", "Painting 2 30"}
+            f.txtPROJECT_PHASE.Text = phase.Split(" "c)(0)
+            f.txtEST_HOURS.Text = phase.Split(" "c)(1)
+            f.txtRATE.Focus()
+            f.txtRATE.Text = phase.Split(" "c)(2)
+            f.txtNOTES.Focus()
+            f.cmdADD.PerformClick()
+        Next
+        f.cmdSAVE.PerformClick()
+        Assert.Equal("Barn roof 960", String.Join(",", Rows("SELECT * FROM TIMECLOCK_PROJECTS").Rows.Cast(Of DataRow).Select(Function(r) r("PROJECT") & " " & r("PROJECT_COST"))))
+        Dim phases = Function() String.Join(",", Rows("SELECT * FROM TIMECLOCK_PROJECT_PHASES ORDER BY PHASE_ORDER").Rows.Cast(Of DataRow).Select(Function(r) r("PROJECT") & ":" & r("PROJECT_PHASE") & " " & r("RATE") & " " & r("COST")))
+        Assert.Equal("Barn roof:Framing 40 400,Barn roof:Roofing 50 500,Barn roof:Painting 30 60", phases())
+
+        ' Roofing moves up, Painting goes.
+        f.dgPROJECT_PHASES.CurrentRowIndex = 1
+        f.cmdUP.PerformClick()
+        f.dgPROJECT_PHASES.CurrentRowIndex = 2
+        f.cmdREMOVE.PerformClick()
+        f.cmdSAVE.PerformClick()
+        Assert.Equal("Barn roof:Roofing 50 500,Barn roof:Framing 40 400", phases())
+        Assert.Equal(900.0, CDbl(Rows("SELECT * FROM TIMECLOCK_PROJECTS").Rows(0)("PROJECT_COST")))
+
+        ' Renaming the project and a phase carries into the logged time.
+        execute_sql("INSERT INTO TIMECLOCK (WORK_ID, CONTACT_ID, PROJECT, PROJECT_PHASE, HOURS) VALUES (1, 7, 'Barn roof', 'Framing', 2)")
+        execute_sql("INSERT INTO TIMECLOCK (WORK_ID, CONTACT_ID, PROJECT, PROJECT_PHASE, HOURS) VALUES (2, 7, 'Barn roof', 'Roofing', 2)")
+        f.txtPROJECT.Text = "Barn roof 2"
+        f.dgPROJECT_PHASES.CurrentRowIndex = 1
+        f.txtPROJECT_PHASE.Text = "Frame"
+        f.cmdSAVE.PerformClick()
+        Assert.Equal("Barn roof 2:Roofing 50 500,Barn roof 2:Frame 40 400", phases())
+        Assert.Equal("Barn roof 2:Frame,Barn roof 2:Roofing", String.Join(",", Rows("SELECT * FROM TIMECLOCK ORDER BY WORK_ID").Rows.Cast(Of DataRow).Select(Function(r) r("PROJECT") & ":" & r("PROJECT_PHASE"))))
+
+        ' Delete is refused while time is logged; a project without any goes with its phases.
+        Modal.Run(Sub() f.cmdDELETE.PerformClick())
+        Assert.Equal({"Cannot Delete Project!  Items Exist for this Project"}, Modal.Messages)
+        f.dbcPROJECTS.SelectedIndex = 0
+        f.txtPROJECT.Text = "Shed"
+        f.txtPROJECT_PHASE.Text = "Floor"
+        f.cmdSAVE.PerformClick()
+        Assert.Equal(3, Rows("SELECT * FROM TIMECLOCK_PROJECT_PHASES").Rows.Count)
+        Modal.Run(Sub() f.cmdDELETE.PerformClick())
+        Assert.Equal({"Delete this project?", "Project Deleted!"}, Modal.Messages)
+        Assert.Equal(1, Rows("SELECT * FROM TIMECLOCK_PROJECTS").Rows.Count)
+        Assert.Equal("Barn roof 2:Roofing 50 500,Barn roof 2:Frame 40 400", phases())
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub HoursWorkedCrossMidnightAndKeepFourDecimals()
         Using f As New frmTIMECLOCK
             Assert.Equal(0.1667, f.GET_HOURS_WORKED("11:50 PM", "12:00 AM"))
