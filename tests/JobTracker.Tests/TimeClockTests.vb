@@ -151,9 +151,11 @@ Public Class TimeClockTests
         f.lblCONTACT_ID.Text = basMAIN.g_contact_id
         f.Show()
         f.Activate()
-        While f.dbcPROJECTS.Items.Count = 0
+        For i As Integer = 1 To 100
             Application.DoEvents()
-        End While
+            If f.dbcPROJECTS.Items.Count > 0 Then Exit For
+            Threading.Thread.Sleep(20)
+        Next
         Assert.Equal("Project Quotes For: Doe, Jane", f.Text)
 
         ' A new project with three phases; the cost is hours times rate on leaving the rate.
