@@ -623,9 +623,17 @@ Module basMAIN
 	End Sub
 
 	''' <summary>
-	''' True when another process of this program (g_exe) is already running.
+	''' True when another process of this program (g_exe) is already running. Under Mono the process
+	''' is named after the runtime, so its command line is looked at too.
 	''' </summary>
 	Function PrevInstance() As Boolean
-		Return Process.GetProcessesByName(g_exe).Length > 1
+		Dim count As Integer = 0
+		For Each p As Process In Process.GetProcesses()
+			Try
+				If p.ProcessName = g_exe OrElse IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(g_exe & ".exe") Then count += 1
+			Catch
+			End Try
+		Next
+		Return count > 1
 	End Function
 End Module
