@@ -26,4 +26,21 @@ Public Class EnvelopeTests
         f.Close()
         Assert.Equal("Jane Doe", INI_GET(basMAIN.g_inifile, "ENVELOPE", "NAME"))
     End Sub
+
+    <Fact>
+    Public Sub LabelsForAllHoldEachActiveContactOnce()
+        basMAIN.execute_sql("INSERT INTO CONTACTS (CONTACT_ID, FIRSTNAME, LASTNAME, TYPE, INACTIVE, CITY) VALUES (1, 'Ann', 'Active', 'P', 'N', 'Peoria')")
+        basMAIN.execute_sql("INSERT INTO CONTACTS (CONTACT_ID, FIRSTNAME, LASTNAME, TYPE, INACTIVE, COMPANY) VALUES (2, 'Bob', 'Builder', 'B', NULL, 'Barn Co')")
+        basMAIN.execute_sql("INSERT INTO CONTACTS (CONTACT_ID, FIRSTNAME, LASTNAME, TYPE, INACTIVE) VALUES (3, 'Gone', 'Away', 'P', 'Y')")
+        Dim f As New frmENVELOPE
+        f.Show()
+        Application.DoEvents()
+        f.optLABEL.Checked = True
+        f.chkPRINT_LABEL_ALL.CheckState = CheckState.Checked
+        Dim text As String = PrintedText(Sub() f.cmdPRINT.PerformClick())
+        f.Close()
+        Assert.Equal(1, System.Text.RegularExpressions.Regex.Matches(text, "Ann Active").Count)
+        Assert.Equal(1, System.Text.RegularExpressions.Regex.Matches(text, "Barn Co").Count)
+        Assert.DoesNotContain("Gone", text)
+    End Sub
 End Class
