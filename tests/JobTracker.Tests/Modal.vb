@@ -28,7 +28,7 @@ Friend Class Modal
                     If f.GetType().Assembly IsNot GetType(Form).Assembly Then Continue For
                     Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
                     If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(f)))
-                    Dim ok As Button = Buttons(f).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK OrElse b.Text = "OK")
+                    Dim ok As Button = Buttons(f).FirstOrDefault(Function(b) b.DialogResult = DialogResult.Yes OrElse b.DialogResult = DialogResult.OK OrElse b.Text = "OK" OrElse b.Text = "Yes")
                     If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
                 Next
             End Sub
