@@ -73,4 +73,63 @@ Public Class ContactTests
         Assert.Equal("", f.txtLASTNAME.Text)
         f.Close()
     End Sub
+
+    ''' <summary>
+    ''' Opens frmCONTACTS on a new contact and saves it under a last name; the contact gets ID 1.
+    ''' </summary>
+    Private Shared Function SavedContact(ByVal lastname As String) As frmCONTACTS
+        Dim f As frmCONTACTS = OpenContacts(0)
+        f.txtLASTNAME.Text = lastname
+        Modal.Run(Sub() f.MENU_SAVE.PerformClick())
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub GroupsAreAddedRenamedDeletedTickedAndShownOnTheContact()
+        Dim f As frmCONTACTS = OpenContacts(0)
+        Modal.Run(Sub() f.cmdGROUPSEARCH.PerformClick())
+        Assert.Equal({"Please save this contact first before assigning groups!"}, Modal.Messages)
+        f.Close()
+        f = SavedContact("Doe")
+
+        ' In the groups window: add three, rename one, delete one, tick two, OK. Each step runs
+        ' from the window's own message loop so that the dialogs it opens are answered in turn.
+        Dim adding As String = ""
+        Modal.Run(Sub() f.cmdGROUPSEARCH.PerformClick(),
+            Function(d As Form)
+                If TypeOf d Is frmGROUPS Then
+                    Dim g As frmGROUPS = CType(d, frmGROUPS)
+                    g.BeginInvoke(New Action(
+                        Sub()
+                            For Each name As String In {"Crew", "Vendors", "Family"}
+                                adding = name
+                                g.MENU_ADD.PerformClick()
+                            Next
+                            g.lstGROUPS.SelectedItem = "Vendors"
+                            g.MENU_RENAME.PerformClick()
+                            g.lstGROUPS.SelectedItem = "Family"
+                            g.MENU_DELETE.PerformClick()
+                            g.lstGROUPS.SetItemChecked(g.lstGROUPS.Items.IndexOf("Crew"), True)
+                            g.lstGROUPS.SetItemChecked(g.lstGROUPS.Items.IndexOf("Suppliers"), True)
+                            g.cmdOK.PerformClick()
+                        End Sub))
+                    Return True
+                End If
+                If TypeOf d Is frmADDGROUP Then
+                    CType(d, frmADDGROUP).txtGROUPNAME.Text = adding
+                    CType(d, frmADDGROUP).cmdADD.PerformClick()
+                    Return True
+                End If
+                If TypeOf d Is frmRENAMEGROUP Then
+                    CType(d, frmRENAMEGROUP).txtNEWGROUPNAME.Text = "Suppliers"
+                    CType(d, frmRENAMEGROUP).cmdCHANGE.PerformClick()
+                    Return True
+                End If
+                Return False
+            End Function)
+        Assert.Equal({"Delete Group 'Family'?"}, Modal.Messages)
+        Assert.Equal("Crew, Suppliers", f.lblGROUPS.Text)
+        Assert.Equal("Crew 1|Suppliers 1", String.Join("|", Rows("SELECT GROUPNAME, CONTACT_ID FROM GROUPS LEFT JOIN GROUPLINK ON GROUPS.GROUP_ID = GROUPLINK.GROUP_ID ORDER BY GROUPNAME").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
+        f.Close()
+    End Sub
 End Class
