@@ -132,4 +132,41 @@ Public Class ContactTests
         Assert.Equal("Crew 1|Suppliers 1", String.Join("|", Rows("SELECT GROUPNAME, CONTACT_ID FROM GROUPS LEFT JOIN GROUPLINK ON GROUPS.GROUP_ID = GROUPLINK.GROUP_ID ORDER BY GROUPNAME").Rows.Cast(Of DataRow).Select(Function(r) r(0) & " " & r(1))))
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub SpecialDatesAreAddedListedAndRemoved()
+        Dim f As frmCONTACTS = SavedContact("Doe")
+        Dim listed As New List(Of String)
+        Modal.Run(Sub() f.cmdHOLIDAYS.PerformClick(),
+            Function(d As Form)
+                If Not TypeOf d Is frmCONTACTS_DATE Then Return False
+                Dim h As frmCONTACTS_DATE = CType(d, frmCONTACTS_DATE)
+                h.BeginInvoke(New Action(
+                    Sub()
+                        h.cmdAdd.PerformClick()
+                        h.cboSPECIAL_OCCASION.SelectedIndex = 1
+                        h.txtSPECIAL_NAME.Text = "Jane and John"
+                        h.cboMonth.SelectedIndex = 5
+                        h.cboDay.SelectedIndex = 13
+                        h.cboYear.SelectedItem = 1998
+                        h.cmdAdd.PerformClick()
+                        h.cboSPECIAL_OCCASION.SelectedIndex = 0
+                        h.txtSPECIAL_NAME.Text = "Jane"
+                        h.cboMonth.SelectedIndex = 1
+                        h.cboDay.SelectedIndex = 28
+                        h.cmdAdd.PerformClick()
+                        listed.AddRange(h.ListBox1.Items.Cast(Of String))
+                        h.ListBox1.SelectedIndex = 0
+                        h.cmdRemove.PerformClick()
+                        listed.AddRange(h.ListBox1.Items.Cast(Of String))
+                        h.cmdClose.PerformClick()
+                    End Sub))
+                Return True
+            End Function)
+        Assert.Equal({"Please enter a persons name"}, Modal.Messages)
+        Assert.Equal({"Wedding Aniversary - Jane and John - June 14, 1998", "Birthday - Jane - Feb 29", "Birthday - Jane - Feb 29"}, listed)
+        Dim row As DataRow = Rows("SELECT * FROM CONTACTS_DATE").Rows.Cast(Of DataRow).Single()
+        Assert.Equal("1 Birthday Jane 2 29 1800", String.Join(" ", {row("CONTACT_ID"), row("SPECIAL_OCCASION"), row("SPECIAL_NAME"), row("SPECIAL_MONTH"), row("SPECIAL_DAY"), row("SPECIAL_YEAR")}))
+        f.Close()
+    End Sub
 End Class
