@@ -169,4 +169,74 @@ Public Class ContactTests
         Assert.Equal("1 Birthday Jane 2 29 1800", String.Join(" ", {row("CONTACT_ID"), row("SPECIAL_OCCASION"), row("SPECIAL_NAME"), row("SPECIAL_MONTH"), row("SPECIAL_DAY"), row("SPECIAL_YEAR")}))
         f.Close()
     End Sub
+
+    ''' <summary>
+    ''' Saved contacts as frmCONTACTS leaves them: id, last name, first name, company, type,
+    ''' inactive; and the group "Crew" holding contacts 1 and 3.
+    ''' </summary>
+    Private Shared Sub SeedContacts()
+        For Each c As String In {"1,'Adams','Ann','','P','N'", "2,'Baker','Bob','','P','N'", "3,'--------','--------','Acme Barns','B','N'",
+                                 "4,'Allen','Al','','P','Y'", "5,'Moss','Mia','Moss Mills','A','N'"}
+            basMAIN.execute_sql("INSERT INTO CONTACTS (CONTACT_ID,LASTNAME,FIRSTNAME,COMPANY,TYPE,INACTIVE,ZIP) VALUES (" & c & ",'')")
+        Next
+        basMAIN.execute_sql("INSERT INTO GROUPS (GROUPNAME,GROUPTYPE) VALUES ('Crew','P')")
+        basMAIN.execute_sql("INSERT INTO GROUPLINK (CONTACT_ID,GROUP_ID) VALUES (1,1)")
+        basMAIN.execute_sql("INSERT INTO GROUPLINK (CONTACT_ID,GROUP_ID) VALUES (3,1)")
+    End Sub
+
+    ''' <summary>
+    ''' The contact IDs the picker lists.
+    ''' </summary>
+    Private Shared Function Listed(ByVal p As frmSELECTCONTACT) As String
+        Return p.lblCNT.Text & ": " & String.Join(",", CType(p.DataGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("CONTACT_ID")))
+    End Function
+
+    ''' <summary>
+    ''' Presses keys on the X display, as the user at the keyboard does. The open window takes them
+    ''' from its own message loop once the caller returns to it, as a typed key goes through
+    ''' ProcessCmdKey only there.
+    ''' </summary>
+    Private Shared Sub PressKeys(ByVal w As Form, ByVal keys As String, ByVal thereafter As Action)
+        Process.Start("xdotool", "key --window " & w.Handle.ToInt64 & " " & keys).WaitForExit()
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Dispose()
+                               thereafter()
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Fact>
+    Public Sub PickerListsByGroupTypeAndTypedLetterAndThePickLoadsTheContact()
+        SeedContacts()
+        Dim f As frmCONTACTS = OpenContacts(0)
+        Dim seen As New List(Of String)
+        Modal.Run(Sub() f.cmdSELECT.PerformClick(),
+            Function(d As Form)
+                If Not TypeOf d Is frmSELECTCONTACT Then Return False
+                Dim p As frmSELECTCONTACT = CType(d, frmSELECTCONTACT)
+                p.BeginInvoke(New Action(
+                    Sub()
+                        seen.Add(p.Text & " " & Listed(p))
+                        p.MENU_BUSINESS.PerformClick()
+                        seen.Add(p.Text & " " & Listed(p))
+                        p.mnuGROUPS.MenuItems.Cast(Of MenuItem).First(Function(m) m.Text = "Crew").PerformClick()
+                        seen.Add(p.Text & " " & Listed(p))
+                        p.mnuGROUPS.MenuItems.Cast(Of MenuItem).First(Function(m) m.Text = "*All Groups").PerformClick()
+                        p.MENU_PERSONAL.PerformClick()
+                        PressKeys(p, "m", Sub()
+                                           seen.Add(p.Text & " " & Listed(p))
+                                           PressKeys(p, "Return", Sub() p.Close())
+                                       End Sub)
+                    End Sub))
+                Return True
+            End Function)
+        Assert.Equal({"Select Contact - *All Groups (Individual) 3: 1,2,5",
+                      "Select Contact - *All Groups (Business) 2: 3,5",
+                      "Select Contact - Crew (Individual) 1: 1",
+                      "Select Contact - *All Groups (Individual) 1: 5"}, seen)
+        Assert.Equal(5, basMAIN.g_contact_id)
+        Assert.Equal("Moss Mills", f.txtCOMPANY.Text)
+        f.Close()
+    End Sub
 End Class
