@@ -65,6 +65,11 @@ Friend Class frmIMPORT
                     Exit While
                 End If
                 xdr = dtable.NewRow
+                ' Columns the file leaves out are blank, as a contact saved in frmCONTACTS has them:
+                ' the contact picker drops a contact whose ZIP is NULL.
+                For i = 0 To l_columns.Length - 1
+                    xdr.Item(l_columns(i)) = ""
+                Next
                 For i = 0 To Math.Min(header.Length, fields.Length) - 1
                     If Array.IndexOf(l_columns, header(i).Trim.ToUpper) >= 0 Then
                         xdr.Item(header(i).Trim.ToUpper) = fields(i).Trim

@@ -6,6 +6,29 @@ Public Class ContactTests
     Inherits JobTest
 
     ''' <summary>
+    ''' The program's dialogs answered in this test. The program leaves them undisposed; under Mono
+    ''' the finalizer would dispose them after their owner window and fail.
+    ''' </summary>
+    Private ReadOnly dialogs As New List(Of Form)
+
+    Public Overrides Sub Dispose()
+        For Each d As Form In dialogs
+            d.Dispose()
+        Next
+        MyBase.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' Modal.Run with the program's own dialogs answered by answer.
+    ''' </summary>
+    Private Sub Answer(ByVal action As Action, ByVal answer As Func(Of Form, Boolean))
+        Modal.Run(action, Function(d As Form)
+                              dialogs.Add(d)
+                              Return answer(d)
+                          End Function)
+    End Sub
+
+    ''' <summary>
     ''' Types text into a box and leaves it for the next one, as a user tabbing through does.
     ''' </summary>
     Private Shared Sub TypeAndLeave(ByVal box As TextBox, ByVal text As String, ByVal nextbox As Control)
@@ -95,7 +118,7 @@ Public Class ContactTests
         ' In the groups window: add three, rename one, delete one, tick two, OK. Each step runs
         ' from the window's own message loop so that the dialogs it opens are answered in turn.
         Dim adding As String = ""
-        Modal.Run(Sub() f.cmdGROUPSEARCH.PerformClick(),
+        Answer(Sub() f.cmdGROUPSEARCH.PerformClick(),
             Function(d As Form)
                 If TypeOf d Is frmGROUPS Then
                     Dim g As frmGROUPS = CType(d, frmGROUPS)
@@ -137,7 +160,7 @@ Public Class ContactTests
     Public Sub SpecialDatesAreAddedListedAndRemoved()
         Dim f As frmCONTACTS = SavedContact("Doe")
         Dim listed As New List(Of String)
-        Modal.Run(Sub() f.cmdHOLIDAYS.PerformClick(),
+        Answer(Sub() f.cmdHOLIDAYS.PerformClick(),
             Function(d As Form)
                 If Not TypeOf d Is frmCONTACTS_DATE Then Return False
                 Dim h As frmCONTACTS_DATE = CType(d, frmCONTACTS_DATE)
@@ -211,7 +234,7 @@ Public Class ContactTests
         SeedContacts()
         Dim f As frmCONTACTS = OpenContacts(0)
         Dim seen As New List(Of String)
-        Modal.Run(Sub() f.cmdSELECT.PerformClick(),
+        Answer(Sub() f.cmdSELECT.PerformClick(),
             Function(d As Form)
                 If Not TypeOf d Is frmSELECTCONTACT Then Return False
                 Dim p As frmSELECTCONTACT = CType(d, frmSELECTCONTACT)
@@ -237,6 +260,55 @@ Public Class ContactTests
                       "Select Contact - *All Groups (Individual) 1: 5"}, seen)
         Assert.Equal(5, basMAIN.g_contact_id)
         Assert.Equal("Moss Mills", f.txtCOMPANY.Text)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ImportAddsTheFileAsABatchThePickerLists()
+        SeedContacts()
+        Dim csv As String = IO.Path.Combine(dir, "contacts.csv")
+        IO.File.WriteAllText(csv, "LastName,FirstName,Company,WorkPhone,City,Nickname" & vbCrLf &
+                                  "Ng,Tom,,(217) 555-0101,Peoria,Tommy" & vbCrLf &
+                                  """Lee, Jr."",Sam,""Lee Lumber, Inc."",,Normal," & vbCrLf)
+        Dim f As frmCONTACTS = OpenContacts(0)
+        Answer(Sub() f.mnuIMPORT.PerformClick(),
+            Function(d As Form)
+                If Not TypeOf d Is frmIMPORT Then Return False
+                Dim m As frmIMPORT = CType(d, frmIMPORT)
+                m.BeginInvoke(New Action(
+                    Sub()
+                        m.txtFILE.Text = IO.Path.Combine(dir, "none.csv")
+                        m.txtBATCH.Text = "Spring 2026"
+                        m.cmdIMPORT.PerformClick()
+                        m.txtFILE.Text = csv
+                        m.txtBATCH.Text = " "
+                        m.cmdIMPORT.PerformClick()
+                        Assert.Equal(0, Rows("SELECT * FROM CONTACTS WHERE IMPORTED='Y'").Rows.Count)
+                        m.txtBATCH.Text = "Spring 2026"
+                        m.cmdIMPORT.PerformClick()
+                        m.cmdCLOSE.PerformClick()
+                    End Sub))
+                Return True
+            End Function)
+        Assert.Equal({"Please select a file to import.", "Please type in a batch name.", "2 contact(s) imported."}, Modal.Messages)
+        Assert.Equal("6 Ng Tom  (217) 555-0101 Peoria P Y Spring 2026|7 Lee, Jr. Sam Lee Lumber, Inc.  Normal B Y Spring 2026",
+                     String.Join("|", Rows("SELECT * FROM CONTACTS WHERE IMPORTED='Y' ORDER BY CONTACT_ID").Rows.Cast(Of DataRow).Select(
+                         Function(r) String.Join(" ", {r("CONTACT_ID"), r("LASTNAME"), r("FIRSTNAME"), r("COMPANY"), r("WORKPHONE"), r("CITY"), r("TYPE"), r("IMPORTED"), r("IMPORTBATCH")}))))
+
+        Dim listed As String = ""
+        Answer(Sub() f.cmdSELECT.PerformClick(),
+            Function(d As Form)
+                If Not TypeOf d Is frmSELECTCONTACT Then Return False
+                Dim p As frmSELECTCONTACT = CType(d, frmSELECTCONTACT)
+                p.BeginInvoke(New Action(
+                    Sub()
+                        p.mnuIMPORTED.MenuItems.Cast(Of MenuItem).Single(Function(i) i.Text = "Spring 2026").PerformClick()
+                        listed = p.Text & " " & ContactTests.Listed(p)
+                        p.Close()
+                    End Sub))
+                Return True
+            End Function)
+        Assert.Equal("Select Contact - Spring 2026 (Imported) 2: 6,7", listed)
         f.Close()
     End Sub
 End Class
