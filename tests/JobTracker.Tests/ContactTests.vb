@@ -311,4 +311,19 @@ Public Class ContactTests
         Assert.Equal("Select Contact - Spring 2026 (Imported) 2: 6,7", listed)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub ContactSheetPrintsNamePhonesAndGroups()
+        SeedContacts()
+        Dim f As frmCONTACTS = OpenContacts(1)
+        f.txtHOMEPHONE.Text = "(217) 555-0100"
+        f.txtWORKPHONE.Text = "(217) 555-0142"
+        f.txtEXTENSION.Text = "12"
+        Modal.Run(Sub() f.MENU_SAVE.PerformClick())
+        Dim text As String = PrintedText(Sub() f.cmdPRINT.PerformClick())
+        For Each part As String In {"Contact Information", "*Personal Contact*", "Adams, Ann", "(217) 555-0100", "(217) 555-0142", "12", "Groups for Contact", "Crew"}
+            Assert.Contains(part, text)
+        Next
+        f.Close()
+    End Sub
 End Class
