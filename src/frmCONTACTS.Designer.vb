@@ -837,7 +837,6 @@ Partial Class frmCONTACTS
         '
         Me.mnuIMPORT.Index = 7
         Me.mnuIMPORT.Text = "Import Contacts from File"
-        Me.mnuIMPORT.Visible = False
         '
         'mnuBAR
         '

@@ -237,7 +237,6 @@ Public Class frmSELECTCONTACT
         Me.Left = Me.Left - 20
 
         GENERATE_QUERY(0, False)
-        Me.mnuIMPORTED.Visible = False
     End Sub
 
 

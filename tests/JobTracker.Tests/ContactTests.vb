@@ -271,6 +271,7 @@ Public Class ContactTests
                                   "Ng,Tom,,(217) 555-0101,Peoria,Tommy" & vbCrLf &
                                   """Lee, Jr."",Sam,""Lee Lumber, Inc."",,Normal," & vbCrLf)
         Dim f As frmCONTACTS = OpenContacts(0)
+        Assert.True(f.mnuIMPORT.Visible)
         Answer(Sub() f.mnuIMPORT.PerformClick(),
             Function(d As Form)
                 If Not TypeOf d Is frmIMPORT Then Return False
@@ -302,13 +303,14 @@ Public Class ContactTests
                 Dim p As frmSELECTCONTACT = CType(d, frmSELECTCONTACT)
                 p.BeginInvoke(New Action(
                     Sub()
+                        listed = p.mnuIMPORTED.Visible & " "
                         p.mnuIMPORTED.MenuItems.Cast(Of MenuItem).Single(Function(i) i.Text = "Spring 2026").PerformClick()
-                        listed = p.Text & " " & ContactTests.Listed(p)
+                        listed &= p.Text & " " & ContactTests.Listed(p)
                         p.Close()
                     End Sub))
                 Return True
             End Function)
-        Assert.Equal("Select Contact - Spring 2026 (Imported) 2: 6,7", listed)
+        Assert.Equal("True Select Contact - Spring 2026 (Imported) 2: 6,7", listed)
         f.Close()
     End Sub
 
