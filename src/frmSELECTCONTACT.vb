@@ -492,14 +492,6 @@ Public Class frmSELECTCONTACT
         dadapter.Fill(dt)
 
 
-        ' Removing index 5 repeatedly keeps only the first five sorted rows. Example: 40 matches
-        ' leave a count of 40 and 5 rows in the grid.
-        If dt.Rows.Count > 5 Then
-            For id = 5 To dt.Rows.Count - 1
-                dt.Rows.RemoveAt(5)
-
-            Next
-        End If
 
 
         MyTableStyle = New DataGridTableStyle()

@@ -232,6 +232,9 @@ Public Class ContactTests
     <Fact>
     Public Sub PickerListsByGroupTypeAndTypedLetterAndThePickLoadsTheContact()
         SeedContacts()
+        For Each c As String In {"6,'Mason'", "7,'Mills'", "8,'Moore'", "9,'Munro'", "10,'Myers'"}
+            basMAIN.execute_sql("INSERT INTO CONTACTS (CONTACT_ID,LASTNAME,TYPE,INACTIVE,ZIP) VALUES (" & c & ",'P','N','')")
+        Next
         Dim f As frmCONTACTS = OpenContacts(0)
         Dim seen As New List(Of String)
         Answer(Sub() f.cmdSELECT.PerformClick(),
@@ -249,17 +252,17 @@ Public Class ContactTests
                         p.MENU_PERSONAL.PerformClick()
                         PressKeys(p, "m", Sub()
                                            seen.Add(p.Text & " " & Listed(p))
-                                           PressKeys(p, "Return", Sub() p.Close())
+                                           PressKeys(p, "Down Down Down Down Down Return", Sub() p.Close())
                                        End Sub)
                     End Sub))
                 Return True
             End Function)
-        Assert.Equal({"Select Contact - *All Groups (Individual) 3: 1,2,5",
+        Assert.Equal({"Select Contact - *All Groups (Individual) 8: 1,2,6,7,8,5,9,10",
                       "Select Contact - *All Groups (Business) 2: 3,5",
                       "Select Contact - Crew (Individual) 1: 1",
-                      "Select Contact - *All Groups (Individual) 1: 5"}, seen)
-        Assert.Equal(5, basMAIN.g_contact_id)
-        Assert.Equal("Moss Mills", f.txtCOMPANY.Text)
+                      "Select Contact - *All Groups (Individual) 6: 6,7,8,5,9,10"}, seen)
+        Assert.Equal(10, basMAIN.g_contact_id)
+        Assert.Equal("Myers", f.txtLASTNAME.Text)
         f.Close()
     End Sub
 
