@@ -330,5 +330,17 @@ Public Class ContactTests
             Assert.Contains(part, text)
         Next
         f.Close()
+
+        ' From the contact picker: the highlighted business contact.
+        basMAIN.execute_sql("UPDATE CONTACTS SET WORKPHONE='(309) 555-0177' WHERE CONTACT_ID=3")
+        Dim p As New frmSELECTCONTACT
+        p.Show()
+        Application.DoEvents()
+        p.MENU_BUSINESS.PerformClick()
+        text = PrintedText(Sub() p.cmdPRINT.PerformClick())
+        For Each part As String In {"*Business Contact*", "Acme Barns", "(309) 555-0177", "Crew"}
+            Assert.Contains(part, text)
+        Next
+        p.Close()
     End Sub
 End Class
