@@ -122,7 +122,7 @@ Public Class frmCONTACTS_DATE
         dtdate.Clear()
         da.SelectCommand.Connection.ConnectionString = g_database_name
         da.SelectCommand.CommandText = strSQL
-        da.SelectCommand.Parameters.AddWithValue("?", g_contact_id)
+        da.SelectCommand.Parameters.AddWithValue("?", CLng(lblContact_Id.Text))
         da.Fill(dtdate)
         'LIST THEM NOW
         ListBox1.Items.Clear()

@@ -22,10 +22,31 @@ Public Class ContactTests
     ''' Modal.Run with the program's own dialogs answered by answer.
     ''' </summary>
     Private Sub Answer(ByVal action As Action, ByVal answer As Func(Of Form, Boolean))
+        failure = Nothing
         Modal.Run(action, Function(d As Form)
                               dialogs.Add(d)
                               Return answer(d)
                           End Function)
+        If failure IsNot Nothing Then Throw New Exception("A step in a dialog failed.", failure)
+    End Sub
+
+    Private failure As Exception
+
+    ''' <summary>
+    ''' Runs the user's steps in an open dialog from its own message loop, so that the dialogs
+    ''' they open are answered in turn. The steps end by closing the dialog; when one fails, the
+    ''' dialog is closed and Answer reports the failure.
+    ''' </summary>
+    Private Sub InDialog(ByVal d As Form, ByVal steps As Action)
+        d.BeginInvoke(New Action(
+            Sub()
+                Try
+                    steps()
+                Catch ex As Exception
+                    failure = ex
+                    d.Close()
+                End Try
+            End Sub))
     End Sub
 
     ''' <summary>
@@ -122,7 +143,7 @@ Public Class ContactTests
             Function(d As Form)
                 If TypeOf d Is frmGROUPS Then
                     Dim g As frmGROUPS = CType(d, frmGROUPS)
-                    g.BeginInvoke(New Action(
+                    InDialog(g,
                         Sub()
                             For Each name As String In {"Crew", "Vendors", "Family"}
                                 adding = name
@@ -135,7 +156,7 @@ Public Class ContactTests
                             g.lstGROUPS.SetItemChecked(g.lstGROUPS.Items.IndexOf("Crew"), True)
                             g.lstGROUPS.SetItemChecked(g.lstGROUPS.Items.IndexOf("Suppliers"), True)
                             g.cmdOK.PerformClick()
-                        End Sub))
+                        End Sub)
                     Return True
                 End If
                 If TypeOf d Is frmADDGROUP Then
@@ -159,12 +180,14 @@ Public Class ContactTests
     <Fact>
     Public Sub SpecialDatesAreAddedListedAndRemoved()
         Dim f As frmCONTACTS = SavedContact("Doe")
+        ' Meanwhile another window (the time clock's contact picker) has picked contact 2.
+        basMAIN.g_contact_id = 2
         Dim listed As New List(Of String)
         Answer(Sub() f.cmdHOLIDAYS.PerformClick(),
             Function(d As Form)
                 If Not TypeOf d Is frmCONTACTS_DATE Then Return False
                 Dim h As frmCONTACTS_DATE = CType(d, frmCONTACTS_DATE)
-                h.BeginInvoke(New Action(
+                InDialog(h,
                     Sub()
                         h.cmdAdd.PerformClick()
                         h.cboSPECIAL_OCCASION.SelectedIndex = 1
@@ -183,7 +206,7 @@ Public Class ContactTests
                         h.cmdRemove.PerformClick()
                         listed.AddRange(h.ListBox1.Items.Cast(Of String))
                         h.cmdClose.PerformClick()
-                    End Sub))
+                    End Sub)
                 Return True
             End Function)
         Assert.Equal({"Please enter a persons name"}, Modal.Messages)
@@ -241,7 +264,7 @@ Public Class ContactTests
             Function(d As Form)
                 If Not TypeOf d Is frmSELECTCONTACT Then Return False
                 Dim p As frmSELECTCONTACT = CType(d, frmSELECTCONTACT)
-                p.BeginInvoke(New Action(
+                InDialog(p,
                     Sub()
                         seen.Add(p.Text & " " & Listed(p))
                         p.MENU_BUSINESS.PerformClick()
@@ -254,7 +277,7 @@ Public Class ContactTests
                                            seen.Add(p.Text & " " & Listed(p))
                                            PressKeys(p, "Down Down Down Down Down Return", Sub() p.Close())
                                        End Sub)
-                    End Sub))
+                    End Sub)
                 Return True
             End Function)
         Assert.Equal({"Select Contact - *All Groups (Individual) 8: 1,2,6,7,8,5,9,10",
@@ -279,7 +302,7 @@ Public Class ContactTests
             Function(d As Form)
                 If Not TypeOf d Is frmIMPORT Then Return False
                 Dim m As frmIMPORT = CType(d, frmIMPORT)
-                m.BeginInvoke(New Action(
+                InDialog(m,
                     Sub()
                         m.txtFILE.Text = IO.Path.Combine(dir, "none.csv")
                         m.txtBATCH.Text = "Spring 2026"
@@ -291,7 +314,7 @@ Public Class ContactTests
                         m.txtBATCH.Text = "Spring 2026"
                         m.cmdIMPORT.PerformClick()
                         m.cmdCLOSE.PerformClick()
-                    End Sub))
+                    End Sub)
                 Return True
             End Function)
         Assert.Equal({"Please select a file to import.", "Please type in a batch name.", "2 contact(s) imported."}, Modal.Messages)
@@ -304,13 +327,13 @@ Public Class ContactTests
             Function(d As Form)
                 If Not TypeOf d Is frmSELECTCONTACT Then Return False
                 Dim p As frmSELECTCONTACT = CType(d, frmSELECTCONTACT)
-                p.BeginInvoke(New Action(
+                InDialog(p,
                     Sub()
                         listed = p.mnuIMPORTED.Visible & " "
                         p.mnuIMPORTED.MenuItems.Cast(Of MenuItem).Single(Function(i) i.Text = "Spring 2026").PerformClick()
                         listed &= p.Text & " " & ContactTests.Listed(p)
                         p.Close()
-                    End Sub))
+                    End Sub)
                 Return True
             End Function)
         Assert.Equal("True Select Contact - Spring 2026 (Imported) 2: 6,7", listed)
