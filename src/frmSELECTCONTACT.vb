@@ -237,7 +237,6 @@ Public Class frmSELECTCONTACT
         Me.Left = Me.Left - 20
 
         GENERATE_QUERY(0, False)
-        Me.mnuIMPORTED.Visible = False
     End Sub
 
 
@@ -493,9 +492,9 @@ Public Class frmSELECTCONTACT
         dadapter.Fill(dt)
 
 
-        ' Removing index 5 repeatedly keeps only the first five sorted rows. Example: 40 matches
-        ' leave a count of 40 and 5 rows in the grid.
-        If dt.Rows.Count > 5 Then
+        ' The demo lists only the first five sorted rows: 40 matches leave a count of 40 and 5
+        ' rows in the grid.
+        If g_demo = True And dt.Rows.Count > 5 Then
             For id = 5 To dt.Rows.Count - 1
                 dt.Rows.RemoveAt(5)
 
