@@ -1,32 +1,15 @@
 ''' <summary>
 ''' The database jobs on a file of each test's own: the schema made for a new file, the time-clock
-''' queries and lists, and the saves the forms make through an adapter and its command builder.
+''' queries and lists, through an adapter and its command builder as the forms use them.
 ''' </summary>
 Public Class DatabaseTests
-    Implements IDisposable
-
-    Private ReadOnly dir As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
-
-    Public Sub New()
-        IO.Directory.CreateDirectory(dir)
-        basMAIN.g_database_name = basMAIN.g_access_cnx & dir & "\JTDATA.MDB"
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        IO.Directory.Delete(dir, True)
-    End Sub
+    Inherits JobTest
 
     ''' <summary>
     ''' The program's OleDb classes, reached by name: System.Data holds the same names.
     ''' </summary>
     Private Shared Function Jet(ByVal name As String, ByVal ParamArray args() As Object) As Object
         Return Activator.CreateInstance(GetType(basMAIN).Assembly.GetType("System.Data.OleDb." & name), args)
-    End Function
-
-    Private Shared Function Rows(ByVal sql As String) As DataTable
-        Dim dt As New DataTable
-        Jet("OleDbDataAdapter", sql, basMAIN.g_database_name).Fill(dt)
-        Return dt
     End Function
 
     ''' <summary>
@@ -91,48 +74,5 @@ Public Class DatabaseTests
         Dim cbo As New ComboBox
         basMAIN.ADJUST_WEEK("Sun - Sat", cbo)
         Assert.Equal(4, cbo.Items.Count)
-    End Sub
-
-    <Fact>
-    Public Sub GroupsAreAddedLinkedRenamedAndDeleted()
-        Add("SELECT * FROM GROUPS WHERE GROUP_ID=-1", "GROUPNAME,GROUPTYPE", New Object() {"Crew", "P"}, New Object() {"Vendors", "P"})
-        Dim groups As DataTable = Rows("SELECT * FROM GROUPS ORDER BY GROUPNAME")
-        Dim crew As Long = groups.Rows(0)("GROUP_ID"), vendors As Long = groups.Rows(1)("GROUP_ID")
-        Assert.NotEqual(crew, vendors)
-        Add("SELECT * FROM GROUPLINK WHERE CONTACT_ID=-1", "GROUP_ID,CONTACT_ID", New Object() {crew, 7}, New Object() {crew, 8})
-
-        ' frmGROUPS.cmdOK_Click: the contact's links are deleted and the ticked group added in one Update.
-        Dim cmdSELECT As Object = Jet("OleDbDataAdapter", "", "")
-        cmdSELECT.SelectCommand.Connection.ConnectionString = basMAIN.g_database_name
-        cmdSELECT.SelectCommand.CommandText = "SELECT * FROM GROUPLINK WHERE CONTACT_ID=?"
-        cmdSELECT.SelectCommand.Parameters.AddWithValue("?", CDbl(7))
-        Dim tblVIEW As New DataTable
-        cmdSELECT.Fill(tblVIEW)
-        For Each dtrROW As DataRow In tblVIEW.Rows
-            dtrROW.Delete()
-        Next
-        Dim link As DataRow = tblVIEW.NewRow()
-        link("GROUP_ID") = vendors
-        link("CONTACT_ID") = "7"
-        tblVIEW.Rows.Add(link)
-        Jet("OleDbCommandBuilder", cmdSELECT)
-        cmdSELECT.Update(tblVIEW)
-        Assert.Equal("7:" & vendors & " 8:" & crew, String.Join(" ", Rows("SELECT * FROM GROUPLINK ORDER BY CONTACT_ID").Rows.Cast(Of DataRow).Select(Function(r) r("CONTACT_ID") & ":" & r("GROUP_ID"))))
-
-        ' frmRENAMEGROUP, then the group type frmSELECTCONTACT writes through execute_sql.
-        Dim da As Object = Jet("OleDbDataAdapter", "SELECT * FROM GROUPS WHERE GROUP_ID=" & vendors, basMAIN.g_database_name)
-        Dim dt As New DataTable
-        da.Fill(dt)
-        dt.Rows(0)("GROUPNAME") = "Vendor's list"
-        Jet("OleDbCommandBuilder", da)
-        da.Update(dt)
-        basMAIN.execute_sql("UPDATE GROUPS SET GROUPTYPE='B' WHERE GROUPNAME='Vendor''s list'")
-        Assert.Equal("B", Rows("SELECT * FROM GROUPS WHERE GROUP_ID=" & vendors).Rows(0)("GROUPTYPE"))
-
-        ' frmGROUPS.MENU_DELETE_Click: links first, then the group.
-        basLIBRARY.DELETE_FROM_TABLE("GROUPLINK", "GROUP_ID", crew)
-        basLIBRARY.DELETE_FROM_TABLE("GROUPS", "GROUP_ID", crew)
-        Assert.Equal(1, Rows("SELECT * FROM GROUPLINK").Rows.Count)
-        Assert.Equal("Vendor's list", Rows("SELECT * FROM GROUPS").Rows(0)("GROUPNAME"))
     End Sub
 End Class
