@@ -46,6 +46,9 @@ Friend Class frmINVOICE
 
         frm.Text = "Add Line Item"
         frm.lblCONTACT_ID.Text = lblCONTACT_ID.Text
+        ' Mono's read-only DataGrid breaks for good when a row is added to its empty bound table,
+        ' so the grid lets go of the table until it is bound again below.
+        DataGrid1.DataSource = Nothing
 
         frm.ShowDialog()
 
