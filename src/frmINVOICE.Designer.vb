@@ -896,13 +896,12 @@ Partial Class frmINVOICE
         Me.chkHIDEINVOICE.Size = New System.Drawing.Size(185, 20)
         Me.chkHIDEINVOICE.TabIndex = 54
         Me.chkHIDEINVOICE.Text = "Hide Invoice"
-        Me.chkHIDEINVOICE.Visible = False
         '
         'frmINVOICE
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.BackColor = System.Drawing.SystemColors.Control
-        Me.ClientSize = New System.Drawing.Size(632, 451)
+        Me.ClientSize = New System.Drawing.Size(632, 471)
         Me.Controls.Add(Me.chkHIDEINVOICE)
         Me.Controls.Add(Me.lblATTACHTC)
         Me.Controls.Add(Me.lblADDRESS1)

@@ -381,7 +381,8 @@ Friend Class frmINVOICE
         CounterStr = "SELECT * FROM INVDETAILS WHERE INVNO=" & lblINVNO.Text & " ORDER BY LIPOSITION"
 
         ' Columns are cleared so Fill rebuilds the schema from INVDETAILS instead of merging into
-        ' the old one.
+        ' the old one. The grid lets go of the table meanwhile (see cmdADDLINEITEM_Click).
+        DataGrid1.DataSource = Nothing
         g_myarray.Columns.Clear()
         g_myarray.Clear()
         da.SelectCommand.Connection.ConnectionString = g_database_name
@@ -921,7 +922,7 @@ Friend Class frmINVOICE
         ' written.
         If bool_flag Then
             If CDbl(lblINVNO.Text) = -1 And chkHIDEINVOICE.CheckState = 1 Then
-                chkPAID.CheckState = 0
+                chkHIDEINVOICE.CheckState = 0
                 MsgBox("Cannot mark this field on a new invoice!", MsgBoxStyle.OkOnly, "Msg")
                 Exit Sub
             End If

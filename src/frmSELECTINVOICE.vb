@@ -237,7 +237,9 @@ Friend Class frmSELECTINVOICE
         myquery = myquery & " ORDER BY A.INVDATE DESC,A.INVNO DESC"
 
         ' Clear keeps the columns from the previous Fill. Load removes them so the first Fill
-        ' builds them from this query's aliases.
+        ' builds them from this query's aliases. The grid lets go of data2 while it is refilled:
+        ' Mono's read-only DataGrid stops selecting rows once rows come into its emptied table.
+        DataGrid1.DataSource = Nothing
         data2.Clear()
         datTEMP.SelectCommand.Connection.ConnectionString = g_database_name
         datTEMP.SelectCommand.CommandText = myquery

@@ -51,6 +51,20 @@ Public Class InvoiceTests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' An invoice row with every column the invoice form's save writes, and its lines.
+    ''' </summary>
+    Private Shared Sub AddInvoice(ByVal invno As Integer, ByVal contact As Integer, ByVal invdate As Date, ByVal paid As String, ByVal hidden As String, ByVal ParamArray lines() As Double)
+        Dim total As Double = 0
+        For i As Integer = 0 To lines.Length - 1
+            Rows(String.Format("INSERT INTO INVDETAILS (INVNO, QTY, UNIT, DESCRIPTION, UNITPRICE, TOTALPRICE, LIPOSITION) VALUES ({0}, 1, '', 'Item {1}', {2}, {2}, {1})", invno, i + 1, lines(i)))
+            total += lines(i)
+        Next
+        Rows(String.Format("INSERT INTO INVOICE (INVNO, CONTACT_ID, CONTACT_TYPE, INVDATE, INVNAME, PAYTERMS, SALESCODE, SALESCOMM, SUBTOTAL, SHIPPING, TAXPCT, TAX, TOTALAMOUNT, " &
+                           "NOTESTITLE, NOTES, SIGNED, WORKORDER, LEAVETOTALBLANK, PRINTED, PAID, HIDEINVOICE, ATTACHTC) VALUES ({0}, {1}, 'B', '{2:yyyy-MM-dd} 00:00:00', '', 'COD', '--', 0, {3}, 0, 0, 0, {3}, " &
+                           "'(No Notes)', '', 'N', '0', 'N', 'N', '{4}', '{5}', '')", invno, contact, invdate, total, paid, hidden))
+    End Sub
+
     Private Function NewInvoiceForm() As frmINVOICE
         Dim f As New frmINVOICE
         f.Show()
@@ -80,6 +94,12 @@ Public Class InvoiceTests
         Assert.Equal(Format(275, "Currency"), f.lblTOTAL.Text)
         f.cboNOTESTITLE.SelectedIndex = 2
         TypeInto(f.txtNOTES, "Cheque to Acme Barns", f.txtORDER_NO)
+        ' An unsaved invoice cannot be hidden.
+        f.chkHIDEINVOICE.Focus()
+        Application.DoEvents()
+        Modal.Run(Sub() f.chkHIDEINVOICE.Checked = True)
+        Assert.Equal("Cannot mark this field on a new invoice!", Modal.Messages.Single())
+        Assert.False(f.chkHIDEINVOICE.Checked)
         Modal.Run(Sub() f.MENU_SAVE.PerformClick())
         Assert.Equal("Invoice #42 Saved", Modal.Messages.Single())
 
@@ -103,6 +123,83 @@ Public Class InvoiceTests
         f.chkUSESECOND.Checked = True
         Modal.Run(Sub() f.MENU_SAVE.PerformClick())
         Assert.Equal("Invoice #601 Saved", Modal.Messages.Single())
+        f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' The invoice numbers frmSELECTINVOICE lists, top to bottom.
+    ''' </summary>
+    Private Shared Function Listed(ByVal s As frmSELECTINVOICE) As String
+        Return String.Join(",", CType(s.DataGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("InvoiceNum").ToString()))
+    End Function
+
+    <Fact>
+    Public Sub InvoiceListIsFilteredTheOnePickedIsLoadedAndPaidAndHideAreWritten()
+        Rows("INSERT INTO CONTACTS (CONTACT_ID, TYPE, COMPANY, LASTNAME, FIRSTNAME, ZIP, INACTIVE) VALUES (8, 'B', 'Bolt Mills', 'Roe', 'Ann', '61603', 'N')")
+        Dim y As Integer = Year(Today)
+        AddInvoice(10, 7, New Date(y, 3, 2), "N", "", 60, 40)
+        AddInvoice(11, 8, New Date(y, 4, 5), "Y", "", 50)
+        AddInvoice(12, 7, New Date(y - 1, 6, 1), "N", "", 70)
+        AddInvoice(13, 7, New Date(y, 5, 1), "N", "Y", 30)
+        Dim f As frmINVOICE = NewInvoiceForm()
+        Dim seen As New List(Of String)
+        Modal.Run(Sub() f.MENU_GET.PerformClick(),
+                  Function(form As Form)
+                      Dim s As frmSELECTINVOICE = TryCast(form, frmSELECTINVOICE)
+                      If s Is Nothing Then Return False
+                      For i As Integer = 1 To 100
+                          If s.cboDATE.SelectedIndex = 2 Then Exit For
+                          Application.DoEvents()
+                          Threading.Thread.Sleep(20)
+                      Next
+                      ' This year's invoices, then with the hidden ones, then all dates, paid,
+                      ' unpaid, one customer, a range of dates.
+                      seen.Add(Listed(s) & " " & s.lblTOTALGROSS.Text)
+                      s.chkHideFlagged.Checked = True
+                      seen.Add(Listed(s))
+                      s.chkHideFlagged.Checked = False
+                      s.cboDATE.SelectedIndex = 0
+                      seen.Add(Listed(s))
+                      s.optSHOWPAID.Checked = True
+                      seen.Add(Listed(s))
+                      s.optSHOWUNPAID.Checked = True
+                      seen.Add(Listed(s) & " " & s.lblTOTALGROSS.Text)
+                      s.optSHOWALL.Checked = True
+                      s.cboCUSTOMER.SelectedIndex = s.cboCUSTOMER.Items.IndexOf("Acme Barns/Jane Doe")
+                      seen.Add(Listed(s))
+                      s.cboCUSTOMER.SelectedIndex = 0
+                      s.chkSPECDATE.Checked = True
+                      s.txtDATEFROM.Text = "3/1/" & y
+                      s.txtDATETO.Text = "4/30/" & y
+                      s.cmdSPECDATE.PerformClick()
+                      seen.Add(Listed(s))
+                      ' The second row, invoice 10, is clicked and selected.
+                      s.DataGrid1.CurrentCell = New DataGridCell(1, 2)
+                      s.cmdSELECT.PerformClick()
+                      Return True
+                  End Function)
+        Assert.Equal({"11,10 Total Receivables: $150.00", "13,11,10", "11,10,12", "11", "10,12 Uncollected Receivables: $170.00", "10,12", "11,10"}, seen.ToArray())
+        Assert.Equal("10", f.lblINVNO.Text)
+        Assert.Equal("Acme Barns", f.lblCOMPANYNAME.Text)
+        Assert.Equal({"Item 1", "Item 2"}, basMAIN.g_myarray.Rows.Cast(Of DataRow).Select(Function(r) r("DESCRIPTION").ToString()).ToArray())
+        Assert.Equal(Format(100, "Currency"), f.lblTOTAL.Text)
+
+        ' Ticking Paid and Hide writes them at once.
+        For Each box As CheckBox In {f.chkPAID, f.chkHIDEINVOICE}
+            box.Focus()
+            Application.DoEvents()
+            box.Checked = True
+        Next
+        Dim inv As DataRow = Rows("SELECT PAID, HIDEINVOICE FROM INVOICE WHERE INVNO = 10").Rows(0)
+        Assert.Equal({"Y", "Y"}, {inv("PAID"), inv("HIDEINVOICE")})
+
+        ' With its second line removed, it is saved again under its own number.
+        f.DataGrid1.CurrentCell = New DataGridCell(1, 2)
+        f.cmdREMLINEITEM.PerformClick()
+        Modal.Run(Sub() f.MENU_SAVE.PerformClick())
+        Assert.Equal("Invoice #10 Saved", Modal.Messages.Single())
+        Assert.Equal("Item 1", Rows("SELECT DESCRIPTION FROM INVDETAILS WHERE INVNO = 10").Rows.Cast(Of DataRow).Single()(0))
+        Assert.Equal(1, Rows("SELECT * FROM INVOICE WHERE INVNO = 10").Rows.Count)
         f.Close()
     End Sub
 End Class
