@@ -1149,6 +1149,8 @@ Public Class frmPRINT
     ''' next time-clock page. myattachtc must not be Nothing; blank means invoice only.
     ''' </summary>
     Private Sub pdINVOICE_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdINVOICE.PrintPage
+        ' Mono prints a unit as a point, not as a hundredth of an inch as the layout reckons.
+        If Not mypreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         If printinv = 0 Then
             If PRINT_INVOICE(e) = True Then
                 e.HasMorePages = True
@@ -1266,6 +1268,8 @@ Public Class frmPRINT
         Dim xInvoiceNum, xInvoiceDate, xCompany, xLastName, xFirstName, xAmount As Long
         Dim TotalforInv As Double
         defaultFont = New Font("Arial", 10, FontStyle.Regular)
+        ' Mono prints a unit as a point, not as a hundredth of an inch as the layout reckons.
+        If Not mypreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
         '
         ' Setup the sub-title
         '

@@ -147,11 +147,7 @@ Public Class InvoiceTests
                   Function(form As Form)
                       Dim s As frmSELECTINVOICE = TryCast(form, frmSELECTINVOICE)
                       If s Is Nothing Then Return False
-                      For i As Integer = 1 To 100
-                          If s.cboDATE.SelectedIndex = 2 Then Exit For
-                          Application.DoEvents()
-                          Threading.Thread.Sleep(20)
-                      Next
+                      WaitForList(s)
                       ' This year's invoices, then with the hidden ones, then all dates, paid,
                       ' unpaid, one customer, a range of dates.
                       seen.Add(Listed(s) & " " & s.lblTOTALGROSS.Text)
@@ -201,5 +197,48 @@ Public Class InvoiceTests
         Assert.Equal("Item 1", Rows("SELECT DESCRIPTION FROM INVDETAILS WHERE INVNO = 10").Rows.Cast(Of DataRow).Single()(0))
         Assert.Equal(1, Rows("SELECT * FROM INVOICE WHERE INVNO = 10").Rows.Count)
         f.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Waits until frmSELECTINVOICE has filled its lists and run its first query.
+    ''' </summary>
+    Private Shared Sub WaitForList(ByVal s As frmSELECTINVOICE)
+        s.Activate()
+        For i As Integer = 1 To 250
+            If s.cboDATE.SelectedIndex = 2 Then Exit For
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SummaryReportPrintsTheListedInvoicesAndTheirTotal()
+        Rows("INSERT INTO CONTACTS (CONTACT_ID, TYPE, COMPANY, LASTNAME, FIRSTNAME, ZIP, INACTIVE) VALUES (8, 'B', 'Bolt Mills', 'Roe', 'Ann', '61603', 'N')")
+        Dim y As Integer = Year(Today)
+        AddInvoice(301, 7, New Date(y, 3, 2), "N", "", 60, 40)
+        AddInvoice(302, 8, New Date(y, 4, 5), "Y", "", 50.5)
+        AddInvoice(303, 7, New Date(y, 5, 1), "N", "Y", 30)
+        AddInvoice(304, 7, New Date(y - 1, 6, 1), "N", "", 70)
+        Dim f As frmINVOICE = NewInvoiceForm()
+        Dim text As String = PrintedText(Sub() f.MENU_GET.PerformClick(),
+                                         Function(form As Form)
+                                             Dim s As frmSELECTINVOICE = TryCast(form, frmSELECTINVOICE)
+                                             If s Is Nothing Then Return False
+                                             WaitForList(s)
+                                             ' Clicked from the dialog's own loop, so that the windows
+                                             ' the print opens are answered in turn.
+                                             s.BeginInvoke(Sub()
+                                                               s.cmdPRINT.PerformClick()
+                                                               s.cmdCANCEL.PerformClick()
+                                                           End Sub)
+                                             Return True
+                                         End Function)
+        f.Close()
+        Assert.Contains("Invoice Summary Report", text)
+        For Each listed As String In {"301", "Acme Barns", "100.00", "302", "Bolt Mills", "50.50", "Invoice Totals: " & FormatCurrency(150.5)}
+            Assert.Contains(listed, text)
+        Next
+        Assert.DoesNotContain("303", text)
+        Assert.DoesNotContain("304", text)
     End Sub
 End Class
