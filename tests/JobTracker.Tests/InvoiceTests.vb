@@ -147,31 +147,32 @@ Public Class InvoiceTests
                   Function(form As Form)
                       Dim s As frmSELECTINVOICE = TryCast(form, frmSELECTINVOICE)
                       If s Is Nothing Then Return False
-                      WaitForList(s)
-                      ' This year's invoices, then with the hidden ones, then all dates, paid,
-                      ' unpaid, one customer, a range of dates.
-                      seen.Add(Listed(s) & " " & s.lblTOTALGROSS.Text)
-                      s.chkHideFlagged.Checked = True
-                      seen.Add(Listed(s))
-                      s.chkHideFlagged.Checked = False
-                      s.cboDATE.SelectedIndex = 0
-                      seen.Add(Listed(s))
-                      s.optSHOWPAID.Checked = True
-                      seen.Add(Listed(s))
-                      s.optSHOWUNPAID.Checked = True
-                      seen.Add(Listed(s) & " " & s.lblTOTALGROSS.Text)
-                      s.optSHOWALL.Checked = True
-                      s.cboCUSTOMER.SelectedIndex = s.cboCUSTOMER.Items.IndexOf("Acme Barns/Jane Doe")
-                      seen.Add(Listed(s))
-                      s.cboCUSTOMER.SelectedIndex = 0
-                      s.chkSPECDATE.Checked = True
-                      s.txtDATEFROM.Text = "3/1/" & y
-                      s.txtDATETO.Text = "4/30/" & y
-                      s.cmdSPECDATE.PerformClick()
-                      seen.Add(Listed(s))
-                      ' The second row, invoice 10, is clicked and selected.
-                      s.DataGrid1.CurrentCell = New DataGridCell(1, 2)
-                      s.cmdSELECT.PerformClick()
+                      WhenListed(s, Sub()
+                          ' This year's invoices, then with the hidden ones, then all dates, paid,
+                          ' unpaid, one customer, a range of dates.
+                          seen.Add(Listed(s) & " " & s.lblTOTALGROSS.Text)
+                          s.chkHideFlagged.Checked = True
+                          seen.Add(Listed(s))
+                          s.chkHideFlagged.Checked = False
+                          s.cboDATE.SelectedIndex = 0
+                          seen.Add(Listed(s))
+                          s.optSHOWPAID.Checked = True
+                          seen.Add(Listed(s))
+                          s.optSHOWUNPAID.Checked = True
+                          seen.Add(Listed(s) & " " & s.lblTOTALGROSS.Text)
+                          s.optSHOWALL.Checked = True
+                          s.cboCUSTOMER.SelectedIndex = s.cboCUSTOMER.Items.IndexOf("Acme Barns/Jane Doe")
+                          seen.Add(Listed(s))
+                          s.cboCUSTOMER.SelectedIndex = 0
+                          s.chkSPECDATE.Checked = True
+                          s.txtDATEFROM.Text = "3/1/" & y
+                          s.txtDATETO.Text = "4/30/" & y
+                          s.cmdSPECDATE.PerformClick()
+                          seen.Add(Listed(s))
+                          ' The second row, invoice 10, is clicked and selected.
+                          s.DataGrid1.CurrentCell = New DataGridCell(1, 2)
+                          s.cmdSELECT.PerformClick()
+                      End Sub)
                       Return True
                   End Function)
         Assert.Equal({"11,10 Total Receivables: $150.00", "13,11,10", "11,10,12", "11", "10,12 Uncollected Receivables: $170.00", "10,12", "11,10"}, seen.ToArray())
@@ -200,15 +201,20 @@ Public Class InvoiceTests
     End Sub
 
     ''' <summary>
-    ''' Waits until frmSELECTINVOICE has filled its lists and run its first query.
+    ''' Runs action on frmSELECTINVOICE once its Activated handler has filled the lists and run the
+    ''' first query. A timer polls for it, so that the handler, which calls DoEvents, is never
+    ''' waited on from inside itself; after ten seconds the dialog is closed.
     ''' </summary>
-    Private Shared Sub WaitForList(ByVal s As frmSELECTINVOICE)
-        s.Activate()
-        For i As Integer = 1 To 250
-            If s.cboDATE.SelectedIndex = 2 Then Exit For
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Next
+    Private Shared Sub WhenListed(ByVal s As frmSELECTINVOICE, ByVal action As Action)
+        Dim t As New Timer With {.Interval = 50}
+        Dim ticks As Integer = 0
+        AddHandler t.Tick, Sub()
+                               ticks += 1
+                               If s.cboDATE.SelectedIndex <> 2 AndAlso ticks < 200 Then Return
+                               t.Stop()
+                               If ticks < 200 Then action() Else s.Close()
+                           End Sub
+        t.Start()
     End Sub
 
     <Fact>
@@ -224,10 +230,9 @@ Public Class InvoiceTests
                                          Function(form As Form)
                                              Dim s As frmSELECTINVOICE = TryCast(form, frmSELECTINVOICE)
                                              If s Is Nothing Then Return False
-                                             WaitForList(s)
                                              ' Clicked from the dialog's own loop, so that the windows
                                              ' the print opens are answered in turn.
-                                             s.BeginInvoke(Sub()
+                                             WhenListed(s, Sub()
                                                                s.cmdPRINT.PerformClick()
                                                                s.cmdCANCEL.PerformClick()
                                                            End Sub)
