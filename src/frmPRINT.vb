@@ -296,8 +296,8 @@ Public Class frmPRINT
             myfontxx = New Font(myfontname, p_fontsize, myfontstylex)
             TextWidth = e.Graphics.MeasureString(p_text, myfontxx) ' used to get the textwidth
             ' Centres on the full page width; for example, a width of 850 with a 200-wide string
-            ' gives x = 325.
-            p_x = (e.PageSettings.Bounds.Width - TextWidth.Width) / 2 ' used to center the text
+            ' gives x = 325. (Mono's PageSettings.Bounds is the margin box, PageBounds the page.)
+            p_x = (e.PageBounds.Width - TextWidth.Width) / 2 ' used to center the text
             If InStr(p_flags, "X") = 0 Then
                 e.Graphics.DrawString(p_text, myfontxx, Brushes.Black, p_x, p_y)
             End If
@@ -1149,8 +1149,9 @@ Public Class frmPRINT
     ''' next time-clock page. myattachtc must not be Nothing; blank means invoice only.
     ''' </summary>
     Private Sub pdINVOICE_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdINVOICE.PrintPage
-        ' Mono prints a unit as a point, not as a hundredth of an inch as the layout reckons.
-        If Not mypreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
+        ' Mono's printer places text a point per unit but lines a hundredth of an inch per unit;
+        ' in points scaled to hundredths both land where the layout puts them (text at 72%).
+        If Not mypreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72F, 0.72F)
         If printinv = 0 Then
             If PRINT_INVOICE(e) = True Then
                 e.HasMorePages = True
@@ -1268,8 +1269,9 @@ Public Class frmPRINT
         Dim xInvoiceNum, xInvoiceDate, xCompany, xLastName, xFirstName, xAmount As Long
         Dim TotalforInv As Double
         defaultFont = New Font("Arial", 10, FontStyle.Regular)
-        ' Mono prints a unit as a point, not as a hundredth of an inch as the layout reckons.
-        If Not mypreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
+        ' Mono's printer places text a point per unit but lines a hundredth of an inch per unit;
+        ' in points scaled to hundredths both land where the layout puts them (text at 72%).
+        If Not mypreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72F, 0.72F)
         '
         ' Setup the sub-title
         '

@@ -246,4 +246,57 @@ Public Class InvoiceTests
         Assert.DoesNotContain("303", text)
         Assert.DoesNotContain("304", text)
     End Sub
+
+    ''' <summary>
+    ''' Opens an invoice in frmINVOICE through Get, as the top row of this year's list.
+    ''' </summary>
+    Private Shared Sub GetInvoice(ByVal f As frmINVOICE)
+        Modal.Run(Sub() f.MENU_GET.PerformClick(),
+                  Function(form As Form)
+                      Dim s As frmSELECTINVOICE = TryCast(form, frmSELECTINVOICE)
+                      If s Is Nothing Then Return False
+                      WhenListed(s, Sub() s.cmdSELECT.PerformClick())
+                      Return True
+                  End Function)
+    End Sub
+
+    <Fact>
+    Public Sub PrintedInvoiceHoldsItsNumberLinesAndTotalAsChosenAndKeepsThePrinter()
+        AddInvoice(42, 7, New Date(Year(Today), 3, 2), "N", "", 60, 40)
+        basMAIN.g_my_company = "Fence and Gate Co"
+        basMAIN.g_my_companylogo = dir & "/logo.png"
+        Using logo As New Drawing.Bitmap(40, 20)
+            logo.Save(basMAIN.g_my_companylogo, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Try
+            Dim f As frmINVOICE = NewInvoiceForm()
+            GetInvoice(f)
+            ' An in-house copy with unit prices (a choice kept for the customer) and a signature
+            ' line, printed to the printer picked in the dialog.
+            Dim text As String = PrintedText(Sub() f.MENU_PRINT.PerformClick(),
+                                             Function(form As Form)
+                                                 Dim p As frmPRINTINV = TryCast(form, frmPRINTINV)
+                                                 If p Is Nothing Then Return False
+                                                 p.BeginInvoke(Sub()
+                                                                   p.RadioButton2.Checked = True
+                                                                   p.chkSHOWSIG.Checked = True
+                                                                   p.cboSELPRINTER.Text = "PDF"
+                                                                   p.chkDONT_SHOW_UNIT.Focus()
+                                                                   p.chkDONT_SHOW_UNIT.Checked = False
+                                                                   p.cmdPRINT.PerformClick()
+                                                                   p.cmdCLOSE.PerformClick()
+                                                               End Sub)
+                                                 Return True
+                                             End Function)
+            f.Close()
+            Assert.Empty(Modal.Messages)
+            For Each printed As String In {"Fence and Gate Co", "Invoice No. 42", "Acme Barns", "Unit Price", "Item 1", "60.00", "Item 2", "40.00", "TOTAL:", "$100.00", "In-House Copy", "Signed:"}
+                Assert.Contains(printed, text)
+            Next
+            Assert.Equal("PDF", INI_GET(basMAIN.g_inifile, "CONFIG", "DEFAULT_PRINTER"))
+            Assert.Equal("N", Rows("SELECT DONTSHOWUNIT FROM CONTACTS WHERE CONTACT_ID = 7").Rows(0)(0))
+        Finally
+            basMAIN.g_my_companylogo = ""
+        End Try
+    End Sub
 End Class
