@@ -201,7 +201,10 @@ Friend Class frmINVOICE
 		g_attachtc = lblATTACHTC.Text
 		g_addtnotes = txtNOTES.Text
 		
+		' Imported lines come into g_myarray: the grid lets go of it meanwhile (see cmdADDLINEITEM_Click).
+		DataGrid1.DataSource = Nothing
 		frm.ShowDialog()
+		DataGrid1.DataSource = g_myarray
 		
 		' A blank result keeps the current time clock attachment.
 		If g_attachtc.Trim() <> "" Then

@@ -10,6 +10,8 @@ Public Class InvoiceTests
              "VALUES (7, 'B', 'Acme Barns', 'Doe', 'Jane', '4 Elm Street', 'Peoria', 'IL', '61602', '309-555-0100', 'N')")
         ' The contact picker opens on business contacts, as last chosen there.
         INI_SAVE(basMAIN.g_inifile, "CONFIG", "ALL_GROUPS", "B")
+        ' No logo, as MAIN reads an unset one from JTCONFIG.INI.
+        basMAIN.g_my_companylogo = ""
     End Sub
 
     ''' <summary>
@@ -268,35 +270,89 @@ Public Class InvoiceTests
         Using logo As New Drawing.Bitmap(40, 20)
             logo.Save(basMAIN.g_my_companylogo, Drawing.Imaging.ImageFormat.Png)
         End Using
-        Try
-            Dim f As frmINVOICE = NewInvoiceForm()
-            GetInvoice(f)
-            ' An in-house copy with unit prices (a choice kept for the customer) and a signature
-            ' line, printed to the printer picked in the dialog.
-            Dim text As String = PrintedText(Sub() f.MENU_PRINT.PerformClick(),
-                                             Function(form As Form)
-                                                 Dim p As frmPRINTINV = TryCast(form, frmPRINTINV)
-                                                 If p Is Nothing Then Return False
-                                                 p.BeginInvoke(Sub()
-                                                                   p.RadioButton2.Checked = True
-                                                                   p.chkSHOWSIG.Checked = True
-                                                                   p.cboSELPRINTER.Text = "PDF"
-                                                                   p.chkDONT_SHOW_UNIT.Focus()
-                                                                   p.chkDONT_SHOW_UNIT.Checked = False
-                                                                   p.cmdPRINT.PerformClick()
-                                                                   p.cmdCLOSE.PerformClick()
-                                                               End Sub)
-                                                 Return True
-                                             End Function)
-            f.Close()
-            Assert.Empty(Modal.Messages)
-            For Each printed As String In {"Fence and Gate Co", "Invoice No. 42", "Acme Barns", "Unit Price", "Item 1", "60.00", "Item 2", "40.00", "TOTAL:", "$100.00", "In-House Copy", "Signed:"}
-                Assert.Contains(printed, text)
-            Next
-            Assert.Equal("PDF", INI_GET(basMAIN.g_inifile, "CONFIG", "DEFAULT_PRINTER"))
-            Assert.Equal("N", Rows("SELECT DONTSHOWUNIT FROM CONTACTS WHERE CONTACT_ID = 7").Rows(0)(0))
-        Finally
-            basMAIN.g_my_companylogo = ""
-        End Try
+        Dim f As frmINVOICE = NewInvoiceForm()
+        GetInvoice(f)
+        ' An in-house copy with unit prices (a choice kept for the customer) and a signature
+        ' line, printed to the printer picked in the dialog.
+        Dim text As String = PrintedText(Sub() f.MENU_PRINT.PerformClick(),
+                                         Function(form As Form)
+                                             Dim p As frmPRINTINV = TryCast(form, frmPRINTINV)
+                                             If p Is Nothing Then Return False
+                                             p.BeginInvoke(Sub()
+                                                               p.RadioButton2.Checked = True
+                                                               p.chkSHOWSIG.Checked = True
+                                                               p.cboSELPRINTER.Text = "PDF"
+                                                               p.chkDONT_SHOW_UNIT.Focus()
+                                                               p.chkDONT_SHOW_UNIT.Checked = False
+                                                               p.cmdPRINT.PerformClick()
+                                                               p.cmdCLOSE.PerformClick()
+                                                           End Sub)
+                                             Return True
+                                         End Function)
+        f.Close()
+        Assert.Empty(Modal.Messages)
+        For Each printed As String In {"Fence and Gate Co", "Invoice No. 42", "Acme Barns", "Unit Price", "Item 1", "60.00", "Item 2", "40.00", "TOTAL:", "$100.00", "In-House Copy", "Signed:"}
+            Assert.Contains(printed, text)
+        Next
+        Assert.Equal("PDF", INI_GET(basMAIN.g_inifile, "CONFIG", "DEFAULT_PRINTER"))
+        Assert.Equal("N", Rows("SELECT DONTSHOWUNIT FROM CONTACTS WHERE CONTACT_ID = 7").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub HoursPerPhaseOfTheRangeBecomeLinesAndPrintWithTheTimeLog()
+        Dim y As Integer = Year(Today)
+        Rows("INSERT INTO TIMECLOCK_PROJECTS (CONTACT_ID, PROJECT, PROJECT_COST) VALUES (7, 'Barn roof', 900)")
+        Rows("INSERT INTO TIMECLOCK_PROJECT_PHASES (CONTACT_ID, PROJECT, PROJECT_PHASE, PHASE_ORDER, COST, RATE, EST_HOURS, PHASE_COMPLETE, PHASE_PAID) VALUES (7, 'Barn roof', 'Roofing', 2, 500, 55, 8, 0, 0)")
+        Rows("INSERT INTO TIMECLOCK_PROJECT_PHASES (CONTACT_ID, PROJECT, PROJECT_PHASE, PHASE_ORDER, COST, RATE, EST_HOURS, PHASE_COMPLETE, PHASE_PAID) VALUES (7, 'Barn roof', 'Framing', 1, 400, 40, 10, 0, 0)")
+        Dim entries()() As Object = {New Object() {1, "Framing", 2, "Set rafters"}, New Object() {2, "Framing", 3, "Braced walls"},
+                                     New Object() {3, "Roofing", 10, "Laid shingles"}, New Object() {4, "Framing", 40, "Trimmed eaves"}}
+        For Each e As Object() In entries
+            Dim worked As Date = New Date(y, 3, 1).AddDays(CInt(e(2)) - 1)
+            Rows(String.Format("INSERT INTO TIMECLOCK (WORK_ID, CONTACT_ID, PROJECT, PROJECT_PHASE, WORK_TIME, DATE_WORKED, DATE_DOW, TIME_START, TIME_END, WORK_COMPLETED, RATE_PER_HOUR, HOURS) " &
+                               "VALUES ({0}, 7, 'Barn roof', '{1}', '{2:yyyyMMdd}08:00', #{2:M/d/yyyy}#, '{2:ddd}', '08:00 AM', '10:00 AM', '{3}', 0, {4})",
+                               e(0), e(1), worked, e(3), If(CInt(e(0)) = 2, 1.5, If(CInt(e(0)) = 3, 2.25, 2))))
+        Next
+        Dim f As frmINVOICE = NewInvoiceForm()
+        Modal.Run(Sub() f.cmdSELECTCUST.PerformClick(), PickContact(7))
+        ' March's hours of the project, all phases.
+        Modal.Run(Sub() f.cmdTIMECLOCK.PerformClick(),
+                  Function(form As Form)
+                      Dim t As frmTIMECLOCK_PRINT = TryCast(form, frmTIMECLOCK_PRINT)
+                      If t Is Nothing Then Return False
+                      t.cboProject.SelectedIndex = t.cboProject.Items.IndexOf("Barn roof")
+                      t.optDATERANGE.Checked = True
+                      t.txtDATEFROM.Text = "3/1/" & y
+                      t.txtDATETO.Text = "3/31/" & y
+                      t.cmdIMPORT.PerformClick()
+                      Return True
+                  End Function)
+        Assert.Equal({"3.5|Hrs|Framing|40|140", "2.25|Hrs|Roofing|55|123.75"},
+                     basMAIN.g_myarray.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r("QTY"), r("UNIT"), r("DESCRIPTION"), r("UNITPRICE"), r("TOTALPRICE"))).ToArray())
+        Assert.Equal(Format(263.75, "Currency"), f.lblSUBTOTAL.Text)
+        Assert.StartsWith("For Date Range: 3/1/" & y & " - 3/31/" & y, f.txtNOTES.Text)
+        ' The imported lines can be picked like any other.
+        f.DataGrid1.CurrentCell = New DataGridCell(1, 2)
+        Assert.Equal("1", f.lblBOOKMARK.Text)
+        Modal.Run(Sub() f.MENU_SAVE.PerformClick())
+
+        ' The printed invoice carries the time log of the range.
+        Dim text As String = PrintedText(Sub() f.MENU_PRINT.PerformClick(),
+                                         Function(form As Form)
+                                             Dim p As frmPRINTINV = TryCast(form, frmPRINTINV)
+                                             If p Is Nothing Then Return False
+                                             Assert.True(p.chkAPPENDTIMECLOCK.Checked)
+                                             p.BeginInvoke(Sub()
+                                                               p.cboSELPRINTER.Text = "PDF"
+                                                               p.cmdPRINT.PerformClick()
+                                                               p.cmdCLOSE.PerformClick()
+                                                           End Sub)
+                                             Return True
+                                         End Function)
+        f.Close()
+        Assert.Empty(Modal.Messages)
+        For Each printed As String In {"Invoice No. 1", "Framing", "Roofing", "$263.75", "Services Performed for Date Range:3/1/" & y, "Set rafters", "Braced walls", "Laid shingles", "Phase Summary"}
+            Assert.Contains(printed, text)
+        Next
+        Assert.DoesNotContain("Trimmed eaves", text)
     End Sub
 End Class
