@@ -32,6 +32,9 @@ Friend Class frmINVOICE
         lblSUBTOTAL.Text = Format(lblSUBTOTAL.Text, "Currency")
         lblTAX.Text = Format(lblTAX.Text, "Currency")
         lblTOTAL.Text = Format(lblTOTAL.Text, "Currency")
+        ' Mono's read-only DataGrid throws when it takes the focus with no rows, so it is only
+        ' enabled while there are lines.
+        DataGrid1.Enabled = g_myarray.Rows.Count > 0
     End Sub
 	Private Sub cboNOTESTITLE_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboNOTESTITLE.TextChanged
         If cboNOTESTITLE.Text = "(No Notes)" Then

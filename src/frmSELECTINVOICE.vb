@@ -244,6 +244,8 @@ Friend Class frmSELECTINVOICE
         datTEMP.SelectCommand.Connection.ConnectionString = g_database_name
         datTEMP.SelectCommand.CommandText = myquery
         datTEMP.Fill(data2)
+        ' Mono's read-only DataGrid throws when it takes the focus with no rows.
+        DataGrid1.Enabled = data2.Rows.Count > 0
 
 		dblamt = 0
 

@@ -80,6 +80,8 @@ Public Class InvoiceTests
         Rows("INSERT INTO INVOICE (INVNO, CONTACT_ID, INVDATE, TOTALAMOUNT, PAID) VALUES (600, 7, '2026-01-06 00:00:00', 10, 'N')")
         INI_SAVE(basMAIN.g_inifile, "CONFIG", "SECONDRANGE", "Y")
         Dim f As frmINVOICE = NewInvoiceForm()
+        ' A click into the empty line grid does no harm.
+        f.DataGrid1.Focus()
         Modal.Run(Sub() f.cmdSELECTCUST.PerformClick(), PickContact(7))
         Assert.Equal("Acme Barns", f.lblCOMPANYNAME.Text)
         Modal.Run(Sub() f.cmdADDLINEITEM.PerformClick(), LineItem("2", "Fence posts", "30"))
@@ -167,6 +169,12 @@ Public Class InvoiceTests
                           seen.Add(Listed(s))
                           s.cboCUSTOMER.SelectedIndex = 0
                           s.chkSPECDATE.Checked = True
+                          ' A range with no invoices; a click into the empty list does no harm.
+                          s.txtDATEFROM.Text = "1/1/" & y
+                          s.txtDATETO.Text = "1/2/" & y
+                          s.cmdSPECDATE.PerformClick()
+                          s.DataGrid1.Focus()
+                          seen.Add(Listed(s))
                           s.txtDATEFROM.Text = "3/1/" & y
                           s.txtDATETO.Text = "4/30/" & y
                           s.cmdSPECDATE.PerformClick()
@@ -177,7 +185,7 @@ Public Class InvoiceTests
                       End Sub)
                       Return True
                   End Function)
-        Assert.Equal({"11,10 Total Receivables: $150.00", "13,11,10", "11,10,12", "11", "10,12 Uncollected Receivables: $170.00", "10,12", "11,10"}, seen.ToArray())
+        Assert.Equal({"11,10 Total Receivables: $150.00", "13,11,10", "11,10,12", "11", "10,12 Uncollected Receivables: $170.00", "10,12", "", "11,10"}, seen.ToArray())
         Assert.Equal("10", f.lblINVNO.Text)
         Assert.Equal("Acme Barns", f.lblCOMPANYNAME.Text)
         Assert.Equal({"Item 1", "Item 2"}, basMAIN.g_myarray.Rows.Cast(Of DataRow).Select(Function(r) r("DESCRIPTION").ToString()).ToArray())
