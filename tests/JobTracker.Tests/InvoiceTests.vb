@@ -67,7 +67,7 @@ Public Class InvoiceTests
                            "'(No Notes)', '', 'N', '0', 'N', 'N', '{4}', '{5}', '')", invno, contact, invdate, total, paid, hidden))
     End Sub
 
-    Private Function NewInvoiceForm() As frmINVOICE
+    Private Shared Function NewInvoiceForm() As frmINVOICE
         Dim f As New frmINVOICE
         f.Show()
         Application.DoEvents()
@@ -312,13 +312,13 @@ Public Class InvoiceTests
         Rows("INSERT INTO TIMECLOCK_PROJECTS (CONTACT_ID, PROJECT, PROJECT_COST) VALUES (7, 'Barn roof', 900)")
         Rows("INSERT INTO TIMECLOCK_PROJECT_PHASES (CONTACT_ID, PROJECT, PROJECT_PHASE, PHASE_ORDER, COST, RATE, EST_HOURS, PHASE_COMPLETE, PHASE_PAID) VALUES (7, 'Barn roof', 'Roofing', 2, 500, 55, 8, 0, 0)")
         Rows("INSERT INTO TIMECLOCK_PROJECT_PHASES (CONTACT_ID, PROJECT, PROJECT_PHASE, PHASE_ORDER, COST, RATE, EST_HOURS, PHASE_COMPLETE, PHASE_PAID) VALUES (7, 'Barn roof', 'Framing', 1, 400, 40, 10, 0, 0)")
-        Dim entries()() As Object = {New Object() {1, "Framing", 2, "Set rafters"}, New Object() {2, "Framing", 3, "Braced walls"},
-                                     New Object() {3, "Roofing", 10, "Laid shingles"}, New Object() {4, "Framing", 40, "Trimmed eaves"}}
+        ' Work id, phase, day worked counted from March 1, service, hours; the last is in April.
+        Dim entries()() As Object = {New Object() {1, "Framing", 2, "Set rafters", 2}, New Object() {2, "Framing", 3, "Braced walls", 1.5},
+                                     New Object() {3, "Roofing", 10, "Laid shingles", 2.25}, New Object() {4, "Framing", 40, "Trimmed eaves", 2}}
         For Each e As Object() In entries
-            Dim worked As Date = New Date(y, 3, 1).AddDays(CInt(e(2)) - 1)
             Rows(String.Format("INSERT INTO TIMECLOCK (WORK_ID, CONTACT_ID, PROJECT, PROJECT_PHASE, WORK_TIME, DATE_WORKED, DATE_DOW, TIME_START, TIME_END, WORK_COMPLETED, RATE_PER_HOUR, HOURS) " &
                                "VALUES ({0}, 7, 'Barn roof', '{1}', '{2:yyyyMMdd}08:00', #{2:M/d/yyyy}#, '{2:ddd}', '08:00 AM', '10:00 AM', '{3}', 0, {4})",
-                               e(0), e(1), worked, e(3), If(CInt(e(0)) = 2, 1.5, If(CInt(e(0)) = 3, 2.25, 2))))
+                               e(0), e(1), New Date(y, 3, 1).AddDays(CInt(e(2)) - 1), e(3), e(4)))
         Next
         Dim f As frmINVOICE = NewInvoiceForm()
         Modal.Run(Sub() f.cmdSELECTCUST.PerformClick(), PickContact(7))
