@@ -32,6 +32,9 @@ Friend Class frmINVOICE
         lblSUBTOTAL.Text = Format(lblSUBTOTAL.Text, "Currency")
         lblTAX.Text = Format(lblTAX.Text, "Currency")
         lblTOTAL.Text = Format(lblTOTAL.Text, "Currency")
+        ' Mono's read-only DataGrid throws when it takes the focus with no rows, so it is only
+        ' enabled while there are lines.
+        DataGrid1.Enabled = g_myarray.Rows.Count > 0
     End Sub
 	Private Sub cboNOTESTITLE_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboNOTESTITLE.TextChanged
         If cboNOTESTITLE.Text = "(No Notes)" Then
@@ -46,6 +49,9 @@ Friend Class frmINVOICE
 
         frm.Text = "Add Line Item"
         frm.lblCONTACT_ID.Text = lblCONTACT_ID.Text
+        ' Mono's read-only DataGrid breaks for good when a row is added to its empty bound table,
+        ' so the grid lets go of the table until it is bound again below.
+        DataGrid1.DataSource = Nothing
 
         frm.ShowDialog()
 
@@ -198,7 +204,10 @@ Friend Class frmINVOICE
 		g_attachtc = lblATTACHTC.Text
 		g_addtnotes = txtNOTES.Text
 		
+		' Imported lines come into g_myarray: the grid lets go of it meanwhile (see cmdADDLINEITEM_Click).
+		DataGrid1.DataSource = Nothing
 		frm.ShowDialog()
+		DataGrid1.DataSource = g_myarray
 		
 		' A blank result keeps the current time clock attachment.
 		If g_attachtc.Trim() <> "" Then
@@ -378,7 +387,8 @@ Friend Class frmINVOICE
         CounterStr = "SELECT * FROM INVDETAILS WHERE INVNO=" & lblINVNO.Text & " ORDER BY LIPOSITION"
 
         ' Columns are cleared so Fill rebuilds the schema from INVDETAILS instead of merging into
-        ' the old one.
+        ' the old one. The grid lets go of the table meanwhile (see cmdADDLINEITEM_Click).
+        DataGrid1.DataSource = Nothing
         g_myarray.Columns.Clear()
         g_myarray.Clear()
         da.SelectCommand.Connection.ConnectionString = g_database_name
@@ -918,7 +928,7 @@ Friend Class frmINVOICE
         ' written.
         If bool_flag Then
             If CDbl(lblINVNO.Text) = -1 And chkHIDEINVOICE.CheckState = 1 Then
-                chkPAID.CheckState = 0
+                chkHIDEINVOICE.CheckState = 0
                 MsgBox("Cannot mark this field on a new invoice!", MsgBoxStyle.OkOnly, "Msg")
                 Exit Sub
             End If
