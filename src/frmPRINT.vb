@@ -80,6 +80,7 @@ Public Class frmPRINT
     ''' Prints the contact sheet on a single page; HasMorePages is always False.
     ''' </summary>
     Private Sub pdCONTACT_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdCONTACT.PrintPage
+        P_PRINTERUNITS(e)
         Dim recordno As Integer
         Dim groups As String
         Dim zmailaddr1 As String
@@ -254,6 +255,18 @@ Public Class frmPRINT
             PictureBox1.Image = System.Drawing.Image.FromFile(g_my_companylogo)
         Catch ex As Exception
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Called first by every page handler. Mono's printer places text a point per unit but lines a
+    ''' hundredth of an inch per unit; in points scaled to hundredths both land where the layout
+    ''' puts them (text at 72%). The preview needs no change.
+    ''' </summary>
+    Private Sub P_PRINTERUNITS(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        If Not mypreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
     End Sub
 
     ''' <summary>
@@ -1131,6 +1144,7 @@ Public Class frmPRINT
         PRINT_TIMECLOCK_BEGIN()
     End Sub
     Private Sub pdTIMECLOCK_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdTIMECLOCK.PrintPage
+        P_PRINTERUNITS(e)
         If PRINT_TIMECLOCK(e) = True Then
             e.HasMorePages = True
         Else
@@ -1149,9 +1163,7 @@ Public Class frmPRINT
     ''' next time-clock page. myattachtc must not be Nothing; blank means invoice only.
     ''' </summary>
     Private Sub pdINVOICE_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdINVOICE.PrintPage
-        ' Mono's printer places text a point per unit but lines a hundredth of an inch per unit;
-        ' in points scaled to hundredths both land where the layout puts them (text at 72%).
-        If Not mypreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72F, 0.72F)
+        P_PRINTERUNITS(e)
         If printinv = 0 Then
             If PRINT_INVOICE(e) = True Then
                 e.HasMorePages = True
@@ -1224,6 +1236,7 @@ Public Class frmPRINT
     ''' a Standard 10 x 3 sheet, labels 2-5/8 x 1 inch from half an inch down, three across.
     ''' </summary>
     Private Sub pdMAILINGLABELS_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdMAILINGLABELS.PrintPage
+        P_PRINTERUNITS(e)
         Dim line As String
         Dim i As Integer
         P_SETFONT("Arial")
@@ -1269,9 +1282,7 @@ Public Class frmPRINT
         Dim xInvoiceNum, xInvoiceDate, xCompany, xLastName, xFirstName, xAmount As Long
         Dim TotalforInv As Double
         defaultFont = New Font("Arial", 10, FontStyle.Regular)
-        ' Mono's printer places text a point per unit but lines a hundredth of an inch per unit;
-        ' in points scaled to hundredths both land where the layout puts them (text at 72%).
-        If Not mypreview AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72F, 0.72F)
+        P_PRINTERUNITS(e)
         '
         ' Setup the sub-title
         '
