@@ -1214,11 +1214,7 @@ Public Class frmPRINT
             da.SelectCommand.Parameters.Clear()
             For Each dr In dt.Rows
                 ' Named as the envelope dialog names a contact: the company for type "B".
-                If FN(dr("TYPE")) = "B" Then
-                    mylabels.Add(New String() {FN(dr("COMPANY")), FN(dr("ADDRESS1")), FN(dr("ADDRESS2")), FN(dr("CITY")) & " " & FN(dr("STATE")) & " " & FN(dr("ZIP"))})
-                Else
-                    mylabels.Add(New String() {FN(dr("FIRSTNAME")) & " " & FN(dr("LASTNAME")), FN(dr("ADDRESS1")), FN(dr("ADDRESS2")), FN(dr("CITY")) & " " & FN(dr("STATE")) & " " & FN(dr("ZIP"))})
-                End If
+                mylabels.Add(New String() {IIf(FN(dr("TYPE")) = "B", FN(dr("COMPANY")), FN(dr("FIRSTNAME")) & " " & FN(dr("LASTNAME"))), FN(dr("ADDRESS1")), FN(dr("ADDRESS2")), FN(dr("CITY")) & " " & FN(dr("STATE")) & " " & FN(dr("ZIP"))})
             Next
         Else
             For i = 1 To 30

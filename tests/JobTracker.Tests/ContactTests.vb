@@ -50,17 +50,6 @@ Public Class ContactTests
     End Sub
 
     ''' <summary>
-    ''' Types text into a box and leaves it for the next one, as a user tabbing through does.
-    ''' </summary>
-    Private Shared Sub TypeAndLeave(ByVal box As TextBox, ByVal text As String, ByVal nextbox As Control)
-        box.Focus()
-        Application.DoEvents()
-        box.Text = text
-        nextbox.Focus()
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>
     ''' Opens frmCONTACTS as the Contacts button does, on g_contact_id (new when 0 or less).
     ''' </summary>
     Private Shared Function OpenContacts(ByVal id As Integer) As frmCONTACTS

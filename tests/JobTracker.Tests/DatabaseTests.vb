@@ -6,13 +6,6 @@ Public Class DatabaseTests
     Inherits JobTest
 
     ''' <summary>
-    ''' The program's OleDb classes, reached by name: System.Data holds the same names.
-    ''' </summary>
-    Private Shared Function Jet(ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Return Activator.CreateInstance(GetType(basMAIN).Assembly.GetType("System.Data.OleDb." & name), args)
-    End Function
-
-    ''' <summary>
     ''' Saves rows as the forms do: an empty SELECT gives the columns, then NewRow, a command
     ''' builder on the adapter, Update.
     ''' </summary>

@@ -43,17 +43,6 @@ Public Class InvoiceTests
     End Function
 
     ''' <summary>
-    ''' Types into a box and moves on, so its LostFocus handler runs.
-    ''' </summary>
-    Private Shared Sub TypeInto(ByVal box As TextBox, ByVal text As String, ByVal [next] As Control)
-        box.Focus()
-        Application.DoEvents()
-        box.Text = text
-        [next].Focus()
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>
     ''' An invoice row with every column the invoice form's save writes, and its lines.
     ''' </summary>
     Private Shared Sub AddInvoice(ByVal invno As Integer, ByVal contact As Integer, ByVal invdate As Date, ByVal paid As String, ByVal hidden As String, ByVal ParamArray lines() As Double)
@@ -92,12 +81,12 @@ Public Class InvoiceTests
         Modal.Run(Sub() f.cmdEDITLINEITEM.PerformClick(), LineItem("3", Nothing, Nothing))
         f.DataGrid1.CurrentCell = New DataGridCell(1, 2)
         f.cmdREMLINEITEM.PerformClick()
-        TypeInto(f.txtTAXPCT, "5", f.txtSHIPPING)
-        TypeInto(f.txtSHIPPING, "12.5", f.txtORDER_NO)
+        TypeAndLeave(f.txtTAXPCT, "5", f.txtSHIPPING)
+        TypeAndLeave(f.txtSHIPPING, "12.5", f.txtORDER_NO)
         Assert.Equal(Format(250, "Currency"), f.lblSUBTOTAL.Text)
         Assert.Equal(Format(275, "Currency"), f.lblTOTAL.Text)
         f.cboNOTESTITLE.SelectedIndex = 2
-        TypeInto(f.txtNOTES, "Cheque to Acme Barns", f.txtORDER_NO)
+        TypeAndLeave(f.txtNOTES, "Cheque to Acme Barns", f.txtORDER_NO)
         ' An unsaved invoice cannot be hidden.
         f.chkHIDEINVOICE.Focus()
         Application.DoEvents()

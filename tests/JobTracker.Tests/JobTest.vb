@@ -25,15 +25,33 @@ Public MustInherit Class JobTest
     End Sub
 
     ''' <summary>
-    ''' Reads rows through the program's own OleDb classes, reached by name since System.Data
-    ''' holds the same names.
+    ''' One of the program's own OleDb classes, reached by name since System.Data holds the same
+    ''' names.
+    ''' </summary>
+    Protected Shared Function Jet(ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return Activator.CreateInstance(GetType(basMAIN).Assembly.GetType("System.Data.OleDb." & name), args)
+    End Function
+
+    ''' <summary>
+    ''' Reads rows through the program's own OleDb classes.
     ''' </summary>
     Protected Shared Function Rows(ByVal sql As String) As DataTable
         Dim dt As New DataTable
-        Dim da As Object = Activator.CreateInstance(GetType(basMAIN).Assembly.GetType("System.Data.OleDb.OleDbDataAdapter"), sql, basMAIN.g_database_name)
-        da.Fill(dt)
+        Jet("OleDbDataAdapter", sql, basMAIN.g_database_name).Fill(dt)
         Return dt
     End Function
+
+    ''' <summary>
+    ''' Types text into a box and leaves it for the next one, as a user tabbing through does, so
+    ''' its Leave and LostFocus handlers run.
+    ''' </summary>
+    Protected Shared Sub TypeAndLeave(ByVal box As TextBox, ByVal text As String, ByVal nextbox As Control)
+        box.Focus()
+        Application.DoEvents()
+        box.Text = text
+        nextbox.Focus()
+        Application.DoEvents()
+    End Sub
 
     ''' <summary>
     ''' Runs a print action (its modal windows answered by Modal.Run) and returns the text of the
