@@ -2,15 +2,16 @@ Option Strict Off
 Option Explicit On
 Module basKEYBOARD
     ''' <summary>
-    ''' Application-wide key filter: F2, F3, F4 and F5 ask the main window, through
-    ''' g_activateform, to open contacts, quotes, the time clock and invoices. The key goes on.
+    ''' Key filter: while the main window is active, F2, F3, F4 and F5 ask it, through
+    ''' g_activateform, to open contacts, quotes, the time clock and invoices. Other windows
+    ''' keep these keys for their own commands. The key goes on.
     ''' </summary>
     Private Class KeyboardFilter
         Implements IMessageFilter
         Private Const WM_KEYDOWN As Integer = &H100
 
         Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
-            If m.Msg = WM_KEYDOWN Then
+            If m.Msg = WM_KEYDOWN AndAlso TypeOf Form.ActiveForm Is frmMAIN Then
                 Select Case CType(m.WParam.ToInt32, Keys)
                     Case Keys.F2 : g_activateform = "CONTACT"
                     Case Keys.F3 : g_activateform = "QUOTE"

@@ -85,12 +85,24 @@ Public Class MainTests
     Public Sub HotKeysOpenTheirWindowsAndExitHidesTheMainWindow()
         Dim main As New frmMAIN
         Dim opened As New List(Of String)
+        Dim afterSave As New List(Of String)
         Dim hiddentop As Integer
         Dim steps As New Queue(Of Action)
-        ' Real keys (xdotool) reach the main window's message loop, as when the program runs.
-        steps.Enqueue(Sub() Process.Start("xdotool", "key F4"))
+        ' Real keys (xdotool) reach the active window's message loop, as when the program runs.
         steps.Enqueue(Sub() Process.Start("xdotool", "key F2"))
+        ' In the contacts window F3 is its own Save and opens no other window.
+        steps.Enqueue(Sub()
+                          Application.OpenForms.OfType(Of frmCONTACTS)().First().txtLASTNAME.Text = "Hotkey"
+                          Process.Start("xdotool", "key F3")
+                      End Sub)
+        steps.Enqueue(Sub() afterSave.AddRange(Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name)))
+        For Each key As String In {"F3", "F4", "F5"}
+            Dim k As String = key
+            steps.Enqueue(Sub() main.Activate())
+            steps.Enqueue(Sub() Process.Start("xdotool", "key " & k))
+        Next
         steps.Enqueue(Sub() opened.AddRange(Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name)))
+        steps.Enqueue(Sub() main.Activate())
         steps.Enqueue(Sub() main.cmdEXIT.PerformClick())
         steps.Enqueue(Sub()
                           hiddentop = main.Top
@@ -102,8 +114,9 @@ Public Class MainTests
         Modal.Run(Sub() Application.Run(main))
         timer.Stop()
 
-        Assert.Contains("frmTIMECLOCK", opened)
-        Assert.Contains("frmCONTACTS", opened)
+        Assert.Equal(1, Rows("SELECT * FROM CONTACTS WHERE LASTNAME='Hotkey'").Rows.Count)
+        Assert.Equal({"frmCONTACTS", "frmMAIN"}, afterSave.OrderBy(Function(n) n).ToArray())
+        Assert.Equal({"frmCONTACTS", "frmINVOICE", "frmMAIN", "frmTIMECLOCK", "frmTIMECLOCK_PROJECTS"}, opened.OrderBy(Function(n) n).ToArray())
         ' The window manager keeps the frame's edge on the screen; the window's inside is above it.
         Assert.True(hiddentop <= -main.ClientSize.Height)
     End Sub
