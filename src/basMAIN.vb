@@ -114,6 +114,7 @@ Module basMAIN
         g_exit_timeclock_when_clockout = INI_GET(g_inifile, "CONFIG", "EXIT_TIMECLOCK_WHEN_CLOCKOUT")
         g_exit_icpro_when_clockout = INI_GET(g_inifile, "CONFIG", "EXIT_ICPRO_WHEN_CLOCKOUT")
         g_quit_icpro_when_closingtc = INI_GET(g_inifile, "CONFIG", "QUIT_ICPRO_WHEN_CLOSINGTC")
+        g_formatcontactfields = INI_GET(g_inifile, "CONFIG", "AUTO_FORMAT_CONTACT_FIELDS")
         ' DATABASE_PATH replaces the default path. SET_DATABASE_CONNECTION restores the default
         ' when it is blank, so it must run after this read.
         g_access_mdb = INI_GET(g_inifile, "CONFIG", "DATABASE_PATH")

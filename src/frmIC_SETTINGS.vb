@@ -128,6 +128,7 @@ Friend Class frmIC_SETTINGS
         chkEXIT_ICPRO_WHEN_CLOCKOUT.CheckState = IIf(g_exit_icpro_when_clockout = "Y", 1, 0)
         chkEXIT_TIMECLOCK_WHEN_CLOCKOUT.CheckState = IIf(g_exit_timeclock_when_clockout = "Y", 1, 0)
         chkQUIT_ICPRO_WHEN_CLOSINGTC.CheckState = IIf(g_quit_icpro_when_closingtc = "Y", 1, 0)
+        chkAutoFormatContact.CheckState = IIf(g_formatcontactfields = "Y", 1, 0)
         txtDATABASE_PATH.Text = g_access_mdb
 
         ' The globals are reloaded from the configuration file after the controls are filled.

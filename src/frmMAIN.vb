@@ -30,6 +30,8 @@ Public Class frmMAIN
         End If
 
         Call HookKeyboard()
+        ' Timer1 opens the time clock when the settings ask for it at start.
+        If g_autopopup_timeclock = "Y" Then g_activateform = "TIMECLOCK"
 
         If INI_GET(g_inifile, "CONFIG", "HIDE_ICPRO_ON_START", "N") = "Y" Then
             ' Uses the designer height before it is cut to 68, so the window starts fully above

@@ -45,7 +45,7 @@ Public Class frmSELECTCONTACT
                 End If
             Next
 
-            f.lblCONTACT_ID.Text = dt.Rows(Me.BindingContext(Me.DataGrid1).Position).Item(cid)
+            f.lblCONTACT_ID.Text = dt.Rows(Me.DataGrid1.CurrentRowIndex).Item(cid)
             f.ShowDialog()
 
         Catch ex As Exception

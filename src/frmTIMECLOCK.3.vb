@@ -362,6 +362,6 @@ ENDIT:
 
     Private Sub frmTIMECLOCK_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         g_form_timeclock = False
-
+        If g_quit_icpro_when_closingtc = "Y" Then End
     End Sub
 End Class

@@ -79,6 +79,9 @@ Friend Class frmTIMECLOCK_PROJECTS
             ' Taken before the add, so with n phases the new row gets n. REFRESH_PROJECT_PHASES
             ' then renumbers all rows to 1..n.
             dr.Item("PHASE_ORDER") = dtTCPROJ2.DefaultView.Count
+            ' Mono's DataGrid stops taking a current row when a first row comes into its empty
+            ' list, so it lets go meanwhile; REFRESH_PROJECT_PHASES below binds it again.
+            dgPROJECT_PHASES.DataSource = Nothing
             dtTCPROJ2.Rows.Add(dr)
 
         Else
@@ -331,6 +334,7 @@ Friend Class frmTIMECLOCK_PROJECTS
             da.SelectCommand.Connection.ConnectionString = g_database_name
             da.SelectCommand.CommandText = SQL
             da.Fill(dtTCPROJ2)
+            REFRESH_PROJECT_PHASES()
 
         Else
     txtPROJECT.Text = FN(dtTCPROJ.Rows(intPOS - 1).Item("PROJECT"))

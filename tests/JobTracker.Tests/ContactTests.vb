@@ -226,21 +226,6 @@ Public Class ContactTests
         Return p.lblCNT.Text & ": " & String.Join(",", CType(p.DataGrid1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r("CONTACT_ID")))
     End Function
 
-    ''' <summary>
-    ''' Presses keys on the X display, as the user at the keyboard does. The open window takes them
-    ''' from its own message loop once the caller returns to it, as a typed key goes through
-    ''' ProcessCmdKey only there.
-    ''' </summary>
-    Private Shared Sub PressKeys(ByVal w As Form, ByVal keys As String, ByVal thereafter As Action)
-        Process.Start("xdotool", "key --window " & w.Handle.ToInt64 & " " & keys).WaitForExit()
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               t.Dispose()
-                               thereafter()
-                           End Sub
-        t.Start()
-    End Sub
-
     <Fact>
     Public Sub PickerListsByGroupTypeAndTypedLetterAndThePickLoadsTheContact()
         SeedContacts()
@@ -249,13 +234,22 @@ Public Class ContactTests
         Next
         Dim f As frmCONTACTS = OpenContacts(0)
         Dim seen As New List(Of String)
+        Dim envelopefor As String = Nothing
         Answer(Sub() f.cmdSELECT.PerformClick(),
             Function(d As Form)
+                If TypeOf d Is frmENVELOPE Then
+                    envelopefor = CType(d, frmENVELOPE).lblCONTACT_ID.Text
+                    d.BeginInvoke(New Action(AddressOf d.Close))
+                    Return True
+                End If
                 If Not TypeOf d Is frmSELECTCONTACT Then Return False
                 Dim p As frmSELECTCONTACT = CType(d, frmSELECTCONTACT)
                 InDialog(p,
                     Sub()
                         seen.Add(p.Text & " " & Listed(p))
+                        ' The envelope goes to the highlighted row.
+                        p.DataGrid1.CurrentRowIndex = 1
+                        p.cmdPRINTENV.PerformClick()
                         p.MENU_BUSINESS.PerformClick()
                         seen.Add(p.Text & " " & Listed(p))
                         p.mnuGROUPS.MenuItems.Cast(Of MenuItem).First(Function(m) m.Text = "Crew").PerformClick()
@@ -273,6 +267,7 @@ Public Class ContactTests
                       "Select Contact - *All Groups (Business) 2: 3,5",
                       "Select Contact - Crew (Individual) 1: 1",
                       "Select Contact - *All Groups (Individual) 6: 6,7,8,5,9,10"}, seen)
+        Assert.Equal("2", envelopefor)
         Assert.Equal(10, basMAIN.g_contact_id)
         Assert.Equal("Myers", f.txtLASTNAME.Text)
         f.Close()

@@ -15,6 +15,7 @@ Public MustInherit Class JobTest
         basDEMO.g_demo = False
         basMAIN.g_my_areacode = ""
         basMAIN.g_formatcontactfields = "N"
+        basMAIN.g_autopopup_timeclock = "N"
     End Sub
 
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
@@ -80,4 +81,19 @@ Public MustInherit Class JobTest
         p.WaitForExit()
         Return text
     End Function
+
+    ''' <summary>
+    ''' Presses keys on the X display, as the user at the keyboard does. The open window takes them
+    ''' from its own message loop once the caller returns to it, as a typed key goes through
+    ''' ProcessCmdKey only there.
+    ''' </summary>
+    Protected Shared Sub PressKeys(ByVal w As Form, ByVal keys As String, ByVal thereafter As Action)
+        Process.Start("xdotool", "key --window " & w.Handle.ToInt64 & " " & keys).WaitForExit()
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Dispose()
+                               thereafter()
+                           End Sub
+        t.Start()
+    End Sub
 End Class

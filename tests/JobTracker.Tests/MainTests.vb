@@ -21,9 +21,11 @@ Public Class MainTests
     End Function
 
     <Fact>
-    Public Sub StartReadsTheSettingsAndListsTheNext19DaysOfSpecialDates()
+    Public Sub StartReadsTheSettingsOpensTheTimeClockAndListsTheNext19DaysOfSpecialDates()
         INI_SAVE(basMAIN.g_inifile, "MYCOMPANY", "COMPANY_NAME", "Acme Barns")
         INI_SAVE(basMAIN.g_inifile, "CONFIG", "DATABASE_PATH", dir & "\START.MDB")
+        INI_SAVE(basMAIN.g_inifile, "CONFIG", "AUTOPOPUP_TIMECLOCK", "Y")
+        INI_SAVE(basMAIN.g_inifile, "CONFIG", "AUTO_FORMAT_CONTACT_FIELDS", "Y")
         basMAIN.g_database_name = basMAIN.g_access_cnx & dir & "\START.MDB"
         basMAIN.execute_sql("INSERT INTO CONTACTS (CONTACT_ID, FIRSTNAME, LASTNAME) VALUES (3, 'Jane', 'Doe')")
         AddSpecialDate("Birthday", "Jane", Today.AddDays(2))
@@ -33,12 +35,20 @@ Public Class MainTests
 
         Dim listed As New List(Of String)
         Dim opened As String = Nothing
+        Dim clock As Boolean
+        Dim autoformat As String = Nothing
+        Dim ticks As Integer
         Dim timer As New Timer With {.Interval = 200}
         AddHandler timer.Tick,
             Sub()
                 Dim main As frmMAIN = Application.OpenForms.OfType(Of frmMAIN)().FirstOrDefault()
                 If main Is Nothing OrElse Not main.Visible Then Exit Sub
+                ' The settings ask for the time clock at start.
+                clock = Application.OpenForms.OfType(Of frmTIMECLOCK)().Any()
+                ticks += 1
+                If Not clock And ticks < 25 Then Exit Sub
                 timer.Stop()
+                autoformat = basMAIN.g_formatcontactfields
                 listed.AddRange(main.lstBDAY.Items.Cast(Of Object)().Select(Function(o) o.ToString()))
                 ' A double-click on a line opens that contact.
                 main.lstBDAY.SelectedIndex = listed.IndexOf("Jane Doe")
@@ -51,6 +61,8 @@ Public Class MainTests
         Modal.Run(Sub() basMAIN.MAIN())
 
         Assert.Equal("Acme Barns", basMAIN.g_my_company)
+        Assert.Equal("Y", autoformat)
+        Assert.True(clock)
         Assert.Equal(basMAIN.g_access_cnx & dir & "\START.MDB", basMAIN.g_database_name)
         ' Sorted by month and day, so the order turns at the end of the year; a name heads its
         ' contact's other dates.
@@ -89,6 +101,7 @@ Public Class MainTests
         Dim hiddentop As Integer
         Dim steps As New Queue(Of Action)
         ' Real keys (xdotool) reach the active window's message loop, as when the program runs.
+        steps.Enqueue(Sub() main.Activate())
         steps.Enqueue(Sub() Process.Start("xdotool", "key F2"))
         ' In the contacts window F3 is its own Save and opens no other window.
         steps.Enqueue(Sub()

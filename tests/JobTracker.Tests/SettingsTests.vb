@@ -46,6 +46,15 @@ Public Class SettingsTests
         Assert.Equal("Y", INI_GET(ini, "CONFIG", "AUTO_FORMAT_CONTACT_FIELDS"))
         Assert.Equal("N", INI_GET(ini, "CONFIG", "AUTOPOPUP_TIMECLOCK"))
         Assert.Equal(basMAIN.g_access_cnx & "/tmp/acme.mdb", basMAIN.g_database_name)
+
+        ' Reopened, the window shows the ticks as saved, and OK keeps them.
+        Using f As New frmIC_SETTINGS
+            f.Show()
+            Application.DoEvents()
+            Assert.Equal(CheckState.Checked, f.chkAutoFormatContact.CheckState)
+            f.cmdOK.PerformClick()
+        End Using
+        Assert.Equal("Y", INI_GET(ini, "CONFIG", "AUTO_FORMAT_CONTACT_FIELDS"))
     End Sub
 
     <Fact>

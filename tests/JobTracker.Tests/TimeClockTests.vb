@@ -196,6 +196,11 @@ Public Class TimeClockTests
         Modal.Run(Sub() f.cmdDELETE.PerformClick())
         Assert.Equal({"Cannot Delete Project!  Items Exist for this Project"}, Modal.Messages)
         f.dbcPROJECTS.SelectedIndex = 0
+        ' A real Tab from the new project's name goes on to the phase grid.
+        f.txtPROJECT.Focus()
+        Dim keyloop As New ApplicationContext
+        PressKeys(f, "Tab", Sub() keyloop.ExitThread())
+        Application.Run(keyloop)
         f.txtPROJECT.Text = "Shed"
         f.txtPROJECT_PHASE.Text = "Floor"
         f.cmdSAVE.PerformClick()
