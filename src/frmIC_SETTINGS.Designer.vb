@@ -535,7 +535,6 @@ Partial Class frmIC_SETTINGS
         Me.chkQUIT_ICPRO_WHEN_CLOSINGTC.Size = New System.Drawing.Size(416, 23)
         Me.chkQUIT_ICPRO_WHEN_CLOSINGTC.TabIndex = 6
         Me.chkQUIT_ICPRO_WHEN_CLOSINGTC.Text = "Quit Job Tracker when Closing Time Clock Window"
-        Me.chkQUIT_ICPRO_WHEN_CLOSINGTC.Visible = False
         '
         'chkEXIT_ICPRO_WHEN_CLOCKOUT
         '
