@@ -22,7 +22,6 @@ Friend Class frmIMPORT
         Dim xdr As DataRow
         Dim new_contact_id As Long
         Dim contact_count As Long
-        Dim imported As Long = 0
         Dim header() As String
         Dim fields() As String
         Dim i As Integer
@@ -86,13 +85,12 @@ Friend Class frmIMPORT
                 dtable.Rows.Add(xdr)
                 new_contact_id = new_contact_id + 1
                 contact_count = contact_count + 1
-                imported = imported + 1
             End While
         End Using
 
         Dim xx As New OleDbCommandBuilder(xconn)
         xconn.Update(dtable)
-        MsgBox(imported & " contact(s) imported.", 0, "Import")
+        MsgBox(dtable.Rows.Count & " contact(s) imported.", 0, "Import")
     End Sub
 
     Private Sub cmdCLOSE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCLOSE.Click

@@ -8,18 +8,6 @@ Public Class MainTests
         basMAIN.execute_sql("INSERT INTO CONTACTS_DATE (CONTACT_ID, SPECIAL_OCCASION, SPECIAL_NAME, SPECIAL_MONTH, SPECIAL_DAY) VALUES (3, '" & occasion & "', '" & name & "', " & d.Month & ", " & d.Day & ")")
     End Sub
 
-    ''' <summary>
-    ''' Pumps messages until the condition holds or five seconds pass.
-    ''' </summary>
-    Private Shared Function WaitFor(ByVal condition As Func(Of Boolean)) As Boolean
-        For i As Integer = 1 To 100
-            Application.DoEvents()
-            If condition() Then Return True
-            Threading.Thread.Sleep(50)
-        Next
-        Return False
-    End Function
-
     <Fact>
     Public Sub StartReadsTheSettingsOpensTheTimeClockAndListsTheNext19DaysOfSpecialDates()
         INI_SAVE(basMAIN.g_inifile, "MYCOMPANY", "COMPANY_NAME", "Acme Barns")
