@@ -11,9 +11,11 @@ if [ -n "$missing" ]; then
   apt-get update -qq
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $missing >/dev/null
 fi
-if ! pgrep -x cupsd >/dev/null; then
+# lpstat -r exits 0 either way; only its words tell. A killed cupsd can linger as a zombie for pgrep.
+running() { LC_ALL=C lpstat -r 2>/dev/null | grep -qx "scheduler is running"; }
+if ! running; then
   cupsd
-  for i in $(seq 1 50); do lpstat -r >/dev/null 2>&1 && break; sleep 0.2; done
+  for i in $(seq 1 50); do running && break; sleep 0.2; done
 fi
 if ! lpstat -p PDF >/dev/null 2>&1; then
   lpadmin -p PDF -v cups-pdf:/ -E -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd
