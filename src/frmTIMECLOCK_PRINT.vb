@@ -134,6 +134,7 @@ Friend Class frmTIMECLOCK_PRINT
 			If optDATERANGE.Checked = True Then workstring = "DATERANGE"
 			If optWEEK.Checked = True Then workstring = "WEEK"
 			frmPRINTDOC.mypreview = False
+			frmPRINTDOC.myprintername = cboSELPRINTER.Text
 			frmPRINTDOC.myreportname = "TIMECLOCK"
 			frmPRINTDOC.mycontact_id = CLng(lblCONTACT_ID.Text)
 			frmPRINTDOC.mytc_datefrom = txtDATEFROM.Text

@@ -120,11 +120,15 @@ Public Class TimeClockTests
         f.txtDATEFROM.Text = "12/1/2026"
         f.txtDATETO.Text = "12/31/2026"
         f.cmdGET.PerformClick()
+        ' The report goes to the printer picked in the list, with no printer dialog.
+        Dim asked As New List(Of String)
         Dim text As String = PrintedText(Sub() f.cmdPRINT.PerformClick(),
             Function(d As Form)
                 Dim p As frmTIMECLOCK_PRINT = TryCast(d, frmTIMECLOCK_PRINT)
+                If p Is Nothing Then asked.Add(d.GetType().Name)
                 If p Is Nothing Then Return False
                 p.cboPROJECT_PHASE.Text = "Framing"
+                p.cboSELPRINTER.Text = "PDF"
                 p.BeginInvoke(Sub()
                                   p.cmdPRINT.PerformClick()
                                   p.Close()
@@ -140,6 +144,7 @@ Public Class TimeClockTests
         Assert.DoesNotContain("Shingles", text)
         Assert.Contains("Framing 1.50 3.50 10.00", text)
         Assert.Contains("TOTAL HOURS: 1.50 3.50 10.00", text)
+        Assert.Equal({"frmPRINT"}, asked)
         f.Close()
     End Sub
 
