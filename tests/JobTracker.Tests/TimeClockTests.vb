@@ -125,8 +125,10 @@ Public Class TimeClockTests
         Dim text As String = PrintedText(Sub() f.cmdPRINT.PerformClick(),
             Function(d As Form)
                 Dim p As frmTIMECLOCK_PRINT = TryCast(d, frmTIMECLOCK_PRINT)
-                If p Is Nothing Then asked.Add(d.GetType().Name)
-                If p Is Nothing Then Return False
+                If p Is Nothing Then
+                    asked.Add(d.GetType().Name)
+                    Return False
+                End If
                 p.cboPROJECT_PHASE.Text = "Framing"
                 p.cboSELPRINTER.Text = "PDF"
                 p.BeginInvoke(Sub()
