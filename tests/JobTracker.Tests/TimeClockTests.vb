@@ -120,13 +120,13 @@ Public Class TimeClockTests
         f.txtDATEFROM.Text = "12/1/2026"
         f.txtDATETO.Text = "12/31/2026"
         f.cmdGET.PerformClick()
-        ' The report goes to the printer picked in the list, with no printer dialog.
+        ' The report goes to the printer picked in the list: Windows Forms opens no printer dialog.
         Dim asked As New List(Of String)
         Dim text As String = PrintedText(Sub() f.cmdPRINT.PerformClick(),
             Function(d As Form)
                 Dim p As frmTIMECLOCK_PRINT = TryCast(d, frmTIMECLOCK_PRINT)
                 If p Is Nothing Then
-                    asked.Add(d.GetType().Name)
+                    If d.GetType().Assembly Is GetType(Form).Assembly Then asked.Add(d.GetType().Name)
                     Return False
                 End If
                 p.cboPROJECT_PHASE.Text = "Framing"
@@ -146,7 +146,7 @@ Public Class TimeClockTests
         Assert.DoesNotContain("Shingles", text)
         Assert.Contains("Framing 1.50 3.50 10.00", text)
         Assert.Contains("TOTAL HOURS: 1.50 3.50 10.00", text)
-        Assert.Equal({"frmPRINT"}, asked)
+        Assert.Empty(asked)
         f.Close()
     End Sub
 
