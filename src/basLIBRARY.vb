@@ -137,9 +137,8 @@ Module basLIBRARY
         INSTR_RT = ""
         pos = InStr(st, cmp, CompareMethod.Binary)
         If pos > 0 Then
-            ' The result starts one character after the match start, so "a = b" with "=" gives
-            ' "b".
-            INSTR_RT = Trim(Mid(st, pos + 1, Len(st)))
+            ' The result starts just after the match, so "a = b" with "=" gives "b".
+            INSTR_RT = Trim(Mid(st, pos + Len(cmp), Len(st)))
         End If
 
     End Function

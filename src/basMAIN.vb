@@ -433,7 +433,8 @@ Module basMAIN
                 mydday2 = mydday - 3 'TUESDAY OF THE WEEK
             Case "Wed - Tue"
                 mydday2 = mydday - 4 'WEDNESDAY OF THE WEEK
-            Case "Thu - Wed:  off = wd - 5"
+            Case "Thu - Wed"
+                mydday2 = mydday - 5 'THURSDAY OF THE WEEK
             Case "Fri - Thu"
                 mydday2 = mydday - 6
         End Select

@@ -49,6 +49,9 @@ Partial Friend Class frmADDLINEITEM
             aRow = basMAIN.g_myarray.Rows(CInt(lblLINEITEM.Text))
         End If
 
+        ' Both texts must parse as numbers or CDbl throws before the row is touched; then the form
+        ' stays open and the row is left as it was. Example: 2.5 hours at 40 gives 100.
+        aRow("TOTALPRICE") = CDbl(txtQTY.Text) * CDbl(txtUNITPRICE.Text)
         If chkHOURS.Checked = False Then
             aRow("QTY") = txtQTY.Text
             aRow("UNIT") = ""
@@ -58,9 +61,6 @@ Partial Friend Class frmADDLINEITEM
         End If
         aRow("DESCRIPTION") = txtDESCRIPTION.Text
         aRow("UNITPRICE") = txtUNITPRICE.Text
-        ' Both texts must parse as numbers or CDbl throws; then the form stays open and a new row
-        ' is never added. Example: 2.5 hours at 40 gives 100.
-        aRow("TOTALPRICE") = CDbl(txtQTY.Text) * CDbl(txtUNITPRICE.Text)
         ' A new row is added only here, after all columns are set; an existing row is edited in
         ' place.
         If CDbl(lblLINEITEM.Text) = -1 Then

@@ -856,7 +856,7 @@ Partial Class frmCONTACTS
         'MENU_EXIT
         '
         Me.MENU_EXIT.Index = 11
-        Me.MENU_EXIT.Shortcut = System.Windows.Forms.Shortcut.CtrlX
+        Me.MENU_EXIT.Shortcut = System.Windows.Forms.Shortcut.CtrlQ
         Me.MENU_EXIT.Text = "E&xit"
         '
         'MENU_VIEW

@@ -82,12 +82,13 @@ Public Class frmCONTACTS_DATE
         Dim wDate As Date
         Try
             If iYear <> 0 Then
-                ' The date text is built as month/day/year, for example 2/14/1990. An impossible
-                ' day such as 2/31 throws here, and the row is then saved without Special_Date.
-                wDate = CType(cboMonth.SelectedIndex + 1 & "/" & cboDay.SelectedIndex + 1 & "/" & iYear, Date)
+                ' The date is built from its numbers, whatever the regional date format. An
+                ' impossible day such as 2/31 throws here, and the row is then saved without
+                ' Special_Date.
+                wDate = New Date(iYear, cboMonth.SelectedIndex + 1, cboDay.SelectedIndex + 1)
                 dr("Special_Date") = wDate
             Else
-                wDate = CType(cboMonth.SelectedIndex + 1 & "/" & cboDay.SelectedIndex + 1 & "/" & Val("1800"), Date)
+                wDate = New Date(Val("1800"), cboMonth.SelectedIndex + 1, cboDay.SelectedIndex + 1)
                 dr("Special_Date") = wDate
             End If
         Catch ex As Exception

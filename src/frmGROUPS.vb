@@ -74,10 +74,10 @@ Friend Class frmGROUPS
     End Sub
 	
 	''' <summary>
-	''' This runs whenever the form regains focus, including after each dialog closes. The list is
-	''' rebuilt, so unsaved ticks are lost and reloaded from the database.
+	''' This runs once, when the form is first shown; returning to the form keeps the user's unsaved
+	''' ticks. The menu commands rebuild the list after their own dialogs.
 	''' </summary>
-	Private Sub frmGROUPS_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+	Private Sub frmGROUPS_Shown(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Shown
 		
 		REFRESH_GROUPS()
 		SELECT_GROUPS()

@@ -20,8 +20,8 @@ Friend Class frmIC_SETTINGS
         OpenFileDialog1.DefaultExt = "*.*"
         ' Specify initial directory to display.
         OpenFileDialog1.InitialDirectory = txtCOMPANY_LOGO.Text
-        ' Display the Open dialog.
-        OpenFileDialog1.ShowDialog()
+        ' Display the Open dialog; a cancel leaves the path as it is.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         ' Retrieve file name.
         thefile = OpenFileDialog1.FileName
@@ -82,8 +82,8 @@ Friend Class frmIC_SETTINGS
         OpenFileDialog1.DefaultExt = ".MDB"
         ' Specify initial directory to display.
         OpenFileDialog1.InitialDirectory = txtDATABASE_PATH.Text
-        ' Display the Open dialog.
-        OpenFileDialog1.ShowDialog()
+        ' Display the Open dialog; a cancel leaves the path as it is.
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
 
         ' Retrieve file name.
         thefile = OpenFileDialog1.FileName

@@ -26,8 +26,8 @@ Friend Class frmINVOICE
         ' shipping of 10 gives a total of 225.
         lblTAX.Text = CStr(Val(txtTAXPCT.Text) / 100 * Val(lblSUBTOTAL.Text))
         ' txtSHIPPING may already hold Currency text from an earlier call and is read with CDbl; a
-        ' blank box makes CDbl throw.
-        lblTOTAL.Text = CStr(Val(lblSUBTOTAL.Text) + CDbl(txtSHIPPING.Text) + Val(lblTAX.Text))
+        ' blank box counts as no shipping.
+        lblTOTAL.Text = CStr(Val(lblSUBTOTAL.Text) + If(Trim(txtSHIPPING.Text) = "", 0, CDbl(txtSHIPPING.Text)) + Val(lblTAX.Text))
         txtSHIPPING.Text = Format(txtSHIPPING.Text, "Currency")
         lblSUBTOTAL.Text = Format(lblSUBTOTAL.Text, "Currency")
         lblTAX.Text = Format(lblTAX.Text, "Currency")
@@ -524,8 +524,9 @@ Friend Class frmINVOICE
         rowINV("SALESCODE") = CStr(cboSALESMAN.Text)
         rowINV("SALESCOMM") = 0
         rowINV("SUBTOTAL") = CDbl(lblSUBTOTAL.Text)
-        rowINV("SHIPPING") = CDbl(txtSHIPPING.Text)
-        rowINV("TAXPCT") = CDbl(txtTAXPCT.Text)
+        rowINV("SHIPPING") = If(Trim(txtSHIPPING.Text) = "", 0, CDbl(txtSHIPPING.Text))
+        ' Read with Val, as CALCULATE_TOTALS reads it for the tax, so a blank box is 0.
+        rowINV("TAXPCT") = Val(txtTAXPCT.Text)
         rowINV("TAX") = CDbl(lblTAX.Text)
         rowINV("TOTALAMOUNT") = CDbl(lblTOTAL.Text)
         rowINV("NOTESTITLE") = cboNOTESTITLE.Text
@@ -663,6 +664,8 @@ Friend Class frmINVOICE
 
         cboSALESMAN.Text = "--"
 
+        ' No customer is chosen yet: save asks for one.
+        lblCONTACT_ID.Text = CStr(-1)
         lblCONTACT_TYPE.Text = "P"
         lblCOMPANYNAME.Text = ""
 
@@ -687,6 +690,8 @@ Friend Class frmINVOICE
         lblTOTAL.Text = CStr(0)
 
         chkPAID.CheckState = 0
+        chkHIDEINVOICE.Checked = False
+        chkSHOWSIGNED.CheckState = 0
 
         ' -1 means no line item is selected, so edit and remove do nothing until a row is picked.
         lblBOOKMARK.Text = CStr(-1)

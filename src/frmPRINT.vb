@@ -325,6 +325,7 @@ Public Class frmPRINT
                 mycurrenty += myfontxx.Height
             End If
         End If
+        myfontxx.Dispose()
     End Function
     ''' <summary>
     ''' Draws p_text wrapped to p_lgth units wide from (p_x, p_y) and returns the y just below the
@@ -336,7 +337,7 @@ Public Class frmPRINT
         Dim ii As Long
         Dim myfontstylex As FontStyle
         Dim myfontxx As Font
-        ' Room for 101 wrapped lines, which is all P_TEXTWRAP may fill.
+        ' Room for 101 wrapped lines; P_TEXTWRAP makes it longer when the text needs more.
         Dim myarray(100) As String
         Dim jmax As Long
         myfontstylex = 0
@@ -368,13 +369,15 @@ Public Class frmPRINT
         If InStr(p_flags, ";") = 0 And InStr(p_flags, "X") = 0 Then
             mycurrenty = ret_y
         End If
+        myfontxx.Dispose()
         Return ret_y
 
 
     End Function
     ''' <summary>
     ''' Splits p_st into lines no wider than p_maxwid, as measured on e.Graphics with fnt. It stores
-    ''' them from p_arr(0) and returns the number of lines. The caller's array must hold every line.
+    ''' them from p_arr(0) and returns the number of lines, making the caller's array longer when
+    ''' the lines need it.
     ''' </summary>
     Private Function P_TEXTWRAP(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal p_st As String, ByVal fnt As Font, ByVal p_maxwid As Long, ByRef p_arr() As String) As Long
         ' Example of Call 
@@ -399,6 +402,8 @@ Public Class frmPRINT
             ' remaining length and Next lowers it by one. The first prefix tried is then the rest
             ' without its trailing space, and i + 1 = length holds when it fits.
             p_st = p_st + " "  ' add a space at the end
+            ' Every line takes at least one character, so this many entries always suffice.
+            If UBound(p_arr) < p_st.Length Then ReDim Preserve p_arr(p_st.Length)
             k = 0
             ' Tries prefixes from longest to shortest; the first one that fits becomes the next
             ' line.
@@ -1024,6 +1029,7 @@ Public Class frmPRINT
                 ' text would end. If that passes 1000, the page ends and the next page resumes
                 ' from this same row.
                 w_lines = P_BOXPRINT(e, wrkcompleted, x6, mycurrenty, 350, 8, "XB")
+                print_line = True
                 If w_lines > 1000 Then
                     e.HasMorePages = True
                     currow = i
@@ -1056,8 +1062,9 @@ Public Class frmPRINT
         lineheight = P_PRINT(e, "X", 40, mycurrenty, 8, "BX") - mycurrenty
         ' The summary needs about 14 lines plus one per phase. For example, with a line height of
         ' 13, 5 phases and the cursor at 850, it reaches 1097, which is over 1000, so the summary
-        ' moves to the next page.
-        If mycurrenty + lineheight * 14 + lineheight * (dt4.Rows.Count) > 1000 Then
+        ' moves to the next page. A page that printed no detail row keeps it even when it does not
+        ' fit, since the next page would be the same.
+        If print_line And mycurrenty + lineheight * 14 + lineheight * (dt4.Rows.Count) > 1000 Then
             Return True
         End If
         P_PRINT(e, "", 40, mycurrenty, 8, "B")

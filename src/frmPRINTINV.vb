@@ -91,8 +91,9 @@ Friend Class frmPRINTINV
         Me.Close()
     End Sub
     Private Sub frmPRINTINV_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-        ' Saves whatever printer text is showing on close, even an empty one.
-        INI_SAVE(g_inifile, "CONFIG", "DEFAULT_PRINTER", cboSELPRINTER.Text)
+        ' Saves whatever printer text is showing on close, even an empty one, once Load has filled
+        ' the list (only for a positive invoice number).
+        If CDbl(lblINVNO.Text) > 0 Then INI_SAVE(g_inifile, "CONFIG", "DEFAULT_PRINTER", cboSELPRINTER.Text)
     End Sub
 
     Private Sub cmdPREVIEW_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPREVIEW.Click

@@ -45,7 +45,7 @@ Public Class frmSELECTCONTACT
                 End If
             Next
 
-            f.lblCONTACT_ID.Text = dt.Rows(Me.DataGrid1.CurrentRowIndex).Item(cid)
+            f.lblCONTACT_ID.Text = dt.DefaultView(Me.DataGrid1.CurrentRowIndex).Item(cid)
             f.ShowDialog()
 
         Catch ex As Exception
@@ -457,9 +457,9 @@ Public Class frmSELECTCONTACT
                 my_query = my_query & " CONTACTS.COMPANY LIKE " & """" & Chr(p_keycode) & "%" & """"
             End If
         Else
-            ' An always-true placeholder lets every later clause start with AND. Under SQL null
-            ' rules it still drops contacts whose ZIP is NULL.
-            my_query = my_query & " CONTACTS.ZIP=CONTACTS.ZIP"
+            ' An always-true placeholder lets every later clause start with AND. CONTACT_ID is
+            ' never NULL, so no contact is dropped.
+            my_query = my_query & " CONTACTS.CONTACT_ID=CONTACTS.CONTACT_ID"
         End If
 
 
@@ -627,7 +627,7 @@ Public Class frmSELECTCONTACT
 
         Next I
 
-        g_contact_id = myDT.Rows(Me.DataGrid1.CurrentRowIndex).Item(myCID)
+        g_contact_id = myDT.DefaultView(Me.DataGrid1.CurrentRowIndex).Item(myCID)
 
         Me.Close()
     End Sub
@@ -648,18 +648,19 @@ Public Class frmSELECTCONTACT
 
         Next I
 
-        g_contact_id = myDT.Rows(Me.DataGrid1.CurrentRowIndex).Item(myCID)
+        g_contact_id = myDT.DefaultView(Me.DataGrid1.CurrentRowIndex).Item(myCID)
 
         Me.Close()
     End Sub
 
     'Needed for DataGrid keydown actions
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' Handled at form level so letters, Space, Backspace, Enter and Escape act before the grid
-        ' uses them. Returning True stops further handling.
+        ' Handled at form level so letters (without Ctrl or Alt, which go on to the menus), Space,
+        ' Backspace, Enter and Escape act before the grid uses them. Returning True stops further
+        ' handling.
         Dim t As Long = msg.WParam.ToInt32
 
-        If t >= 65 And t <= 90 Then
+        If t >= 65 And t <= 90 And (keyData And (Keys.Control Or Keys.Alt)) = 0 Then
             GENERATE_QUERY(t, False)
             Return True
         End If
@@ -671,13 +672,15 @@ Public Class frmSELECTCONTACT
             GENERATE_QUERY(t, False)
             Return True
         End If
-        ' Enter (13) picks the current row, the same way a click does.
+        ' Enter (13) picks the current row, the same way a click does; with no rows it does
+        ' nothing.
         If t = 13 Then
             Dim myDT As DataTable
             Dim i As Integer
             Dim myCID As String
 
             myDT = Me.DataGrid1.DataSource
+            If myDT.Rows.Count = 0 Then Return True
             For i = 0 To myDT.Columns.Count - 1
                 If myDT.Columns(i).ColumnName.ToString = "CONTACT_ID" Then
                     myCID = "CONTACT_ID"
@@ -688,7 +691,7 @@ Public Class frmSELECTCONTACT
 
             Next
 
-            g_contact_id = myDT.Rows(Me.DataGrid1.CurrentRowIndex).Item(myCID)
+            g_contact_id = myDT.DefaultView(Me.DataGrid1.CurrentRowIndex).Item(myCID)
 
             Me.Close()
             Return True
@@ -726,7 +729,7 @@ Public Class frmSELECTCONTACT
             f = New frmPRINT
             f.mypreview = False
             f.myreportname = "CONTACT"
-            f.mycontact_id = myDT.Rows(Me.DataGrid1.CurrentRowIndex).Item(myCID)
+            f.mycontact_id = myDT.DefaultView(Me.DataGrid1.CurrentRowIndex).Item(myCID)
             f.ShowDialog()
 
         Catch ex As Exception

@@ -50,6 +50,7 @@ Friend Class frmSELECTINVOICE
 
         f.dtpass = data2
         f.ShowDialog()
+        f.Dispose()
 	End Sub
 	Private Sub cmdSELECT_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSELECT.Click
         Try
@@ -195,8 +196,8 @@ Friend Class frmSELECTINVOICE
 		myquery = myquery & "B.FIRSTNAME as FirstName, A.TOTALAMOUNT AS TotalforInv, PAID FROM INVOICE A, CONTACTS B "
 		myquery = myquery & "WHERE A.CONTACT_ID=B.CONTACT_ID "
 
-		'check for date
-        If Trim(txtDATEFROM.Text) <> "" And Trim(txtDATETO.Text) <> "" Then
+		'check for date; a blank box or text that is no date leaves the dates unfiltered
+        If IsDate(txtDATEFROM.Text) And IsDate(txtDATETO.Text) Then
             ' In preset mode the start must be strictly earlier than the end; equal dates mean
             ' "All". A custom range accepts equal dates, so one day can be selected.
             If chkSPECDATE.Checked = 0 Then

@@ -664,7 +664,7 @@ Partial Class frmTIMECLOCK
 		'mnuEXIT
 		'
 		Me.mnuEXIT.Index = 4
-		Me.mnuEXIT.Shortcut = System.Windows.Forms.Shortcut.CtrlX
+		Me.mnuEXIT.Shortcut = System.Windows.Forms.Shortcut.CtrlQ
 		Me.mnuEXIT.Text = "Exit Time Clock"
 		'
 		'mnuHELP

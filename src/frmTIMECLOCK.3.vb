@@ -50,6 +50,7 @@ Partial Friend Class frmTIMECLOCK
 
         frm = New frmSELECTCONTACT
         frm.ShowDialog()
+        frm.Dispose()
 
         '------------------
         dt.Clear()
@@ -202,6 +203,8 @@ ENDIT:
         Dim LIST_index As Integer
 
         LIST_index = cboPROJECT_PHASE.SelectedIndex
+        ' A cleared or reloaded list leaves no item selected.
+        If LIST_index < 0 Then Exit Sub
         '-------------------
         lblSUMM_PHASE_RATE.Text = Format(dtPROJECT_PHASES.Rows(LIST_index).Item("RATE"), "#####0.00")
         lblSUMM_PHASE_QUOTED_COST.Text = Format(dtPROJECT_PHASES.Rows(LIST_index).Item("COST"), "$#####0.00")

@@ -229,9 +229,9 @@ Partial Friend Class frmTIMECLOCK
 
         Dim l_now As Date = Now
         ' Only when the last row is the entry shown in lblWORK_ID are its end time, project,
-        ' phase, text, rate and hours overwritten. Otherwise only WORK_TIME is recomputed
-        ' below.
-        If l_wid = lblWORK_ID.Text Then
+        ' phase, text, rate and hours overwritten, or only its text when the user chose to update
+        ' just that. Otherwise only WORK_TIME is recomputed below.
+        If l_wid = lblWORK_ID.Text And Not l_re_clockout Then
             txtTIME_END.Text = ROUNDTIME(Format(l_now, "hh:mm tt"))
         End If
 
@@ -249,7 +249,9 @@ Partial Friend Class frmTIMECLOCK
         l_start = dr("TIME_START")
         l_end = ROUNDTIME(Format(l_now, "hh:mm tt"))
 
-        If l_wid = lblWORK_ID.Text Then
+        If l_wid = lblWORK_ID.Text And l_re_clockout Then
+            dr("WORK_COMPLETED") = txtWORK_COMPLETED.Text
+        ElseIf l_wid = lblWORK_ID.Text Then
             dr("TIME_END") = TOAMPM(l_end)
             dr("PROJECT") = cboPROJECT.Text
             dr("PROJECT_PHASE") = cboPROJECT_PHASE.Text

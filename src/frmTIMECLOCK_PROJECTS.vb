@@ -501,7 +501,9 @@ Friend Class frmTIMECLOCK_PROJECTS
       da.SelectCommand.CommandText = SQL
       Dim DA_CB4 As OleDbCommandBuilder = New OleDbCommandBuilder(da)
 
-      If FN(txtRENAMED_PROJECT.Text) = "" Then 'DO NOTHING 
+      ' A new project has no name as loaded: its phases may have been added before the name was
+      ' typed, so they take it here too.
+      If FN(txtRENAMED_PROJECT.Text) = "" And L_POS > 0 Then 'DO NOTHING 
       Else
         If txtRENAMED_PROJECT.Text <> txtPROJECT.Text Then
           'UPDATE PROJECT NAME!
@@ -713,6 +715,7 @@ Friend Class frmTIMECLOCK_PROJECTS
         Dim MyForm As frmSELECTCONTACT
         MyForm = New frmSELECTCONTACT
         MyForm.ShowDialog()
+        MyForm.Dispose()
         ' A value of -1 keeps the current contact and project list unchanged.
         If g_contact_id <> -1 Then
       lblCONTACT_ID.Text = g_contact_id

@@ -144,18 +144,21 @@ Public Class ContactTests
                             g.MENU_DELETE.PerformClick()
                             g.lstGROUPS.SetItemChecked(g.lstGROUPS.Items.IndexOf("Crew"), True)
                             g.lstGROUPS.SetItemChecked(g.lstGROUPS.Items.IndexOf("Suppliers"), True)
+                            ' The user goes to another window and comes back: the ticks stay.
+                            GetType(Form).GetMethod("OnActivated", System.Reflection.BindingFlags.Instance Or System.Reflection.BindingFlags.NonPublic).Invoke(g, {EventArgs.Empty})
                             g.cmdOK.PerformClick()
                         End Sub)
                     Return True
                 End If
+                ' Their buttons are clicked from their own message loops, once they take clicks.
                 If TypeOf d Is frmADDGROUP Then
                     CType(d, frmADDGROUP).txtGROUPNAME.Text = adding
-                    CType(d, frmADDGROUP).cmdADD.PerformClick()
+                    d.BeginInvoke(New Action(AddressOf CType(d, frmADDGROUP).cmdADD.PerformClick))
                     Return True
                 End If
                 If TypeOf d Is frmRENAMEGROUP Then
                     CType(d, frmRENAMEGROUP).txtNEWGROUPNAME.Text = "Suppliers"
-                    CType(d, frmRENAMEGROUP).cmdCHANGE.PerformClick()
+                    d.BeginInvoke(New Action(AddressOf CType(d, frmRENAMEGROUP).cmdCHANGE.PerformClick))
                     Return True
                 End If
                 Return False
@@ -168,6 +171,17 @@ Public Class ContactTests
 
     <Fact>
     Public Sub SpecialDatesAreAddedListedAndRemoved()
+        ' Under a day-first regional setting.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            SpecialDates()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    Private Sub SpecialDates()
         Dim f As frmCONTACTS = SavedContact("Doe")
         ' Meanwhile another window (the time clock's contact picker) has picked contact 2.
         basMAIN.g_contact_id = 2
@@ -185,6 +199,7 @@ Public Class ContactTests
                         h.cboDay.SelectedIndex = 13
                         h.cboYear.SelectedItem = 1998
                         h.cmdAdd.PerformClick()
+                        listed.Add(CDate(Rows("SELECT SPECIAL_DATE FROM CONTACTS_DATE").Rows(0)(0)).ToString("yyyy-MM-dd"))
                         h.cboSPECIAL_OCCASION.SelectedIndex = 0
                         h.txtSPECIAL_NAME.Text = "Jane"
                         h.cboMonth.SelectedIndex = 1
@@ -199,7 +214,7 @@ Public Class ContactTests
                 Return True
             End Function)
         Assert.Equal({"Please enter a persons name"}, Modal.Messages)
-        Assert.Equal({"Wedding Aniversary - Jane and John - June 14, 1998", "Birthday - Jane - Feb 29", "Birthday - Jane - Feb 29"}, listed)
+        Assert.Equal({"1998-06-14", "Wedding Aniversary - Jane and John - June 14, 1998", "Birthday - Jane - Feb 29", "Birthday - Jane - Feb 29"}, listed)
         Dim row As DataRow = Rows("SELECT * FROM CONTACTS_DATE").Rows.Cast(Of DataRow).Single()
         Assert.Equal("1 Birthday Jane 2 29 1800", String.Join(" ", {row("CONTACT_ID"), row("SPECIAL_OCCASION"), row("SPECIAL_NAME"), row("SPECIAL_MONTH"), row("SPECIAL_DAY"), row("SPECIAL_YEAR")}))
         f.Close()
@@ -229,9 +244,13 @@ Public Class ContactTests
     <Fact>
     Public Sub PickerListsByGroupTypeAndTypedLetterAndThePickLoadsTheContact()
         SeedContacts()
+        ' These have no ZIP stored.
         For Each c As String In {"6,'Mason'", "7,'Mills'", "8,'Moore'", "9,'Munro'", "10,'Myers'"}
-            basMAIN.execute_sql("INSERT INTO CONTACTS (CONTACT_ID,LASTNAME,TYPE,INACTIVE,ZIP) VALUES (" & c & ",'P','N','')")
+            basMAIN.execute_sql("INSERT INTO CONTACTS (CONTACT_ID,LASTNAME,TYPE,INACTIVE) VALUES (" & c & ",'P','N')")
         Next
+        Dim thrown As New List(Of Exception)
+        Dim onthrow As Threading.ThreadExceptionEventHandler = Sub(s, e) thrown.Add(e.Exception)
+        AddHandler Application.ThreadException, onthrow
         Dim f As frmCONTACTS = OpenContacts(0)
         Dim seen As New List(Of String)
         Dim envelopefor As String = Nothing
@@ -247,7 +266,9 @@ Public Class ContactTests
                 InDialog(p,
                     Sub()
                         seen.Add(p.Text & " " & Listed(p))
-                        ' The envelope goes to the highlighted row.
+                        ' Sorted by last name the other way, as a second click on its header sorts
+                        ' it, the envelope goes to the highlighted row.
+                        CType(p.DataGrid1.DataSource, DataTable).DefaultView.Sort = "LASTNAME DESC"
                         p.DataGrid1.CurrentRowIndex = 1
                         p.cmdPRINTENV.PerformClick()
                         p.MENU_BUSINESS.PerformClick()
@@ -258,7 +279,11 @@ Public Class ContactTests
                         p.MENU_PERSONAL.PerformClick()
                         PressKeys(p, "m", Sub()
                                            seen.Add(p.Text & " " & Listed(p))
-                                           PressKeys(p, "Down Down Down Down Down Return", Sub() p.Close())
+                                           ' Enter after a letter that lists nobody picks nobody.
+                                           PressKeys(p, "q Return", Sub()
+                                                                        seen.Add(p.Text & " " & Listed(p))
+                                                                        PressKeys(p, "m Down Down Down Down Down Return", Sub() p.Close())
+                                                                    End Sub)
                                        End Sub)
                     End Sub)
                 Return True
@@ -266,8 +291,11 @@ Public Class ContactTests
         Assert.Equal({"Select Contact - *All Groups (Individual) 8: 1,2,6,7,8,5,9,10",
                       "Select Contact - *All Groups (Business) 2: 3,5",
                       "Select Contact - Crew (Individual) 1: 1",
-                      "Select Contact - *All Groups (Individual) 6: 6,7,8,5,9,10"}, seen)
-        Assert.Equal("2", envelopefor)
+                      "Select Contact - *All Groups (Individual) 6: 6,7,8,5,9,10",
+                      "Select Contact - *All Groups (Individual) 0: "}, seen)
+        RemoveHandler Application.ThreadException, onthrow
+        Assert.Empty(thrown)
+        Assert.Equal("9", envelopefor)
         Assert.Equal(10, basMAIN.g_contact_id)
         Assert.Equal("Myers", f.txtLASTNAME.Text)
         f.Close()

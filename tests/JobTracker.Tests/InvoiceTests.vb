@@ -79,8 +79,27 @@ Public Class InvoiceTests
         ' Click the first line's description and edit it to three posts; click the gate, remove it.
         f.DataGrid1.CurrentCell = New DataGridCell(0, 2)
         Modal.Run(Sub() f.cmdEDITLINEITEM.PerformClick(), LineItem("3", Nothing, Nothing))
+        ' An edit with a price that is no number is refused and leaves the line as it was.
+        Modal.Run(Sub() f.cmdEDITLINEITEM.PerformClick(),
+                  Function(d As Form)
+                      Dim li As frmADDLINEITEM = TryCast(d, frmADDLINEITEM)
+                      If li Is Nothing Then Return False
+                      li.txtQTY.Text = "5"
+                      li.txtDESCRIPTION.Text = "Posts"
+                      li.txtUNITPRICE.Text = "thirty"
+                      ' The error shows; the user closes the dialog.
+                      Try
+                          li.cmdOK.PerformClick()
+                      Catch ex As Exception
+                      End Try
+                      li.cmdCLOSE.PerformClick()
+                      Return True
+                  End Function)
         f.DataGrid1.CurrentCell = New DataGridCell(1, 2)
         f.cmdREMLINEITEM.PerformClick()
+        ' A cleared shipping box counts as none.
+        TypeAndLeave(f.txtSHIPPING, "", f.txtORDER_NO)
+        Assert.Equal(Format(250, "Currency"), f.lblTOTAL.Text)
         TypeAndLeave(f.txtTAXPCT, "5", f.txtSHIPPING)
         TypeAndLeave(f.txtSHIPPING, "12.5", f.txtORDER_NO)
         Assert.Equal(Format(250, "Currency"), f.lblSUBTOTAL.Text)
@@ -111,11 +130,17 @@ Public Class InvoiceTests
         Assert.Equal("", f.txtNOTES.Text)
         f.cboNOTESTITLE.SelectedIndex = 2
         Assert.Equal("Cheque to Acme Barns", f.txtNOTES.Text)
+        ' The new invoice has no customer until one is picked.
+        Modal.Run(Sub() f.MENU_SAVE.PerformClick())
+        Assert.Equal("Please select a customer", Modal.Messages.Single())
         Modal.Run(Sub() f.cmdSELECTCUST.PerformClick(), PickContact(7))
+        ' A blank tax box is no tax.
+        f.txtTAXPCT.Text = ""
         Assert.True(f.chkUSESECOND.Visible)
         f.chkUSESECOND.Checked = True
         Modal.Run(Sub() f.MENU_SAVE.PerformClick())
         Assert.Equal("Invoice #601 Saved", Modal.Messages.Single())
+        Assert.Equal(0.0, CDbl(Rows("SELECT TAXPCT FROM INVOICE WHERE INVNO = 601").Rows(0)(0)))
         f.Close()
     End Sub
 
@@ -158,6 +183,10 @@ Public Class InvoiceTests
                           seen.Add(Listed(s))
                           s.cboCUSTOMER.SelectedIndex = 0
                           s.chkSPECDATE.Checked = True
+                          ' A start that is no date filters no dates.
+                          s.txtDATEFROM.Text = "the first"
+                          s.cmdSPECDATE.PerformClick()
+                          seen.Add(Listed(s))
                           ' A range with no invoices; a click into the empty list does no harm.
                           s.txtDATEFROM.Text = "1/1/" & y
                           s.txtDATETO.Text = "1/2/" & y
@@ -174,7 +203,7 @@ Public Class InvoiceTests
                       End Sub)
                       Return True
                   End Function)
-        Assert.Equal({"11,10 Total Receivables: $150.00", "13,11,10", "11,10,12", "11", "10,12 Uncollected Receivables: $170.00", "10,12", "", "11,10"}, seen.ToArray())
+        Assert.Equal({"11,10 Total Receivables: $150.00", "13,11,10", "11,10,12", "11", "10,12 Uncollected Receivables: $170.00", "10,12", "11,10,12", "", "11,10"}, seen.ToArray())
         Assert.Equal("10", f.lblINVNO.Text)
         Assert.Equal("Acme Barns", f.lblCOMPANYNAME.Text)
         Assert.Equal({"Item 1", "Item 2"}, basMAIN.g_myarray.Rows.Cast(Of DataRow).Select(Function(r) r("DESCRIPTION").ToString()).ToArray())
@@ -192,10 +221,14 @@ Public Class InvoiceTests
         ' With its second line removed, it is saved again under its own number.
         f.DataGrid1.CurrentCell = New DataGridCell(1, 2)
         f.cmdREMLINEITEM.PerformClick()
+        f.chkSHOWSIGNED.Checked = True
         Modal.Run(Sub() f.MENU_SAVE.PerformClick())
         Assert.Equal("Invoice #10 Saved", Modal.Messages.Single())
         Assert.Equal("Item 1", Rows("SELECT DESCRIPTION FROM INVDETAILS WHERE INVNO = 10").Rows.Cast(Of DataRow).Single()(0))
         Assert.Equal(1, Rows("SELECT * FROM INVOICE WHERE INVNO = 10").Rows.Count)
+        ' A new invoice starts neither hidden nor signed.
+        f.MENU_NEW.PerformClick()
+        Assert.Equal({False, False}, {f.chkHIDEINVOICE.Checked, f.chkSHOWSIGNED.Checked})
         f.Close()
     End Sub
 
@@ -211,7 +244,12 @@ Public Class InvoiceTests
                                ticks += 1
                                If s.cboDATE.SelectedIndex <> 2 AndAlso ticks < 200 Then Return
                                t.Stop()
-                               If ticks < 200 Then action() Else s.Close()
+                               ' A step that fails closes the dialog, so that the list asserted shows it.
+                               Try
+                                   If ticks < 200 Then action() Else s.Close()
+                               Catch
+                                   s.Close()
+                               End Try
                            End Sub
         t.Start()
     End Sub

@@ -28,6 +28,10 @@ Public Class SettingsTests
             f.chkHIDE_ICPRO_ON_START.CheckState = CheckState.Checked
             f.chkAutoFormatContact.CheckState = CheckState.Checked
             f.chkAUTOMATICALLY_POPUP_TC.CheckState = CheckState.Unchecked
+            ' Both pickers cancelled after an earlier pick in their shared file dialog.
+            f.OpenFileDialog1.FileName = "/tmp/other.bmp"
+            Modal.Run(Sub() f.cmdLOGO.PerformClick())
+            Modal.Run(Sub() f.cmdSELDATABASE.PerformClick())
             f.cmdOK.PerformClick()
         End Using
 

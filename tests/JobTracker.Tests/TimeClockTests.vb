@@ -52,12 +52,32 @@ Public Class TimeClockTests
         Modal.Run(Sub() f.cmdCLOCKIN.PerformClick())
         Assert.Equal({"Must Clock Out before you can clock in again"}, Modal.Messages)
         Assert.Equal("<open>", Entries().Single()("PROJECT_PHASE"))
+        ' Ctrl+X in the work-completed box is the text box's own: the time clock stays open.
+        f.txtWORK_COMPLETED.Text = "Set"
+        f.txtWORK_COMPLETED.Focus()
+        Dim keyloop As New ApplicationContext
+        PressKeys(f, "ctrl+x", Sub() keyloop.ExitThread())
+        Application.Run(keyloop)
+        Assert.True(f.Visible)
         f.txtWORK_COMPLETED.Text = "Set rafters"
         Modal.Run(Sub() f.cmdCLOCKOUT.PerformClick())
         Dim e As DataRow = Entries().Single()
         Assert.Equal("Framing Set rafters 40", e("PROJECT_PHASE") & " " & e("WORK_COMPLETED") & " " & e("RATE_PER_HOUR"))
         Assert.Equal(0, CDate(e("TIME_END")).Minute Mod 3)
         Assert.Equal(f.GET_HOURS_WORKED(e("TIME_START"), e("TIME_END")), CDbl(e("HOURS")))
+
+        ' Clock Out again, declining to re-clock out but updating the text, changes only the text.
+        f.cboPROJECT_PHASE.Text = "Roofing"
+        f.txtWORK_COMPLETED.Text = "Set rafters and purlins"
+        Modal.Run(Sub() f.cmdCLOCKOUT.PerformClick(),
+                  Function(d As Form)
+                      Dim text As FieldInfo = d.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                      If text Is Nothing OrElse Not CStr(text.GetValue(d)).Contains("re-clock out") Then Return False
+                      Modal.Buttons(d).First(Function(b) b.Text.Replace("&", "") = "No").PerformClick()
+                      Return True
+                  End Function)
+        e = Entries().Single()
+        Assert.Equal("Framing Set rafters and purlins 40", e("PROJECT_PHASE") & " " & e("WORK_COMPLETED") & " " & e("RATE_PER_HOUR"))
 
         ' Range (here one with no entries; a Clock In meanwhile stays out of the list), then All.
         f.optDATERANGE.Checked = True
@@ -148,6 +168,22 @@ Public Class TimeClockTests
         Assert.Contains("TOTAL HOURS: 1.50 3.50 10.00", text)
         Assert.Empty(asked)
         f.Close()
+
+        ' A project with more quoted phases than a page holds: after the page of entries, its
+        ' summary takes the next page, which it overfills, and the report ends there.
+        For i As Integer = 1 To 100
+            execute_sql("INSERT INTO TIMECLOCK_PROJECT_PHASES (CONTACT_ID, PROJECT, PROJECT_PHASE, PHASE_ORDER, COST, RATE, EST_HOURS, PHASE_COMPLETE, PHASE_PAID) VALUES (7, 'Barn roof', 'Step " & i & "', " & i + 2 & ", 0, 40, 1, 0, 0)")
+        Next
+        Dim pages As Integer = 0
+        Using p As New frmPRINT With {.mypreview = False, .myprintername = "PDF", .myreportname = "TIMECLOCK", .mycontact_id = 7, .mytc_opt = "ALL",
+                                      .mytc_project = "Barn roof", .mytc_project_phase = "(All)", .mytc_filtproj = False, .mytc_workedon = "N"}
+            AddHandler p.pdTIMECLOCK.PrintPage, Sub(s, ev)
+                                                    pages += 1
+                                                    If pages = 10 Then ev.HasMorePages = False
+                                                End Sub
+            Modal.Run(Sub() p.ShowDialog())
+        End Using
+        Assert.Equal(2, pages)
     End Sub
 
     <Fact>
@@ -208,10 +244,13 @@ Public Class TimeClockTests
         Dim keyloop As New ApplicationContext
         PressKeys(f, "Tab", Sub() keyloop.ExitThread())
         Application.Run(keyloop)
+        ' One phase added before the name is typed, one saved with it.
+        f.txtPROJECT_PHASE.Text = "Walls"
+        f.cmdADD.PerformClick()
         f.txtPROJECT.Text = "Shed"
         f.txtPROJECT_PHASE.Text = "Floor"
         f.cmdSAVE.PerformClick()
-        Assert.Equal(3, Rows("SELECT * FROM TIMECLOCK_PROJECT_PHASES").Rows.Count)
+        Assert.Equal(2, Rows("SELECT * FROM TIMECLOCK_PROJECT_PHASES WHERE PROJECT = 'Shed'").Rows.Count)
         Modal.Run(Sub() f.cmdDELETE.PerformClick())
         Assert.Equal({"Delete this project?", "Project Deleted!"}, Modal.Messages)
         Assert.Equal(1, Rows("SELECT * FROM TIMECLOCK_PROJECTS").Rows.Count)
