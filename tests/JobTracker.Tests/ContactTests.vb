@@ -150,15 +150,14 @@ Public Class ContactTests
                         End Sub)
                     Return True
                 End If
-                ' Their buttons are clicked from their own message loops, once they take clicks.
                 If TypeOf d Is frmADDGROUP Then
                     CType(d, frmADDGROUP).txtGROUPNAME.Text = adding
-                    d.BeginInvoke(New Action(AddressOf CType(d, frmADDGROUP).cmdADD.PerformClick))
+                    CType(d, frmADDGROUP).cmdADD.PerformClick()
                     Return True
                 End If
                 If TypeOf d Is frmRENAMEGROUP Then
                     CType(d, frmRENAMEGROUP).txtNEWGROUPNAME.Text = "Suppliers"
-                    d.BeginInvoke(New Action(AddressOf CType(d, frmRENAMEGROUP).cmdCHANGE.PerformClick))
+                    CType(d, frmRENAMEGROUP).cmdCHANGE.PerformClick()
                     Return True
                 End If
                 Return False

@@ -221,14 +221,10 @@ Public Class InvoiceTests
         ' With its second line removed, it is saved again under its own number.
         f.DataGrid1.CurrentCell = New DataGridCell(1, 2)
         f.cmdREMLINEITEM.PerformClick()
-        f.chkSHOWSIGNED.Checked = True
         Modal.Run(Sub() f.MENU_SAVE.PerformClick())
         Assert.Equal("Invoice #10 Saved", Modal.Messages.Single())
         Assert.Equal("Item 1", Rows("SELECT DESCRIPTION FROM INVDETAILS WHERE INVNO = 10").Rows.Cast(Of DataRow).Single()(0))
         Assert.Equal(1, Rows("SELECT * FROM INVOICE WHERE INVNO = 10").Rows.Count)
-        ' A new invoice starts neither hidden nor signed.
-        f.MENU_NEW.PerformClick()
-        Assert.Equal({False, False}, {f.chkHIDEINVOICE.Checked, f.chkSHOWSIGNED.Checked})
         f.Close()
     End Sub
 

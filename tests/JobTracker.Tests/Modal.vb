@@ -16,12 +16,19 @@ Friend Class Modal
     ''' </summary>
     Public Shared Sub Run(ByVal action As Action, Optional ByVal answer As Func(Of Form, Boolean) = Nothing)
         Dim seen As New List(Of Form)
+        Dim shown As New List(Of Form)
         Dim timer As New Timer With {.Interval = 50}
         Messages.Clear()
         AddHandler timer.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     If Not f.Modal OrElse Not f.Visible OrElse seen.Contains(f) Then Continue For
+                    ' Answered from the next tick on: under Mono a dialog closed before its modal loop
+                    ' has begun is shown again by it and stays open.
+                    If Not shown.Contains(f) Then
+                        shown.Add(f)
+                        Continue For
+                    End If
                     seen.Add(f)
                     If answer IsNot Nothing AndAlso answer(f) Then Continue For
                     ' The program's own dialogs do their own work; only Windows Forms' are answered.
