@@ -33,8 +33,7 @@ Friend Class Modal
                     If answer IsNot Nothing AndAlso answer(f) Then Continue For
                     ' The program's own dialogs do their own work; only Windows Forms' are answered.
                     If f.GetType().Assembly IsNot GetType(Form).Assembly Then Continue For
-                    Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                    If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(f)))
+                    If MessageText(f) IsNot Nothing Then Messages.Add(MessageText(f))
                     Dim ok As Button = Buttons(f).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Yes" OrElse b.Text.Replace("&", "") = "OK")
                     If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
                 Next
@@ -47,6 +46,14 @@ Friend Class Modal
             timer.Dispose()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The text of a message box; Nothing for any other window.
+    ''' </summary>
+    Public Shared Function MessageText(ByVal f As Form) As String
+        Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+        Return If(text Is Nothing, Nothing, CStr(text.GetValue(f)))
+    End Function
 
     ''' <summary>
     ''' Every button on a form, however deep.

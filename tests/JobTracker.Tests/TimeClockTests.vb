@@ -71,8 +71,7 @@ Public Class TimeClockTests
         f.txtWORK_COMPLETED.Text = "Set rafters and purlins"
         Modal.Run(Sub() f.cmdCLOCKOUT.PerformClick(),
                   Function(d As Form)
-                      Dim text As FieldInfo = d.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                      If text Is Nothing OrElse Not CStr(text.GetValue(d)).Contains("re-clock out") Then Return False
+                      If Modal.MessageText(d) Is Nothing OrElse Not Modal.MessageText(d).Contains("re-clock out") Then Return False
                       Modal.Buttons(d).First(Function(b) b.Text.Replace("&", "") = "No").PerformClick()
                       Return True
                   End Function)
