@@ -13,6 +13,8 @@ Public Class SettingsTests
     <Fact>
     Public Sub SettingsDialogSavesWhatTheNextStartReads()
         basMAIN.g_inifile = NewIni()
+        ' The logo and the database sit in the settings' own folder, where the file dialog opens.
+        Dim folder As String = IO.Path.GetDirectoryName(basMAIN.g_inifile.Replace("\", "/"))
         Using f As New frmIC_SETTINGS
             f.Show()
             Application.DoEvents()
@@ -23,13 +25,13 @@ Public Class SettingsTests
             f.txtMY_ZIP.Text = "62701"
             f.txtMY_BUSINESSPHONE.Text = "(217) 555-0100"
             f.txtAREACODE.Text = "217"
-            f.txtCOMPANY_LOGO.Text = "/tmp/logo.bmp"
-            f.txtDATABASE_PATH.Text = "/tmp/acme.mdb"
+            f.txtCOMPANY_LOGO.Text = folder & "/logo.bmp"
+            f.txtDATABASE_PATH.Text = folder & "/acme.mdb"
             f.chkHIDE_ICPRO_ON_START.CheckState = CheckState.Checked
             f.chkAutoFormatContact.CheckState = CheckState.Checked
             f.chkAUTOMATICALLY_POPUP_TC.CheckState = CheckState.Unchecked
             ' Both pickers cancelled after an earlier pick in their shared file dialog.
-            f.OpenFileDialog1.FileName = "/tmp/other.bmp"
+            f.OpenFileDialog1.FileName = folder & "/other.bmp"
             Modal.Run(Sub() f.cmdLOGO.PerformClick())
             Modal.Run(Sub() f.cmdSELDATABASE.PerformClick())
             f.cmdOK.PerformClick()
@@ -44,12 +46,12 @@ Public Class SettingsTests
         Assert.Equal("62701", INI_GET(ini, "MYCOMPANY", "ZIP"))
         Assert.Equal("(217) 555-0100", INI_GET(ini, "MYCOMPANY", "BUSINESSPHONE"))
         Assert.Equal("217", INI_GET(ini, "MYCOMPANY", "AREACODE"))
-        Assert.Equal("/tmp/logo.bmp", INI_GET(ini, "MYCOMPANY", "COMPANYLOGO"))
-        Assert.Equal("/tmp/acme.mdb", INI_GET(ini, "CONFIG", "DATABASE_PATH"))
+        Assert.Equal(folder & "/logo.bmp", INI_GET(ini, "MYCOMPANY", "COMPANYLOGO"))
+        Assert.Equal(folder & "/acme.mdb", INI_GET(ini, "CONFIG", "DATABASE_PATH"))
         Assert.Equal("Y", INI_GET(ini, "CONFIG", "HIDE_ICPRO_ON_START"))
         Assert.Equal("Y", INI_GET(ini, "CONFIG", "AUTO_FORMAT_CONTACT_FIELDS"))
         Assert.Equal("N", INI_GET(ini, "CONFIG", "AUTOPOPUP_TIMECLOCK"))
-        Assert.Equal(basMAIN.g_access_cnx & "/tmp/acme.mdb", basMAIN.g_database_name)
+        Assert.Equal(basMAIN.g_access_cnx & folder & "/acme.mdb", basMAIN.g_database_name)
 
         ' Reopened, the window shows the ticks as saved, and OK keeps them.
         Using f As New frmIC_SETTINGS
