@@ -3,11 +3,6 @@ Imports System.Data.OleDb
 Partial Friend Class frmTIMECLOCK
     Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-
-#End Region
-
 
     '==============================================================================================
     Private Sub optALL_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optALL.CheckedChanged

@@ -1,4 +1,0 @@
-Partial Class frmTIMECLOCK
-    Inherits System.Windows.Forms.Form
-
-End Class
