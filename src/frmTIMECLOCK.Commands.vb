@@ -28,81 +28,81 @@ Partial Friend Class frmTIMECLOCK
         myTable.RowHeaderWidth = 15
         myTable.ReadOnly = True
         myTable.AllowSorting = False
-        Dim boolCol1 As DataGridTextBoxColumn
+        Dim textCol As DataGridTextBoxColumn
         Dim tbx As DataGridTextBox
 
         '//////////////////////////////
-        boolCol1 = New DataGridTextBoxColumn
-        boolCol1.MappingName = "PROJECT_PHASE"
-        boolCol1.HeaderText = "Project Phase"
-        boolCol1.Width = 115
-        tbx = boolCol1.TextBox
+        textCol = New DataGridTextBoxColumn
+        textCol.MappingName = "PROJECT_PHASE"
+        textCol.HeaderText = "Project Phase"
+        textCol.Width = 115
+        tbx = textCol.TextBox
         ' Every column's cell TextBox gets the handler, because clicks on a cell that holds the
         ' TextBox reach the TextBox, not the grid.
         AddHandler tbx.DoubleClick, AddressOf datagrid_mydoubleclick
-        myTable.GridColumnStyles.Add(boolCol1)
+        myTable.GridColumnStyles.Add(textCol)
         '//////////////////////////////
 
         '//////////////////////////////
-        boolCol1 = New DataGridTextBoxColumn
-        boolCol1.MappingName = "DATE_WORKED"
-        boolCol1.HeaderText = "Date"
-        boolCol1.Width = 60
-        tbx = boolCol1.TextBox
+        textCol = New DataGridTextBoxColumn
+        textCol.MappingName = "DATE_WORKED"
+        textCol.HeaderText = "Date"
+        textCol.Width = 60
+        tbx = textCol.TextBox
         AddHandler tbx.DoubleClick, AddressOf datagrid_mydoubleclick
-        myTable.GridColumnStyles.Add(boolCol1)
+        myTable.GridColumnStyles.Add(textCol)
 
         '//////////////////////////////
-        boolCol1 = New DataGridTextBoxColumn
-        boolCol1.MappingName = "DATE_DOW"
-        boolCol1.HeaderText = "Dow"
-        boolCol1.Width = 35
-        tbx = boolCol1.TextBox
+        textCol = New DataGridTextBoxColumn
+        textCol.MappingName = "DATE_DOW"
+        textCol.HeaderText = "Dow"
+        textCol.Width = 35
+        tbx = textCol.TextBox
         AddHandler tbx.DoubleClick, AddressOf datagrid_mydoubleclick
-        myTable.GridColumnStyles.Add(boolCol1)
+        myTable.GridColumnStyles.Add(textCol)
         '//////////////////////////////
 
         '//////////////////////////////
-        boolCol1 = New DataGridTextBoxColumn
-        boolCol1.MappingName = "TIME_START"
-        boolCol1.HeaderText = "Time Start"
-        boolCol1.Width = 60
-        tbx = boolCol1.TextBox
+        textCol = New DataGridTextBoxColumn
+        textCol.MappingName = "TIME_START"
+        textCol.HeaderText = "Time Start"
+        textCol.Width = 60
+        tbx = textCol.TextBox
         AddHandler tbx.DoubleClick, AddressOf datagrid_mydoubleclick
-        myTable.GridColumnStyles.Add(boolCol1)
+        myTable.GridColumnStyles.Add(textCol)
 
         '////////////////////
-        boolCol1 = New DataGridTextBoxColumn
-        boolCol1.MappingName = "TIME_END"
-        boolCol1.HeaderText = "End Time"
-        boolCol1.Width = 60
-        boolCol1.NullText = ""
-        tbx = boolCol1.TextBox
+        textCol = New DataGridTextBoxColumn
+        textCol.MappingName = "TIME_END"
+        textCol.HeaderText = "End Time"
+        textCol.Width = 60
+        textCol.NullText = ""
+        tbx = textCol.TextBox
         AddHandler tbx.DoubleClick, AddressOf datagrid_mydoubleclick
-        myTable.GridColumnStyles.Add(boolCol1)
+        myTable.GridColumnStyles.Add(textCol)
         '//////////////////////////////
 
         '//////////////////////////////
-        boolCol1 = New DataGridTextBoxColumn
-        boolCol1.MappingName = "WORK_COMPLETED"
-        boolCol1.HeaderText = "Work Completed"
-        boolCol1.Width = 310
-        boolCol1.NullText = ""
-        tbx = boolCol1.TextBox
+        textCol = New DataGridTextBoxColumn
+        textCol.MappingName = "WORK_COMPLETED"
+        textCol.HeaderText = "Work Completed"
+        textCol.Width = 310
+        textCol.NullText = ""
+        tbx = textCol.TextBox
         AddHandler tbx.DoubleClick, AddressOf datagrid_mydoubleclick
-        myTable.GridColumnStyles.Add(boolCol1)
+        myTable.GridColumnStyles.Add(textCol)
         '//////////////////////////////
 
         '//////////////////////////////
-        boolCol1 = New DataGridTextBoxColumn
-        boolCol1.MappingName = "HOURS"
-        boolCol1.HeaderText = "Hours"
-        boolCol1.Width = 43
+        textCol = New DataGridTextBoxColumn
+        textCol.MappingName = "HOURS"
+        textCol.HeaderText = "Hours"
+        textCol.Width = 43
         ' For example, 7.5 shows as 7.50 and 0.25 as 0.25.
-        boolCol1.Format = "###0.00"
-        tbx = boolCol1.TextBox
+        textCol.Format = "###0.00"
+        tbx = textCol.TextBox
         AddHandler tbx.DoubleClick, AddressOf datagrid_mydoubleclick
-        myTable.GridColumnStyles.Add(boolCol1)
+        myTable.GridColumnStyles.Add(textCol)
         '//////////////////////////////
         DataGrid1.AllowSorting = False
 
@@ -353,11 +353,11 @@ Partial Friend Class frmTIMECLOCK
             Call REFRESH_TOTALS("")
         End If
     End Sub
-    Private Sub LOAD_CONTACT(ByVal l_contact_id As Long)
+    Private Sub LOAD_CONTACT(ByVal p_contact_id As Long)
         Dim s_fullname As String
         Dim s_settings As String
 
-        Dim SQL As String = "SELECT * FROM CONTACTS WHERE CONTACT_ID=" & l_contact_id
+        Dim SQL As String = "SELECT * FROM CONTACTS WHERE CONTACT_ID=" & p_contact_id
 
         data1.Clear()
         da.SelectCommand.Connection.ConnectionString = g_database_name
@@ -476,7 +476,7 @@ Partial Friend Class frmTIMECLOCK
     ''' <summary>
     ''' This is wired to Enter, not GotFocus.
     ''' </summary>
-    Private Sub txtDATETO_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDATETO.Enter
+    Private Sub txtDATETO_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDATETO.Enter
         txtDATETO.SelectAll()
         Me.AcceptButton = cmdGET
     End Sub

@@ -127,11 +127,7 @@ ENDIT:
 
         beginform = True
 
-        ' This local dt hides the form-level dt; the grid starts bound to an empty table.
-        Dim dt As New DataTable
-
-
-        DataGrid1.DataSource = dt
+        DataGrid1.DataSource = New DataTable
 
 
         If LOAD_ENTRY() = False Then
@@ -287,7 +283,7 @@ ENDIT:
 
 
     '==============================================================================================
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub REBUILD_WORK_TIMES(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
 
         'do this to the entire database
@@ -299,9 +295,6 @@ ENDIT:
         Dim dt As DataTable
         Dim cmd As OleDbCommandBuilder
         Dim dr As DataRow
-
-        Dim l_job As Integer
-        Dim ldate As Date
 
         ' Rebuilds WORK_TIME for every TIMECLOCK row, not only the current client.
         Dim cSQL As String = "SELECT * FROM TIMECLOCK"

@@ -167,8 +167,7 @@ Partial Friend Class frmTIMECLOCK
         'REQUIRE A VALID PROJECT
 
         If Trim(cboPROJECT.Text) = "" Or Trim(cboPROJECT.Text) = "<open>" Then
-            Dim msg
-            msg = MsgBox("You must select a project.", vbOKOnly, "Msg")
+            MsgBox("You must select a project.", vbOKOnly, "Msg")
             CLOCK_OUT = False
             cboPROJECT.Focus()
             REFRESH_LIST()
@@ -293,7 +292,7 @@ Partial Friend Class frmTIMECLOCK
     Function GET_HOURS_WORKED(ByVal p_ts As String, ByVal p_te As String) As Double
         Dim l_minute_start As Double
         Dim l_minute_end As Double
-        Dim m_hour As Double
+        Dim l_hours As Double
 
         l_minute_start = GET_MINUTE(p_ts)
         l_minute_end = GET_MINUTE(p_te)
@@ -303,14 +302,14 @@ Partial Friend Class frmTIMECLOCK
             ' midnight are added to the minutes after it. GET_MINUTE("23:59") + 1 is 1440. For
             ' example, 10:00 PM (1320) to 02:00 AM (120) gives 120 + (1440 - 1320) = 240
             ' minutes, which is 4 hours.
-            m_hour = (l_minute_end + ((GET_MINUTE("23:59") + 1 - l_minute_start))) / 60
+            l_hours = (l_minute_end + ((GET_MINUTE("23:59") + 1 - l_minute_start))) / 60
         Else
             ' Equal start and end times give 0 hours, never 24.
-            m_hour = (l_minute_end - l_minute_start) / 60
+            l_hours = (l_minute_end - l_minute_start) / 60
         End If
 
         ' Rounds half up to 4 decimals, so 20 minutes (0.33333...) is stored as 0.3333.
-        GET_HOURS_WORKED = Int((m_hour * 10000) + 0.5) / 10000
+        GET_HOURS_WORKED = Int((l_hours * 10000) + 0.5) / 10000
 
     End Function
 
@@ -472,9 +471,7 @@ Partial Friend Class frmTIMECLOCK
             'NOTE: WE HAVE TO CLEAR OUT DATAGRID OTHERWISE WONT GET RID OF COLUMN LAYOUT
 
             If p_work_id <> -1 Then
-                Dim data1 As System.Data.DataTable
-                data1 = New System.Data.DataTable
-                DataGrid1.DataSource = data1
+                DataGrid1.DataSource = New System.Data.DataTable
                 DataGrid1.Refresh()
             End If
 
@@ -546,11 +543,11 @@ Partial Friend Class frmTIMECLOCK
         ' Mono's DataGrid gives 0, not -1, for an empty list.
         If l_row >= dtTIMECLOCK.Rows.Count Then l_row = -1
 
-        Dim m_date As Date = Today
+        Dim l_date As Date = Today
 
         If l_row >= 0 Then
             'get the date from the current row
-            m_date = dtTIMECLOCK.Rows(l_row)("DATE_WORKED")
+            l_date = dtTIMECLOCK.Rows(l_row)("DATE_WORKED")
         End If
 
         Dim l_projphase As String
@@ -578,10 +575,10 @@ Partial Friend Class frmTIMECLOCK
 
         'SET THE DAY OF THE WEEK
 
-        If Format(m_date, "M/dd/yyyy") = Format(Today, "M/dd/yyyy") Then
+        If Format(l_date, "M/dd/yyyy") = Format(Today, "M/dd/yyyy") Then
             lblcapDAY.Text = "Today:"
         Else
-            lblcapDAY.Text = Format(m_date, "dddd") & ":"
+            lblcapDAY.Text = Format(l_date, "dddd") & ":"
         End If
 
         'SET THE PROJECT PHASE
@@ -603,7 +600,7 @@ Partial Friend Class frmTIMECLOCK
 
             l_hours = l_hours + dr("HOURS")
             ' Dates are compared as formatted text, so the time of day is ignored.
-            If Format(m_date, "M/dd/yyyy") = Format(dr("DATE_WORKED"), "M/dd/yyyy") Then
+            If Format(l_date, "M/dd/yyyy") = Format(dr("DATE_WORKED"), "M/dd/yyyy") Then
                 l_hours_today = l_hours_today + dr("HOURS")
             End If
 
@@ -639,10 +636,9 @@ Partial Friend Class frmTIMECLOCK
 
     End Sub
 
-    Private Sub cboPROJECT_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles cboPROJECT_PHASE.KeyDown
-        Dim KeyCode As Short = eventArgs.KeyCode
+    Private Sub cboPROJECT_PHASE_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles cboPROJECT_PHASE.KeyDown
         ' Enter in the phase box moves focus straight to the work completed text.
-        If KeyCode = System.Windows.Forms.Keys.Enter Then
+        If eventArgs.KeyCode = System.Windows.Forms.Keys.Enter Then
             txtWORK_COMPLETED.Focus()
         End If
     End Sub
