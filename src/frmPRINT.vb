@@ -73,7 +73,7 @@ Public Class frmPRINT
     ''' <summary>
     ''' Resets the page counter each time the contact sheet is printed or previewed.
     ''' </summary>
-    Private Sub PrintDocument1_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pdCONTACT.BeginPrint
+    Private Sub pdCONTACT_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles pdCONTACT.BeginPrint
         pagenum = 0
     End Sub
     ''' <summary>
@@ -287,7 +287,7 @@ Public Class frmPRINT
         Dim myfontsmall As Font
         Dim myfontxx As Font
         Dim myfontstylex As FontStyle
-        myfontstylex = 0
+        myfontstylex = FontStyle.Regular
         If InStr(p_flags, "I") > 0 Then
             myfontstylex = myfontstylex Or FontStyle.Italic
         End If
@@ -305,7 +305,6 @@ Public Class frmPRINT
         End If
         If p_x = -1 Then
             Dim TextWidth As SizeF
-            TextWidth = New SizeF
             myfontxx = New Font(myfontname, p_fontsize, myfontstylex)
             TextWidth = e.Graphics.MeasureString(p_text, myfontxx) ' used to get the textwidth
             ' Centres on the full page width; for example, a width of 850 with a 200-wide string
@@ -340,7 +339,7 @@ Public Class frmPRINT
         ' Room for 101 wrapped lines; P_TEXTWRAP makes it longer when the text needs more.
         Dim myarray(100) As String
         Dim jmax As Long
-        myfontstylex = 0
+        myfontstylex = FontStyle.Regular
         If InStr(p_flags, "I") > 0 Then
             myfontstylex = myfontstylex Or FontStyle.Italic
         End If
@@ -449,15 +448,12 @@ Public Class frmPRINT
     ''' overshoot by up to one space width.
     ''' </summary>
     Private Function P_TEXTRJUST(ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal p_st As String, ByVal fnt As Font, ByVal p_maxwid As Long) As String
-        Dim myw As Single
-        Dim jw As SizeF
-        jw = e.Graphics.MeasureString(p_st, fnt)
-        myw = jw.Width
-        If myw >= p_maxwid Then Return p_st
-        While myw < p_maxwid
+        Dim mywidth As Single
+        mywidth = e.Graphics.MeasureString(p_st, fnt).Width
+        If mywidth >= p_maxwid Then Return p_st
+        While mywidth < p_maxwid
             p_st = " " & p_st
-            jw = e.Graphics.MeasureString(p_st, fnt)
-            myw = jw.Width
+            mywidth = e.Graphics.MeasureString(p_st, fnt).Width
         End While
         Return p_st
     End Function
@@ -508,7 +504,7 @@ Public Class frmPRINT
     Private Function PRINT_INVOICE(ByVal e As System.Drawing.Printing.PrintPageEventArgs) As Boolean
         Dim mybitmap As Bitmap = New Bitmap(PictureBox1.Image)
         Dim i As Object
-        Dim k3 As String
+        Dim myunitprice As String
         Dim da As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("", "")
         Dim dr As DataRow
         Dim dt As DataTable = New DataTable()
@@ -517,12 +513,12 @@ Public Class frmPRINT
         Dim tbamount1, mycontact, invtotal, amtpaid As Object
         Dim tblocation1, tbaddress1, tbaddress2, tbcity, tbstate, tbphone, tbinvno, tbinvdate, tbsales, tbinvname, tbpayterms As Object
         Dim tbzip As Object
-        Dim tbcountry, tbcompany, tbtaxpct, tbtax, tbinvextd, tlinetotal, tbnotestitle, tbleavetotalblank, tbnotes, mytotalamount As Object
+        Dim tbcountry, tbcompany, tbtaxpct, tbtax, tbshipping, tlinetotal, tbnotestitle, tbleavetotalblank, tbnotes, mytotalamount As Object
         Dim tbsc As Object
-        Dim tbsigned, twoname, tcomment2, tcdate As Object
+        Dim tbsigned, tblastname, tbfirstname, tcdate As Object
         Dim mytipo As String
         Dim tbordernum As Object
-        Dim x, z, xPRINTED, xWORKORDER As Object
+        Dim x, tbtype, xPRINTED, xWORKORDER As Object
         Dim prfont As Font = New Font("Arial", 10, FontStyle.Regular)
         Dim prfontbold As Font = New Font("Arial", 10, FontStyle.Bold)
         Dim ycur2 As Long, ycopy As Long, mybottom As Long, maxnotelines As Long
@@ -549,7 +545,7 @@ Public Class frmPRINT
         tbsc = dr.Item("SALESCOMM")
         tbsales = dr.Item("SALESCODE")
         tlinetotal = dr.Item("SUBTOTAL")
-        tbinvextd = dr.Item("SHIPPING")
+        tbshipping = dr.Item("SHIPPING")
         tbtaxpct = dr.Item("TAXPCT")
         tbtax = dr.Item("TAX")
         mytotalamount = dr.Item("TOTALAMOUNT")
@@ -580,18 +576,18 @@ Public Class frmPRINT
         dr = dt.Rows(0)
 
         tbcompany = FN(dr.Item("COMPANY"))
-        twoname = FN(dr.Item("LASTNAME"))
-        tcomment2 = FN(dr.Item("FIRSTNAME"))
+        tblastname = FN(dr.Item("LASTNAME"))
+        tbfirstname = FN(dr.Item("FIRSTNAME"))
         ' Any type other than P is billed to the company, with the person's name as contact and
         ' the work phone. P is billed to "Last, First" with the home phone.
-        z = FN(dr.Item("TYPE"))
+        tbtype = FN(dr.Item("TYPE"))
         '
-        If z <> "P" Then
+        If tbtype <> "P" Then
             mycontact = tbcompany
-            tbinvname = tcomment2 & " " & twoname
+            tbinvname = tbfirstname & " " & tblastname
             tbphone = FN(dr.Item("WORKPHONE"))
         Else
-            mycontact = twoname & ", " & tcomment2
+            mycontact = tblastname & ", " & tbfirstname
             tbinvname = ""
             tbphone = FN(dr.Item("HOMEPHONE"))
         End If
@@ -613,9 +609,9 @@ Public Class frmPRINT
             ' Scales the logo to 90 units high, keeping its aspect ratio. A 300 x 150 image gives
             ' a ratio of 1.667 and a width of 180, and the company text then starts at 225.
             Dim ratio As Double = PictureBox1.Image.Height / 90
-            Dim xxlogo As Integer = Int(PictureBox1.Image.Width / ratio)
-            e.Graphics.DrawImage(mybitmap, 35, 50, xxlogo, 90)
-            xx = xxlogo + 45
+            Dim logowidth As Integer = Int(PictureBox1.Image.Width / ratio)
+            e.Graphics.DrawImage(mybitmap, 35, 50, logowidth, 90)
+            xx = logowidth + 45
             P_PRINT(e, g_my_company, xx - 2, mycurrenty, 20, "")
             P_PRINT(e, g_my_address, xx, mycurrenty, 10, "")
             P_PRINT(e, g_my_city & ", " & g_my_state & " " & g_my_zip, xx, mycurrenty, 10, "")
@@ -628,21 +624,21 @@ Public Class frmPRINT
             P_PRINT(e, "Phone: " & g_my_businessphone, xx, mycurrenty, 10, "")
         End If
         P_PRINT(e, "Invoice No. " & myinvno, 640, 60, 12, "B")
-        Dim zz As Long
-        zz = 160
+        Dim rule_y As Long
+        rule_y = 160
         ' Four 1-unit lines make the thick rule, and two more below make a thinner one. Both leave
         ' a gap from 635 to 735 for the "Invoice" heading.
         For i = 0 To 3
-            e.Graphics.DrawLine(New Pen(Color.Black), 35, zz + i, 635, zz + i)
-            e.Graphics.DrawLine(New Pen(Color.Black), 735, zz + i, 770, zz + i)
+            e.Graphics.DrawLine(New Pen(Color.Black), 35, rule_y + i, 635, rule_y + i)
+            e.Graphics.DrawLine(New Pen(Color.Black), 735, rule_y + i, 770, rule_y + i)
         Next
 
         For i = 0 To 1
-            e.Graphics.DrawLine(New Pen(Color.Black), 35, zz + i + 6, 635, zz + i + 6)
-            e.Graphics.DrawLine(New Pen(Color.Black), 735, zz + i + 6, 770, zz + i + 6)
+            e.Graphics.DrawLine(New Pen(Color.Black), 35, rule_y + i + 6, 635, rule_y + i + 6)
+            e.Graphics.DrawLine(New Pen(Color.Black), 735, rule_y + i + 6, 770, rule_y + i + 6)
         Next
 
-        P_PRINT(e, "Invoice", 640, zz - 10, 18, "BI")
+        P_PRINT(e, "Invoice", 640, rule_y - 10, 18, "BI")
         ' Customer box. Each row prints the label with ";" and the value without it, then adds 2
         ' units of spacing.
         e.Graphics.DrawRectangle(New Pen(Color.Black), 35, 200, 500, 85) ' Customer Rectangle
@@ -674,7 +670,7 @@ Public Class frmPRINT
         P_PRINT(e, "", xx, mycurrenty, 10, "")
         mycurrenty += 2
         ' Only B and A show the contact row; any other type gets the phone alone.
-        If z = "B" Or z = "A" Then
+        If tbtype = "B" Or tbtype = "A" Then
             P_PRINT(e, "Contact:", xx, mycurrenty, 10, ";")
             P_PRINT(e, tbinvname, xx2, mycurrenty, 10, ";")
             P_PRINT(e, "Phone:", xx4 + 45, mycurrenty, 10, ";")
@@ -740,8 +736,8 @@ Public Class frmPRINT
             If InStr(myinvtype, "U") = 0 Then
                 ' For example, 12.5 formats as "12.50" and is then padded to about 75 units, so it
                 ' ends near x + 75.
-                k3 = Format(dr.Item("UNITPRICE"), "######0.00")
-                P_PRINT(e, P_TEXTRJUST(e, k3, prfont, 75), xx3, mycurrenty, 10, ";")
+                myunitprice = Format(dr.Item("UNITPRICE"), "######0.00")
+                P_PRINT(e, P_TEXTRJUST(e, myunitprice, prfont, 75), xx3, mycurrenty, 10, ";")
             End If
             mystring = Format(dr.Item("TOTALPRICE"), "######0.00")
             P_PRINT(e, P_TEXTRJUST(e, mystring, prfont, 75), xx4, mycurrenty, 10, ";")
@@ -762,8 +758,8 @@ Public Class frmPRINT
         tlinetotal = P_TEXTRJUST(e, Format(tlinetotal, "$######0.00"), prfontbold, 90)
         P_PRINT(e, tlinetotal, xx2, mycurrenty, 10, "B")
         P_PRINT(e, "Ship/Hand:", xx, mycurrenty, 10, "B;")
-        tbinvextd = P_TEXTRJUST(e, Format(tbinvextd, "$######0.00"), prfontbold, 90)
-        P_PRINT(e, tbinvextd, xx2, mycurrenty, 10, "B")
+        tbshipping = P_TEXTRJUST(e, Format(tbshipping, "$######0.00"), prfontbold, 90)
+        P_PRINT(e, tbshipping, xx2, mycurrenty, 10, "B")
         P_PRINT(e, "Taxes:", xx, mycurrenty, 10, "B;")
         tbtax = P_TEXTRJUST(e, Format(tbtax, "$######0.00"), prfontbold, 90)
         P_PRINT(e, tbtax, xx2, mycurrenty, 10, "B")
@@ -790,13 +786,13 @@ Public Class frmPRINT
 
         End If
         ' Closing rule: a thin pair of lines at 1050 and a band of four from 1054.
-        zz = 1050
+        rule_y = 1050
         For i = 0 To 1
-            e.Graphics.DrawLine(New Pen(Color.Black), 35, zz + i, 785, zz + i)
+            e.Graphics.DrawLine(New Pen(Color.Black), 35, rule_y + i, 785, rule_y + i)
         Next
 
         For i = 0 To 3
-            e.Graphics.DrawLine(New Pen(Color.Black), 35, zz + i + 4, 785, zz + i + 4)
+            e.Graphics.DrawLine(New Pen(Color.Black), 35, rule_y + i + 4, 785, rule_y + i + 4)
         Next
 
         Return False
@@ -929,8 +925,8 @@ Public Class frmPRINT
         Dim wrkcde As String
         Dim dayabbrev As Object
         Dim wrkdate As Object
-        Dim wrkstart As String
-        Dim wrkend As String
+        Dim wrkhoursstr As String
+        Dim wrkamountstr As String
         Dim wrkhours As String
         Dim wrkhoursdouble As Double
         Dim wrkcompleted As Object
@@ -949,7 +945,7 @@ Public Class frmPRINT
         Dim total_rateperhour As Double = 0
         Dim total_hours As Double = 0
         Dim total_hours_ok As Boolean = False
-        Dim w_lines As Integer = 0
+        Dim w_bottom As Integer = 0
         Dim grand_total_rateperhour As Double = 0
         Dim grand_total_hours As Double = 0
         Dim dotquant As Object
@@ -1028,9 +1024,9 @@ Public Class frmPRINT
                 ' Measures without drawing; the return value is the y where this row's service
                 ' text would end. If that passes 1000, the page ends and the next page resumes
                 ' from this same row.
-                w_lines = P_BOXPRINT(e, wrkcompleted, x6, mycurrenty, 350, 8, "XB")
+                w_bottom = P_BOXPRINT(e, wrkcompleted, x6, mycurrenty, 350, 8, "XB")
                 print_line = True
-                If w_lines > 1000 Then
+                If w_bottom > 1000 Then
                     e.HasMorePages = True
                     currow = i
                     Return True
@@ -1039,7 +1035,7 @@ Public Class frmPRINT
                 P_PRINT(e, wrkdate & " " & dayabbrev, x1, mycurrenty, 8, "B;")
                 P_PRINT(e, wrkstartstr, x3, mycurrenty, 8, "B;")
                 P_PRINT(e, wrkendstr, x4, mycurrenty, 8, "B;")
-                P_PRINT(e, Format(wrkhoursdouble, "###0.00").ToString, x5, mycurrenty, 8, "B;")
+                P_PRINT(e, Format(wrkhoursdouble, "###0.00"), x5, mycurrenty, 8, "B;")
                 ' The service text is drawn last so the cursor lands below its wrapped lines.
                 P_BOXPRINT(e, wrkcompleted, x6, mycurrenty, 350, 8, "B")
             Next
@@ -1081,27 +1077,26 @@ Public Class frmPRINT
         Dim defaultFont As Font
         defaultFont = New Font("Arial", 10, FontStyle.Regular)
         For Each dr4 In dt4.Rows
-            Dim flag1 As Boolean = False
+            Dim phasefound As Boolean = False
             ' Uses the form-level dr as the loop variable. After Exit For it still holds the
             ' matching dt3 row, which the next block reads.
             For Each dr In dt3.Rows
                 If dr.Item("PROJECT_PHASE") = dr4.Item("PROJECT_PHASE") Then
-                    flag1 = True
+                    phasefound = True
                     Exit For
                 End If
             Next
-            If flag1 = True Then
+            If phasefound = True Then
                 wrkhoursdouble = dr.Item("HOURS")
                 wrkhoursdouble = Int(dr.Item("HOURS") * 100 + 0.5) / 100
-                wrkstart = Format(wrkhoursdouble, "####0.00").PadLeft(8)
+                wrkhoursstr = Format(wrkhoursdouble, "####0.00").PadLeft(8)
                 wrktotalamount = dr.Item("TOT")
-                wrkend = Format(wrktotalamount, "$#,###,##0.00").PadLeft(13)
+                wrkamountstr = Format(wrktotalamount, "$#,###,##0.00").PadLeft(13)
             Else
                 wrkhoursdouble = 0
-                wrkhoursdouble = 0
-                wrkstart = Format(wrkhoursdouble, "####0.00").PadLeft(8)
+                wrkhoursstr = Format(wrkhoursdouble, "####0.00").PadLeft(8)
                 wrktotalamount = 0
-                wrkend = Format(wrktotalamount, "$#,###,##0.00").PadLeft(13)
+                wrkamountstr = Format(wrktotalamount, "$#,###,##0.00").PadLeft(13)
             End If
 
 
@@ -1280,7 +1275,7 @@ Public Class frmPRINT
     End Sub
     Private Sub pdMULTIINVOICE_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdMULTIINVOICE.PrintPage
         Dim defaultFont As Font
-        Dim k4 As String
+        Dim rjusttext As String
         Dim i As Integer
         Dim xInvoiceNum, xInvoiceDate, xCompany, xLastName, xFirstName, xAmount As Long
         Dim TotalforInv As Double
@@ -1329,8 +1324,8 @@ Public Class frmPRINT
             P_PRINT(e, dr.Item("LastName"), xLastName, mycurrenty, 10, ";")
             P_PRINT(e, dr.Item("FirstName"), xFirstName, mycurrenty, 10, ";")
             ' The amount is padded to 300 units from xAmount - 201, so it ends near 704.
-            k4 = P_TEXTRJUST(e, FormatCurrency(dr.Item("TotalforInv")), defaultFont, 300)
-            P_PRINT(e, k4, xAmount - 201, mycurrenty, 10, ";")
+            rjusttext = P_TEXTRJUST(e, FormatCurrency(dr.Item("TotalforInv")), defaultFont, 300)
+            P_PRINT(e, rjusttext, xAmount - 201, mycurrenty, 10, ";")
             P_PRINT(e, "", xAmount, mycurrenty, 10, "")
         Next
         ' The grand total covers every row of dtpass and prints only on the last page, 20 units
@@ -1339,8 +1334,8 @@ Public Class frmPRINT
         For Each dr In dtpass.Rows
             TotalforInv = TotalforInv + dr.Item("TotalforInv")
         Next
-        k4 = P_TEXTRJUST(e, "Invoice Totals: " & FormatCurrency(TotalforInv), defaultFont, 400)
-        P_PRINT(e, k4, xCompany - 50, mycurrenty + 20, 14, "B;")
+        rjusttext = P_TEXTRJUST(e, "Invoice Totals: " & FormatCurrency(TotalforInv), defaultFont, 400)
+        P_PRINT(e, rjusttext, xCompany - 50, mycurrenty + 20, 14, "B;")
         e.HasMorePages = False
 
     End Sub
