@@ -76,7 +76,7 @@ Partial Friend Class frmADDLINEITEM
         iKeyCode = msg.WParam.ToInt32
 
         ' Escape closes the form without writing anything to the table.
-        If iKeyCode = 27 Then
+        If iKeyCode = Keys.Escape Then
             Me.Close()
             Return True
         Else

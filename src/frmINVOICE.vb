@@ -6,7 +6,7 @@ Friend Class frmINVOICE
     Dim da As New OleDb.OleDbDataAdapter("", "")
 	Dim dr As DataRow
     Dim bool_paid As Boolean
-    Dim bool_flag As Boolean
+    Dim bool_hideinvoice As Boolean
 
     Private beginform As Boolean
 
@@ -64,7 +64,6 @@ Friend Class frmINVOICE
     End Sub
     Private Sub cmdEDITLINEITEM_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdEDITLINEITEM.Click
 
-        Dim i As Integer
         Dim frm As New frmADDLINEITEM
 
         ' lblBOOKMARK holds the grid's current row index; -1 means no row.
@@ -230,13 +229,13 @@ Friend Class frmINVOICE
 	Private Sub frmINVOICE_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         beginform = False
         ' The second-range box shows only when INI_GET returns "Y" for CONFIG and SECONDRANGE.
-        chkUSESECOND.Visible = IIf(INI_GET(g_inifile, "CONFIG", "SECONDRANGE") = "Y", 1, 0)
+        chkUSESECOND.Visible = IIf(INI_GET(g_inifile, "CONFIG", "SECONDRANGE") = "Y", True, False)
         ' The form starts on an empty new invoice.
         MENU_NEW_Click(eventSender, eventArgs)
 
     End Sub
     Private Sub cmdSELECTCUST_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSELECTCUST.Click
-        Dim da_maint As New OleDb.OleDbDataAdapter("", ""), dr As DataRow
+        Dim da_maint As New OleDb.OleDbDataAdapter("", "")
         Dim dt_contact As New DataTable
         Dim SQLSTR As String
         Dim frm As New frmSELECTCONTACT
@@ -319,7 +318,7 @@ Friend Class frmINVOICE
 
     Private Sub MENU_GET_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MENU_GET.Click
 
-        Dim i As Long, CounterStr As String
+        Dim CounterStr As String
         Dim rsINV As DataTable = New DataTable
 
         ' g_invno is reset so that closing the dialog without a choice leaves it at 0 and the form
@@ -346,7 +345,7 @@ Friend Class frmINVOICE
             Exit Sub
         End If
 
-        Dim PAID, HIDEINVOICE, SHOWSIGNED As String
+        Dim SHOWSIGNED As String
         dr = rsINV.Rows(0)
 
         lblINVNO.Visible = True
@@ -368,11 +367,11 @@ Friend Class frmINVOICE
         lblATTACHTC.Text = FN(dr("ATTACHTC"))
 
         SHOWSIGNED = dr("SIGNED")
-        chkSHOWSIGNED.CheckState = IIf(SHOWSIGNED = "Y", 1, 0)
+        chkSHOWSIGNED.CheckState = IIf(SHOWSIGNED = "Y", CheckState.Checked, CheckState.Unchecked)
 
         txtORDER_NO.Text = dr("WORKORDER")
 
-        chkPAID.CheckState = IIf(dr("PAID") = "Y", 1, 0)
+        chkPAID.CheckState = IIf(dr("PAID") = "Y", CheckState.Checked, CheckState.Unchecked)
 
         chkHIDEINVOICE.Checked = IIf(FN(dr("HIDEINVOICE")) = "Y", True, False)
 
@@ -453,7 +452,7 @@ Friend Class frmINVOICE
 
         If rsINV.Rows.Count = 0 Then
             'NEW INVOICE #
-            If chkUSESECOND.CheckState = 1 Then
+            If chkUSESECOND.CheckState = CheckState.Checked Then
                 'IF WE ARE USING THE SECOND RANGE OF INVOICE NUMBERS THEN PICK THE MAX OVER ALL INVOICES
                 CounterStr = "SELECT MAX(INVNO) AS NEWINVNO FROM INVOICE"
             Else
@@ -471,10 +470,10 @@ Friend Class frmINVOICE
 
             rowINV = rsINV.Rows(0)
 
-            lblINVNO.Text = CStr(1)
+            lblINVNO.Text = "1"
 
             If IsDBNull(rowINV("NEWINVNO")) Then
-                lblINVNO.Text = CStr(1)
+                lblINVNO.Text = "1"
             Else
                 lblINVNO.Text = rowINV("NEWINVNO") + 1
             End If
@@ -518,10 +517,10 @@ Friend Class frmINVOICE
         rowINV("CONTACT_TYPE") = lblCONTACT_TYPE.Text
 
 
-        rowINV("INVDATE") = CStr(txtINVDATE.Text)
+        rowINV("INVDATE") = txtINVDATE.Text
         rowINV("INVNAME") = ""
-        rowINV("PAYTERMS") = CStr(cboPAYTERMS.Text)
-        rowINV("SALESCODE") = CStr(cboSALESMAN.Text)
+        rowINV("PAYTERMS") = cboPAYTERMS.Text
+        rowINV("SALESCODE") = cboSALESMAN.Text
         rowINV("SALESCOMM") = 0
         rowINV("SUBTOTAL") = CDbl(lblSUBTOTAL.Text)
         rowINV("SHIPPING") = If(Trim(txtSHIPPING.Text) = "", 0, CDbl(txtSHIPPING.Text))
@@ -530,12 +529,12 @@ Friend Class frmINVOICE
         rowINV("TAX") = CDbl(lblTAX.Text)
         rowINV("TOTALAMOUNT") = CDbl(lblTOTAL.Text)
         rowINV("NOTESTITLE") = cboNOTESTITLE.Text
-        rowINV("NOTES") = CStr(txtNOTES.Text)
-        rowINV("SIGNED") = IIf(chkSHOWSIGNED.CheckState = 1, "Y", "N")
-        rowINV("WORKORDER") = CStr(txtORDER_NO.Text)
+        rowINV("NOTES") = txtNOTES.Text
+        rowINV("SIGNED") = IIf(chkSHOWSIGNED.CheckState = CheckState.Checked, "Y", "N")
+        rowINV("WORKORDER") = txtORDER_NO.Text
         rowINV("LEAVETOTALBLANK") = "N"
         rowINV("PRINTED") = "N"
-        rowINV("PAID") = IIf(chkPAID.CheckState = 1, "Y", "N")
+        rowINV("PAID") = IIf(chkPAID.CheckState = CheckState.Checked, "Y", "N")
         ' Not hidden is stored as an empty string, not "N"; loading only tests for "Y".
         rowINV("HIDEINVOICE") = IIf(chkHIDEINVOICE.Checked, "Y", "")
         rowINV("ATTACHTC") = lblATTACHTC.Text.Trim()
@@ -623,9 +622,8 @@ Friend Class frmINVOICE
     Private Sub MENU_NEW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MENU_NEW.Click
 
         Dim da_maint As New OleDb.OleDbDataAdapter("", ""), dr As DataRow
-        Dim dt_settings As New DataTable
+        Dim dt_salesman As New DataTable
         Dim CounterStr As String
-        Dim i As Integer
 
         lblINVNO.Visible = False
         lblCAPNEWINV.Visible = True
@@ -651,14 +649,14 @@ Friend Class frmINVOICE
         'LOAD SALESMAN
 
         CounterStr = "SELECT * FROM SALESMAN"
-        dt_settings.Clear()
+        dt_salesman.Clear()
         da_maint.SelectCommand.Connection.ConnectionString = g_database_name
         da_maint.SelectCommand.CommandText = CounterStr
-        da_maint.Fill(dt_settings)
+        da_maint.Fill(dt_salesman)
 
         cboSALESMAN.Items.Clear()
 
-        For Each dr In dt_settings.Rows
+        For Each dr In dt_salesman.Rows
             cboSALESMAN.Items.Add(FN(dr.Item("SALESCODE")))
         Next dr
 
@@ -676,22 +674,22 @@ Friend Class frmINVOICE
         lblPHONE.Text = ""
         lblCONTACT.Text = ""
 
-        txtORDER_NO.Text = CStr(1)
+        txtORDER_NO.Text = "1"
         cboPAYTERMS.Text = "COD"
 
         txtINVDATE.Text = Format(Now, "M/dd/yyyy")
         txtNOTES.Text = ""
 
-        txtTAXPCT.Text = CStr(0)
-        txtORDER_NO.Text = CStr(0)
+        txtTAXPCT.Text = "0"
+        txtORDER_NO.Text = "0"
 
 
-        txtSHIPPING.Text = CStr(0)
-        lblTOTAL.Text = CStr(0)
+        txtSHIPPING.Text = "0"
+        lblTOTAL.Text = "0"
 
-        chkPAID.CheckState = 0
+        chkPAID.CheckState = CheckState.Unchecked
         chkHIDEINVOICE.Checked = False
-        chkSHOWSIGNED.CheckState = 0
+        chkSHOWSIGNED.CheckState = CheckState.Unchecked
 
         ' -1 means no line item is selected, so edit and remove do nothing until a row is picked.
         lblBOOKMARK.Text = CStr(-1)
@@ -725,7 +723,7 @@ Friend Class frmINVOICE
         TextCol.MappingName = "QTY"
         TextCol.HeaderText = "Qty"
         TextCol.Width = 35
-        TextCol.NullText = CStr(0)
+        TextCol.NullText = "0"
         DataGridTextBoxes1 = TextCol.TextBox
         ' Each column's text box gets the handler, so a double-click on any cell opens the edit
         ' dialog for the current row.
@@ -810,7 +808,7 @@ Friend Class frmINVOICE
 
     End Sub
     Private Sub cboNOTESTITLE_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboNOTESTITLE.SelectedIndexChanged
-        Dim da As New OleDb.OleDbDataAdapter("", ""), dr As DataRow
+        Dim da As New OleDb.OleDbDataAdapter("", "")
         Dim dt As New DataTable
 
         If cboNOTESTITLE.Text = "(No Notes)" Then
@@ -850,10 +848,10 @@ Friend Class frmINVOICE
         ' bool_paid is true only while the box has focus, so changes made by code when loading or
         ' clearing an invoice are not written to the database.
         If bool_paid Then
-            If CDbl(lblINVNO.Text) = -1 And chkPAID.CheckState = 1 Then
+            If CDbl(lblINVNO.Text) = -1 And chkPAID.CheckState = CheckState.Checked Then
                 ' Clearing the box raises this handler again; with the box unchecked it queries
                 ' INVNO -1, finds no row and writes nothing.
-                chkPAID.CheckState = 0
+                chkPAID.CheckState = CheckState.Unchecked
                 MsgBox("Cannot mark this field on a new invoice!", MsgBoxStyle.OkOnly, "Msg")
                 Exit Sub
             End If
@@ -889,8 +887,7 @@ Friend Class frmINVOICE
 
         WParam = msg.WParam.ToInt32
 
-        ' 27 is the Escape virtual-key code, so Escape closes the form.
-        If WParam = 27 Then
+        If WParam = Keys.Escape Then
             Me.Close()
             Return True
         Else
@@ -929,11 +926,11 @@ Friend Class frmINVOICE
         dt = New DataTable
         Dim CounterStr As String, dr As DataRow
 
-        ' bool_flag is true only while the box has focus, so only a change made by the user is
+        ' bool_hideinvoice is true only while the box has focus, so only a change made by the user is
         ' written.
-        If bool_flag Then
-            If CDbl(lblINVNO.Text) = -1 And chkHIDEINVOICE.CheckState = 1 Then
-                chkHIDEINVOICE.CheckState = 0
+        If bool_hideinvoice Then
+            If CDbl(lblINVNO.Text) = -1 And chkHIDEINVOICE.CheckState = CheckState.Checked Then
+                chkHIDEINVOICE.CheckState = CheckState.Unchecked
                 MsgBox("Cannot mark this field on a new invoice!", MsgBoxStyle.OkOnly, "Msg")
                 Exit Sub
             End If
@@ -957,11 +954,11 @@ Friend Class frmINVOICE
     End Sub
 
     Private Sub chkHIDEINVOICE_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkHIDEINVOICE.GotFocus
-        bool_flag = True
+        bool_hideinvoice = True
     End Sub
 
     Private Sub chkHIDEINVOICE_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkHIDEINVOICE.LostFocus
-        bool_flag = False
+        bool_hideinvoice = False
     End Sub
 
     Private Sub cmdSALESREP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -41,7 +41,7 @@ Friend Class frmPRINTINV
     Private Sub frmPRINTINV_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim tmpadodc As New OleDb.OleDbDataAdapter("", "")
         Dim ncnt As Integer
-        Dim DT_DONTSHOWUNIT As String
+        Dim DONTSHOWUNIT As String
         Dim thisrecord As DataRow
         Dim thistable As New DataTable
 
@@ -65,9 +65,9 @@ Friend Class frmPRINTINV
 
         If thistable.Rows.Count > 0 Then
             thisrecord = thistable.Rows(0)
-            DT_DONTSHOWUNIT = FN(thisrecord.Item("DONTSHOWUNIT"))
+            DONTSHOWUNIT = FN(thisrecord.Item("DONTSHOWUNIT"))
             ' Any value other than "N", including a blank, hides unit prices.
-            If DT_DONTSHOWUNIT = "N" Then
+            If DONTSHOWUNIT = "N" Then
                 chkDONT_SHOW_UNIT.Checked = False
             Else
                 chkDONT_SHOW_UNIT.Checked = True
@@ -126,7 +126,6 @@ Friend Class frmPRINTINV
 
     Private Sub chkDONT_SHOW_UNIT_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkDONT_SHOW_UNIT.CheckedChanged
         Dim tmpadodc As New OleDb.OleDbDataAdapter("", "")
-        Dim tmpdata As String
         Dim thisrecord As DataRow
         Dim thistable As New DataTable
 

@@ -5,16 +5,16 @@ Friend Class frmSELECTINVOICE
     Dim actwin As Boolean
     Dim skipflag As Boolean
 
-	Dim data2 As New DataTable
+	Dim datINVOICE As New DataTable
     Dim datCONTACT As New DataTable
 	Private Sub cboCUSTOMER_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboCUSTOMER.SelectedIndexChanged
 		DOQUERY()
 	End Sub
 	Private Sub cboDATE_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboDATE.SelectedIndexChanged
-        Dim returnvalue As Object
-        returnvalue = Trim(cboDATE.Text)
+        Dim mydatetext As Object
+        mydatetext = Trim(cboDATE.Text)
         ' "----" entries are separators and leave the grid as it is.
-        Select Case returnvalue
+        Select Case mydatetext
             Case "----"
             ' Both dates become today. In preset mode DOQUERY adds a date clause only when the
             ' start is strictly earlier than the end, so "All" applies no date filter.
@@ -25,9 +25,9 @@ Friend Class frmSELECTINVOICE
             Case Else
                 ' Items read "label:   from - to". Labels such as "Year-24" and "Mar-24" contain a
                 ' dash, so the text is cut at the colon before it is split on "-".
-                returnvalue = INSTR_RT(returnvalue, ":")
-                txtDATEFROM.Text = Trim(INSTR_LF(returnvalue, "-"))
-                txtDATETO.Text = Trim(INSTR_RT(returnvalue, "-"))
+                mydatetext = INSTR_RT(mydatetext, ":")
+                txtDATEFROM.Text = Trim(INSTR_LF(mydatetext, "-"))
+                txtDATETO.Text = Trim(INSTR_RT(mydatetext, "-"))
                 DOQUERY()
         End Select
 	End Sub
@@ -35,7 +35,7 @@ Friend Class frmSELECTINVOICE
 		Me.Close()
 	End Sub
 	Private Sub cmdPRINT_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPRINT.Click
-		' The report gets data2 itself, so it prints exactly the rows currently shown.
+		' The report gets datINVOICE itself, so it prints exactly the rows currently shown.
 		Dim f As New frmPRINT()
         f.mypreview = False
         f.myreportname = "MULTIINVOICE"
@@ -48,16 +48,16 @@ Friend Class frmSELECTINVOICE
         End If
         f.mycriteria = "Date Range: " & txtDATEFROM.Text & " - " & txtDATETO.Text & " /  Customer: " & cboCUSTOMER.Text
 
-        f.dtpass = data2
+        f.dtpass = datINVOICE
         f.ShowDialog()
         f.Dispose()
 	End Sub
 	Private Sub cmdSELECT_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdSELECT.Click
         Try
-            If data2.Rows.Count > 0 Then
-                ' CurrentRowIndex indexes data2.Rows directly. This holds only because grid
+            If datINVOICE.Rows.Count > 0 Then
+                ' CurrentRowIndex indexes datINVOICE.Rows directly. This holds only because grid
                 ' sorting is disabled, which keeps grid order equal to table order.
-                g_invno = data2.Rows(DataGrid1.CurrentRowIndex).Item("InvoiceNum")
+                g_invno = datINVOICE.Rows(DataGrid1.CurrentRowIndex).Item("InvoiceNum")
                 Me.Close()
             End If
         Catch ex As Exception
@@ -68,11 +68,9 @@ Friend Class frmSELECTINVOICE
 	Private Sub frmSELECTINVOICE_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
 		Dim mycnt, myrow As Long
 		Dim myquery As String
-		Dim lpara, lpara2 As Object
+		Dim ldatefrom, ldateto As Object
 
         Dim datTEMP As New OleDb.OleDbDataAdapter("", "")
-        Dim datRow As DataRow
-        Dim datTMP As New DataTable
 
         ' Activated fires every time the form regains focus, so actwin limits the setup below to
         ' the first activation.
@@ -95,10 +93,10 @@ Friend Class frmSELECTINVOICE
         ' This adds the current year and the two before it. Each end date is one day before
         ' January 1 of the next year, so 01/01/2024 gives 12/31/2024.
         For mycnt = 0 To -2 Step -1
-            lpara = CDate("01/01/" & Year(Today) + mycnt)
-            lpara2 = Date.FromOADate(DateAdd(DateInterval.Year, 1, CDate(lpara)).ToOADate - 1)
-            cboDATE.Items.Add("Year-" & Format(lpara, "yy") & ":   " & lpara & " - " & lpara2)
-            lpara = lpara2
+            ldatefrom = CDate("01/01/" & Year(Today) + mycnt)
+            ldateto = Date.FromOADate(DateAdd(DateInterval.Year, 1, CDate(ldatefrom)).ToOADate - 1)
+            cboDATE.Items.Add("Year-" & Format(ldatefrom, "yy") & ":   " & ldatefrom & " - " & ldateto)
+            ldatefrom = ldateto
         Next mycnt
         cboDATE.Items.Add("----")
 
@@ -106,11 +104,11 @@ Friend Class frmSELECTINVOICE
         For mycnt = 0 To -24 Step -1
             ' This adds 25 months, from the current month back 24. Each end date is the day before
             ' the next month's first day, so 02/01/2024 gives 2/29/2024.
-            lpara = CDate(Month(Today) & "/01/" & Year(Today))
-            lpara = DateAdd(DateInterval.Month, mycnt, CDate(lpara))
-            lpara2 = Date.FromOADate(DateAdd(DateInterval.Month, 1, CDate(lpara)).ToOADate - 1)
-            cboDATE.Items.Add(Format(lpara, "MMM-yy") & ":   " & lpara & " - " & lpara2)
-            lpara = lpara2
+            ldatefrom = CDate(Month(Today) & "/01/" & Year(Today))
+            ldatefrom = DateAdd(DateInterval.Month, mycnt, CDate(ldatefrom))
+            ldateto = Date.FromOADate(DateAdd(DateInterval.Month, 1, CDate(ldatefrom)).ToOADate - 1)
+            cboDATE.Items.Add(Format(ldatefrom, "MMM-yy") & ":   " & ldatefrom & " - " & ldateto)
+            ldatefrom = ldateto
         Next mycnt
 
         ' Because skipflag is still True, the "All" handler sets the dates here but DOQUERY
@@ -161,9 +159,8 @@ Friend Class frmSELECTINVOICE
 	Private Sub DOQUERY()
         Dim datTEMP As New OleDb.OleDbDataAdapter("", "")
         Dim datRow As DataRow
-        Dim datTMP As New DataTable
 
-		Dim myquery, mywhere, lpara As String
+		Dim myquery, lpara As String
 		Dim lcontact_id As Long
 		Dim dblamt As Double
 		Dim cboind As Long
@@ -200,7 +197,7 @@ Friend Class frmSELECTINVOICE
         If IsDate(txtDATEFROM.Text) And IsDate(txtDATETO.Text) Then
             ' In preset mode the start must be strictly earlier than the end; equal dates mean
             ' "All". A custom range accepts equal dates, so one day can be selected.
-            If chkSPECDATE.Checked = 0 Then
+            If chkSPECDATE.Checked = False Then
                 If CDate(txtDATEFROM.Text) < CDate(txtDATETO.Text) Then
                     lpara = " INVDATE >= ? AND INVDATE <= ?"
                     myquery = myquery & " AND " & lpara
@@ -238,19 +235,19 @@ Friend Class frmSELECTINVOICE
         myquery = myquery & " ORDER BY A.INVDATE DESC,A.INVNO DESC"
 
         ' Clear keeps the columns from the previous Fill. Load removes them so the first Fill
-        ' builds them from this query's aliases. The grid lets go of data2 while it is refilled:
+        ' builds them from this query's aliases. The grid lets go of datINVOICE while it is refilled:
         ' Mono's read-only DataGrid stops selecting rows once rows come into its emptied table.
         DataGrid1.DataSource = Nothing
-        data2.Clear()
+        datINVOICE.Clear()
         datTEMP.SelectCommand.Connection.ConnectionString = g_database_name
         datTEMP.SelectCommand.CommandText = myquery
-        datTEMP.Fill(data2)
+        datTEMP.Fill(datINVOICE)
         ' Mono's read-only DataGrid throws when it takes the focus with no rows.
-        DataGrid1.Enabled = data2.Rows.Count > 0
+        DataGrid1.Enabled = datINVOICE.Rows.Count > 0
 
 		dblamt = 0
 
-        For Each datRow In data2.Rows
+        For Each datRow In datINVOICE.Rows
             ' This assumes TotalforInv is never NULL for any returned row.
             dblamt = dblamt + datRow.Item("TotalforInv")
         Next
@@ -266,7 +263,7 @@ Friend Class frmSELECTINVOICE
 
         '###################### define new style based on dtable
         dataGridTS = New DataGridTableStyle
-        ' An empty MappingName matches data2, which was created without a table name.
+        ' An empty MappingName matches datINVOICE, which was created without a table name.
         dataGridTS.MappingName = ""
         dataGridTS.RowHeadersVisible = False
         dataGridTS.AllowSorting = False
@@ -339,14 +336,14 @@ Friend Class frmSELECTINVOICE
         DataGrid1.TableStyles.Clear()
         DataGrid1.TableStyles.Add(dataGridTS)
         ' set the datagrid datasource
-        DataGrid1.DataSource = data2
+        DataGrid1.DataSource = datINVOICE
         DataGrid1.Refresh()
 
 	End Sub
     Private Sub datagrid_mydoubleclick(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            If data2.Rows.Count > 0 Then
-                g_invno = data2.Rows(DataGrid1.CurrentRowIndex).Item("InvoiceNum")
+            If datINVOICE.Rows.Count > 0 Then
+                g_invno = datINVOICE.Rows(DataGrid1.CurrentRowIndex).Item("InvoiceNum")
                 Me.Close()
             End If
         Catch ex As Exception
@@ -355,19 +352,19 @@ Friend Class frmSELECTINVOICE
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        ' WParam carries the virtual-key code; 27 is Escape.
+        ' WParam carries the virtual-key code.
         Dim KeyCode As Long = msg.WParam.ToInt32()
 
-        If KeyCode >= 65 And KeyCode <= 90 Then
+        If KeyCode >= Keys.A And KeyCode <= Keys.Z Then
 
         End If
-        If KeyCode = 32 Or KeyCode = 8 Then 'space or backspace
+        If KeyCode = Keys.Space Or KeyCode = Keys.Back Then 'space or backspace
 
         End If
-        If KeyCode = 13 Then 'return
+        If KeyCode = Keys.Enter Then 'return
 
         End If
-        If KeyCode = 27 Then
+        If KeyCode = Keys.Escape Then
             'escape
             Me.Close()
             Return True
@@ -380,8 +377,8 @@ Friend Class frmSELECTINVOICE
 		actwin = False
 		skipflag = True
 
-        data2.Clear()
-        data2.Columns.Clear()
+        datINVOICE.Clear()
+        datINVOICE.Columns.Clear()
 	End Sub
 	Private Sub txtDATEFROM_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtDATEFROM.Enter
 		txtDATEFROM.SelectionStart = 0
