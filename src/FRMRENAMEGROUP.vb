@@ -6,7 +6,6 @@ Friend Class frmRENAMEGROUP
 
     Private Sub cmdCHANGE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdCHANGE.Click
         Dim SQLSTR As String
-        Dim GROUPNAME As String
         Dim DRSELECTED As DataRow
         Dim DASELECTEDGROUP As OleDbDataAdapter
         Dim DTSELECTEDGROUP As DataTable
@@ -26,9 +25,8 @@ Friend Class frmRENAMEGROUP
         DASELECTEDGROUP.Fill(DTSELECTEDGROUP)
         ' If no row matches, nothing is saved and the form still closes.
         If DTSELECTEDGROUP.Rows.Count > 0 Then
-            GROUPNAME = txtNEWGROUPNAME.Text
             DRSELECTED = DTSELECTEDGROUP.Rows(0)
-            DRSELECTED.Item("GROUPNAME") = GROUPNAME
+            DRSELECTED.Item("GROUPNAME") = txtNEWGROUPNAME.Text
             ' The command builder must exist before Update, so the adapter gets an UPDATE
             ' statement built from the SELECT.
             DBCB = New OleDbCommandBuilder(DASELECTEDGROUP)
@@ -46,11 +44,8 @@ Friend Class frmRENAMEGROUP
     End Sub
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
 
-        Dim WPARAM As System.IntPtr = msg.WParam
-        Dim WPARAMLONG As Long
-        WPARAMLONG = WPARAM.ToInt32()
-        ' 27 is the Escape key code, so Escape closes the dialog from any control.
-        If WPARAMLONG = 27 Then
+        ' Escape closes the dialog from any control.
+        If msg.WParam.ToInt32() = Keys.Escape Then
             Me.Close()
             Return True
         End If

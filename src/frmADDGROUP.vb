@@ -33,8 +33,8 @@ Friend Class frmADDGROUP
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
-        ' 27 is the Escape key code, so Escape closes the dialog from any control.
-        If msg.WParam.ToInt32() = 27 Then
+        ' Escape closes the dialog from any control.
+        If msg.WParam.ToInt32() = Keys.Escape Then
             Me.Close()
             Return True
         End If

@@ -18,42 +18,42 @@ Public Class frmCONTACTS
     Private Sub MENU_PERSONAL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MENU_PERSONAL.Click
         MENU_PERSONAL.Checked = True 'VB6 Does this automatically, but NOT .NET
         MENU_BUSINESS.Checked = False
-        Dim LASTNAME_X, FIRSTNAME_X, HOMEPHONE_X, WORKPHONE_X, EMAILADDRESS_X, WEBADDRESS_X, COMPANY_X As Long
-        Dim start_x, y_spacing As Long
-        start_x = 30
+        Dim LASTNAME_Y, HOMEPHONE_Y, WORKPHONE_Y, EMAILADDRESS_Y, WEBADDRESS_Y, COMPANY_Y As Long
+        Dim start_y, y_spacing As Long
+        start_y = 30
         y_spacing = 22
-        LASTNAME_X = start_x + (y_spacing * 0)
-        HOMEPHONE_X = start_x + (y_spacing * 1)
-        WORKPHONE_X = start_x + (y_spacing * 2)
-        EMAILADDRESS_X = start_x + (y_spacing * 3)
-        WEBADDRESS_X = start_x + (y_spacing * 4)
-        COMPANY_X = start_x + (y_spacing * 5)
-        lblLASTNAME.Top = LASTNAME_X
-        txtLASTNAME.Top = LASTNAME_X
-        lblFIRSTNAME.Top = LASTNAME_X
-        txtFIRSTNAME.Top = LASTNAME_X
-        lblSpouse.Top = LASTNAME_X
-        txtSpouse.Top = LASTNAME_X
+        LASTNAME_Y = start_y + (y_spacing * 0)
+        HOMEPHONE_Y = start_y + (y_spacing * 1)
+        WORKPHONE_Y = start_y + (y_spacing * 2)
+        EMAILADDRESS_Y = start_y + (y_spacing * 3)
+        WEBADDRESS_Y = start_y + (y_spacing * 4)
+        COMPANY_Y = start_y + (y_spacing * 5)
+        lblLASTNAME.Top = LASTNAME_Y
+        txtLASTNAME.Top = LASTNAME_Y
+        lblFIRSTNAME.Top = LASTNAME_Y
+        txtFIRSTNAME.Top = LASTNAME_Y
+        lblSpouse.Top = LASTNAME_Y
+        txtSpouse.Top = LASTNAME_Y
         lblSpouse.Visible = True
         txtSpouse.Visible = True
-        lblHOMEPHONE.Top = HOMEPHONE_X
-        txtHOMEPHONE.Top = HOMEPHONE_X
-        lblCELLPHONE.Top = HOMEPHONE_X
-        txtCELLPHONE.Top = HOMEPHONE_X
-        lblPAGER.Top = HOMEPHONE_X
-        txtPAGER.Top = HOMEPHONE_X
-        lblWORKPHONE.Top = WORKPHONE_X
-        txtWORKPHONE.Top = WORKPHONE_X
-        lblEXTENSION.Top = WORKPHONE_X
-        txtEXTENSION.Top = WORKPHONE_X
-        lblFAXNO.Top = WORKPHONE_X
-        txtFAXNO.Top = WORKPHONE_X
-        lblEMAILADDRESS.Top = EMAILADDRESS_X
-        txtEMAILADDRESS.Top = EMAILADDRESS_X
-        lblWEBADDRESS.Top = WEBADDRESS_X
-        txtWEBADDRESS.Top = WEBADDRESS_X
-        lblCOMPANY.Top = COMPANY_X
-        txtCOMPANY.Top = COMPANY_X
+        lblHOMEPHONE.Top = HOMEPHONE_Y
+        txtHOMEPHONE.Top = HOMEPHONE_Y
+        lblCELLPHONE.Top = HOMEPHONE_Y
+        txtCELLPHONE.Top = HOMEPHONE_Y
+        lblPAGER.Top = HOMEPHONE_Y
+        txtPAGER.Top = HOMEPHONE_Y
+        lblWORKPHONE.Top = WORKPHONE_Y
+        txtWORKPHONE.Top = WORKPHONE_Y
+        lblEXTENSION.Top = WORKPHONE_Y
+        txtEXTENSION.Top = WORKPHONE_Y
+        lblFAXNO.Top = WORKPHONE_Y
+        txtFAXNO.Top = WORKPHONE_Y
+        lblEMAILADDRESS.Top = EMAILADDRESS_Y
+        txtEMAILADDRESS.Top = EMAILADDRESS_Y
+        lblWEBADDRESS.Top = WEBADDRESS_Y
+        txtWEBADDRESS.Top = WEBADDRESS_Y
+        lblCOMPANY.Top = COMPANY_Y
+        txtCOMPANY.Top = COMPANY_Y
         txtLASTNAME.TabIndex = 0
         txtFIRSTNAME.TabIndex = 1
         txtSpouse.TabIndex = 2
@@ -76,48 +76,48 @@ Public Class frmCONTACTS
     Private Sub MENU_BUSINESS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MENU_BUSINESS.Click
         MENU_PERSONAL.Checked = True 'VB6 Does this automatically, but NOT .NET
         MENU_BUSINESS.Checked = False
-        Dim LASTNAME_X, FIRSTNAME_X, HOMEPHONE_X, WORKPHONE_X, EMAILADDRESS_X, WEBADDRESS_X, COMPANY_X As Long
-        Dim start_x, y_spacing As Long
-        start_x = 30
+        Dim LASTNAME_Y, HOMEPHONE_Y, WORKPHONE_Y, EMAILADDRESS_Y, WEBADDRESS_Y, COMPANY_Y As Long
+        Dim start_y, y_spacing As Long
+        start_y = 30
         y_spacing = 22
-        COMPANY_X = start_x + (y_spacing * 0)
-        LASTNAME_X = start_x + (y_spacing * 1)
-        WORKPHONE_X = start_x + (y_spacing * 2)
-        HOMEPHONE_X = start_x + (y_spacing * 3)
-        EMAILADDRESS_X = start_x + (y_spacing * 4)
-        WEBADDRESS_X = start_x + (y_spacing * 5)
+        COMPANY_Y = start_y + (y_spacing * 0)
+        LASTNAME_Y = start_y + (y_spacing * 1)
+        WORKPHONE_Y = start_y + (y_spacing * 2)
+        HOMEPHONE_Y = start_y + (y_spacing * 3)
+        EMAILADDRESS_Y = start_y + (y_spacing * 4)
+        WEBADDRESS_Y = start_y + (y_spacing * 5)
 
         ' These lines decide the final menu state, leaving Business View checked.
         MENU_PERSONAL.Checked = False 'VB6 Does this automatically, but NOT .NET
         MENU_BUSINESS.Checked = True
-        lblLASTNAME.Top = LASTNAME_X
-        txtLASTNAME.Top = LASTNAME_X
-        lblFIRSTNAME.Top = LASTNAME_X
-        txtFIRSTNAME.Top = LASTNAME_X
+        lblLASTNAME.Top = LASTNAME_Y
+        txtLASTNAME.Top = LASTNAME_Y
+        lblFIRSTNAME.Top = LASTNAME_Y
+        txtFIRSTNAME.Top = LASTNAME_Y
         ' The spouse field is hidden in this layout but still moved to the name row, so it lines
         ' up when the individual layout shows it again.
         lblSpouse.Visible = False
         txtSpouse.Visible = False
-        lblSpouse.Top = LASTNAME_X
-        txtSpouse.Top = LASTNAME_X
-        lblHOMEPHONE.Top = HOMEPHONE_X
-        txtHOMEPHONE.Top = HOMEPHONE_X
-        lblCELLPHONE.Top = HOMEPHONE_X
-        txtCELLPHONE.Top = HOMEPHONE_X
-        lblPAGER.Top = HOMEPHONE_X
-        txtPAGER.Top = HOMEPHONE_X
-        lblWORKPHONE.Top = WORKPHONE_X
-        txtWORKPHONE.Top = WORKPHONE_X
-        lblEXTENSION.Top = WORKPHONE_X
-        txtEXTENSION.Top = WORKPHONE_X
-        lblFAXNO.Top = WORKPHONE_X
-        txtFAXNO.Top = WORKPHONE_X
-        lblEMAILADDRESS.Top = EMAILADDRESS_X
-        txtEMAILADDRESS.Top = EMAILADDRESS_X
-        lblWEBADDRESS.Top = WEBADDRESS_X
-        txtWEBADDRESS.Top = WEBADDRESS_X
-        lblCOMPANY.Top = COMPANY_X
-        txtCOMPANY.Top = COMPANY_X
+        lblSpouse.Top = LASTNAME_Y
+        txtSpouse.Top = LASTNAME_Y
+        lblHOMEPHONE.Top = HOMEPHONE_Y
+        txtHOMEPHONE.Top = HOMEPHONE_Y
+        lblCELLPHONE.Top = HOMEPHONE_Y
+        txtCELLPHONE.Top = HOMEPHONE_Y
+        lblPAGER.Top = HOMEPHONE_Y
+        txtPAGER.Top = HOMEPHONE_Y
+        lblWORKPHONE.Top = WORKPHONE_Y
+        txtWORKPHONE.Top = WORKPHONE_Y
+        lblEXTENSION.Top = WORKPHONE_Y
+        txtEXTENSION.Top = WORKPHONE_Y
+        lblFAXNO.Top = WORKPHONE_Y
+        txtFAXNO.Top = WORKPHONE_Y
+        lblEMAILADDRESS.Top = EMAILADDRESS_Y
+        txtEMAILADDRESS.Top = EMAILADDRESS_Y
+        lblWEBADDRESS.Top = WEBADDRESS_Y
+        txtWEBADDRESS.Top = WEBADDRESS_Y
+        lblCOMPANY.Top = COMPANY_Y
+        txtCOMPANY.Top = COMPANY_Y
         ' The tab order follows the new top-to-bottom order of the fields.
         txtCOMPANY.TabIndex = 0
         txtLASTNAME.TabIndex = 1
@@ -162,7 +162,7 @@ Public Class frmCONTACTS
         txtWORKPHONE.Text = ""
         txtPAGER.Text = ""
         txtFAXNO.Text = ""
-        chkSALESPERSON.CheckState = 0
+        chkSALESPERSON.CheckState = CheckState.Unchecked
         lblGROUPS.Text = ""
         If lblCONTACT_ID.Text = -1 Then
             a_groups_count = 0 'Reset group count 
@@ -238,7 +238,7 @@ Public Class frmCONTACTS
             xdr.Item("INACTIVE") = "Y"
             ' The builder only has to exist and be bound to the adapter before Update. Its
             ' variable is never read.
-            Dim XX As New OleDb.OleDbCommandBuilder(xconn)
+            Dim xbuilder As New OleDb.OleDbCommandBuilder(xconn)
             xconn.Update(dtable)
             ' After deactivation the form is cleared to a new contact.
             MENU_NEW_Click(MENU_NEW, New System.EventArgs)
@@ -269,7 +269,7 @@ Public Class frmCONTACTS
         ' At least one of last name, first name or company is required. Nothing is read or written
         ' until that holds.
         If TLEN(txtLASTNAME.Text) = 0 And TLEN(txtFIRSTNAME.Text) = 0 And TLEN(txtCOMPANY.Text) = 0 Then
-            MsgBox("Last Name, First Name, or Company field must have something entered.", 0, "Msg")
+            MsgBox("Last Name, First Name, or Company field must have something entered.", MsgBoxStyle.OkOnly, "Msg")
             txtLASTNAME.Focus()
             Exit Sub
         Else
@@ -359,7 +359,7 @@ Public Class frmCONTACTS
             If add_mode = True Then
                 dtable.Rows.Add(xdr)
             End If
-            Dim XX As New OleDb.OleDbCommandBuilder(xconn)
+            Dim xbuilder As New OleDb.OleDbCommandBuilder(xconn)
             xconn.Update(dtable)
             Dim x As Long
             If add_mode = True Then
@@ -377,13 +377,13 @@ Public Class frmCONTACTS
                         xdr.Item("CONTACT_ID") = new_contact_id
                         dtable.Rows.Add(xdr)
                     Next
-                    Dim xx2 As New OleDb.OleDbCommandBuilder(xconn)
+                    Dim xbuilder2 As New OleDb.OleDbCommandBuilder(xconn)
                     xconn.Update(dtable)
                 End If
             End If
             g_contact_id = CInt(lblCONTACT_ID.Text)
             lblcapCONTACT_ID.Text = "Contact ID: " & lblCONTACT_ID.Text
-            MsgBox("Contact Saved.", 0, "Msg")
+            MsgBox("Contact Saved.", MsgBoxStyle.OkOnly, "Msg")
         End If
     End Sub
     ''' <summary>
@@ -425,9 +425,7 @@ Public Class frmCONTACTS
             txtEMAILADDRESS.Text = FN(xdr.Item("EMAILADDRESS"))
             txtWEBADDRESS.Text = FN(xdr.Item("WEBADDRESS"))
             txtNOTES.Text = FN(xdr.Item("NOTES"))
-            Dim sp1 As Object
-            sp1 = FN(xdr.Item("SALESPERSON"))
-            If sp1 = "Y" Then
+            If FN(xdr.Item("SALESPERSON")) = "Y" Then
                 chkSALESPERSON.CheckState = System.Windows.Forms.CheckState.Checked
             Else
                 chkSALESPERSON.CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -473,12 +471,11 @@ Public Class frmCONTACTS
         Dim xdr As DataRow
         Dim dtable As New DataTable
         Dim xconn2 As New OleDb.OleDbDataAdapter("", "")
-        Dim xdr2 As DataRow
         Dim dtable2 As New DataTable
 
-        Dim y1 As Integer
+        Dim group_count As Integer
 
-        y1 = 0
+        group_count = 0
         sql = "SELECT * FROM GROUPLINK WHERE CONTACT_ID = " & lblCONTACT_ID.Text
         dtable.Clear()
         xconn.SelectCommand.Connection.ConnectionString = g_database_name
@@ -495,12 +492,12 @@ Public Class frmCONTACTS
                 xconn2.Fill(dtable2)
                 If dtable2.Rows.Count > 0 Then
                     GNAME = GNAME & dtable2.Rows(0).Item("GROUPNAME") & ", "
-                    y1 = y1 + 1
-                    a_groups(y1) = FN(dtable2.Rows(0).Item("GROUP_ID"))
+                    group_count = group_count + 1
+                    a_groups(group_count) = FN(dtable2.Rows(0).Item("GROUP_ID"))
                 End If
             Next xdr
         End If
-        a_groups_count = y1
+        a_groups_count = group_count
         ' For example, "Crew, Vendors, " trims to "Crew, Vendors," and the Mid call drops the
         ' final comma, giving "Crew, Vendors".
         GNAME = Trim(GNAME)
@@ -572,7 +569,7 @@ Public Class frmCONTACTS
             X.mycontact_id = CLng(lblCONTACT_ID.Text)
             X.ShowDialog()
         Else
-            MsgBox("Cannot print a new contact!", 0, "")
+            MsgBox("Cannot print a new contact!", MsgBoxStyle.OkOnly, "")
         End If
     End Sub
     Private Sub cmdPRINT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPRINT.Click
@@ -583,7 +580,7 @@ Public Class frmCONTACTS
             X.mycontact_id = CLng(lblCONTACT_ID.Text)
             X.ShowDialog()
         Else
-            MsgBox("Cannot print a new contact!", 0, "")
+            MsgBox("Cannot print a new contact!", MsgBoxStyle.OkOnly, "")
         End If
     End Sub
     Private Sub mnuPREVIEW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPREVIEW.Click
@@ -594,7 +591,7 @@ Public Class frmCONTACTS
             X.mycontact_id = CLng(lblCONTACT_ID.Text)
             X.ShowDialog()
         Else
-            MsgBox("Cannot print preview a new contact!", 0, "")
+            MsgBox("Cannot print preview a new contact!", MsgBoxStyle.OkOnly, "")
         End If
     End Sub
     Private Sub mnuIMPORT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuIMPORT.Click
@@ -690,7 +687,7 @@ Public Class frmCONTACTS
             X.lblContact_Id.Text = lblCONTACT_ID.Text
             X.ShowDialog()
         Else
-            MsgBox("Please select a contact!", 0, "")
+            MsgBox("Please select a contact!", MsgBoxStyle.OkOnly, "")
         End If
     End Sub
     Private Sub mnuSHOWBDAY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

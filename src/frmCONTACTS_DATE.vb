@@ -88,7 +88,7 @@ Public Class frmCONTACTS_DATE
                 wDate = New Date(iYear, cboMonth.SelectedIndex + 1, cboDay.SelectedIndex + 1)
                 dr("Special_Date") = wDate
             Else
-                wDate = New Date(Val("1800"), cboMonth.SelectedIndex + 1, cboDay.SelectedIndex + 1)
+                wDate = New Date(1800, cboMonth.SelectedIndex + 1, cboDay.SelectedIndex + 1)
                 dr("Special_Date") = wDate
             End If
         Catch ex As Exception
@@ -163,7 +163,6 @@ Public Class frmCONTACTS_DATE
 
     Private Sub cmdRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemove.Click
         Dim da As New OleDbDataAdapter("", "")
-        Dim dr As DataRow
         Dim dt As New DataTable
         Dim strSQL As String
         ' Fill is used only to run the DELETE. Until a row is picked, lblTable_Id holds -1.

@@ -20,7 +20,7 @@ Friend Class frmENVELOPE
             ' The two label options exclude each other. Unchecking the other box fires its
             ' handler, which shows the fields, but this handler runs on after it and hides them
             ' again, so the uncheck must come before the visibility lines.
-            chkPRINT_LABEL_ALL.CheckState = 0
+            chkPRINT_LABEL_ALL.CheckState = CheckState.Unchecked
             bvisible = False
         Else
             bvisible = True
@@ -38,7 +38,7 @@ Friend Class frmENVELOPE
         Dim bvisible As Boolean
 
         If chkPRINT_LABEL_ALL.CheckState = System.Windows.Forms.CheckState.Checked Then
-            chkMYCOMPANY_PRINT_LABEL.CheckState = 0
+            chkMYCOMPANY_PRINT_LABEL.CheckState = CheckState.Unchecked
             bvisible = False
         Else
             bvisible = True
@@ -60,7 +60,7 @@ Friend Class frmENVELOPE
         Dim X As New frmPRINT
         X.myreportname = IIf(optENVELOPE.Checked, "ENVELOPE", "MAILINGLABELS")
         X.myenv_name = txtNAME.Text
-        X.myenv_attention = IIf(chkSHOWATT.CheckState = 1, txtATTENTION.Text, "")
+        X.myenv_attention = IIf(chkSHOWATT.CheckState = CheckState.Checked, txtATTENTION.Text, "")
         X.myenv_address1 = txtADDRESS1.Text
         X.myenv_address2 = txtADDRESS2.Text
         X.myenv_csz = txtCSZ.Text
@@ -71,8 +71,8 @@ Friend Class frmENVELOPE
 
     Private Sub frmENVELOPE_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
         Dim dr As DataRow
-        Dim mydataset As DataTable = New DataTable
-        Dim mydata As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("", "")
+        Dim mytable As DataTable = New DataTable
+        Dim myadapter As OleDb.OleDbDataAdapter = New OleDb.OleDbDataAdapter("", "")
 
         ' Activated fires each time the form regains focus. This guard lets the fields load only
         ' once, so the user's edits are not overwritten.
@@ -85,7 +85,7 @@ Friend Class frmENVELOPE
             txtCSZ.Text = INI_GET(g_inifile, "ENVELOPE", "CSZ")
             txtATTENTION.Text = INI_GET(g_inifile, "ENVELOPE", "ATTENTION")
             ' Only "Y" checks the box; a missing or other value leaves it unchecked.
-            chkSHOWATT.CheckState = IIf(INI_GET(g_inifile, "ENVELOPE", "CHKATT") = "Y", 1, 0)
+            chkSHOWATT.CheckState = IIf(INI_GET(g_inifile, "ENVELOPE", "CHKATT") = "Y", CheckState.Checked, CheckState.Unchecked)
 
             '--set the combo box info
             cboLABEL.Items.Clear()
@@ -97,15 +97,15 @@ Friend Class frmENVELOPE
             cboENVELOPE.SelectedIndex = 0
 
             '--get contact info
-            mydataset.Clear()
+            mytable.Clear()
             ' The contact query runs after the settings load, so a matching contact replaces the
             ' last-used address. With the default ID of -1 and no row, the saved values stay.
-            mydata.SelectCommand.Connection.ConnectionString = g_database_name
-            mydata.SelectCommand.CommandText = "SELECT * FROM CONTACTS WHERE CONTACT_ID=?"
-            mydata.SelectCommand.Parameters.AddWithValue("CONTACT_ID", Val(lblCONTACT_ID.Text))
-            mydata.Fill(mydataset)
-            If mydataset.Rows.Count > 0 Then
-                dr = mydataset.Rows(0)
+            myadapter.SelectCommand.Connection.ConnectionString = g_database_name
+            myadapter.SelectCommand.CommandText = "SELECT * FROM CONTACTS WHERE CONTACT_ID=?"
+            myadapter.SelectCommand.Parameters.AddWithValue("CONTACT_ID", Val(lblCONTACT_ID.Text))
+            myadapter.Fill(mytable)
+            If mytable.Rows.Count > 0 Then
+                dr = mytable.Rows(0)
                 ' Only type "B" uses the company name and an attention line; any other type is
                 ' printed as a person and the attention line is cleared.
                 Select Case FN(dr("TYPE"))
@@ -137,7 +137,7 @@ Friend Class frmENVELOPE
     End Sub
 
     Private Sub frmENVELOPE_Closed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Closed
-        INI_SAVE(g_inifile, "ENVELOPE", "CHKATT", IIf(chkSHOWATT.CheckState = 1, "Y", "N"))
+        INI_SAVE(g_inifile, "ENVELOPE", "CHKATT", IIf(chkSHOWATT.CheckState = CheckState.Checked, "Y", "N"))
         INI_SAVE(g_inifile, "ENVELOPE", "NAME", txtNAME.Text)
         INI_SAVE(g_inifile, "ENVELOPE", "ADDRESS1", txtADDRESS1.Text)
         INI_SAVE(g_inifile, "ENVELOPE", "ADDRESS2", txtADDRESS2.Text)
@@ -150,9 +150,9 @@ Friend Class frmENVELOPE
             chkMYCOMPANY_PRINT_LABEL.Enabled = False
             ' Unchecking both boxes here fires their handlers, which makes the address fields
             ' visible again.
-            chkMYCOMPANY_PRINT_LABEL.CheckState = 0
+            chkMYCOMPANY_PRINT_LABEL.CheckState = CheckState.Unchecked
             chkPRINT_LABEL_ALL.Enabled = False
-            chkPRINT_LABEL_ALL.CheckState = 0
+            chkPRINT_LABEL_ALL.CheckState = CheckState.Unchecked
         End If
     End Sub
 

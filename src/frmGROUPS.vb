@@ -15,20 +15,20 @@ Friend Class frmGROUPS
 
 
         Dim J As Long, cmd As OleDb.OleDbCommandBuilder
-        Dim cmdSELECT As New OleDb.OleDbDataAdapter("", "")
-        Dim dtrVIEW, dtrROW As DataRow
+        Dim daGROUPLINK As New OleDb.OleDbDataAdapter("", "")
+        Dim dtrROW As DataRow
         Dim tblVIEW As New DataTable
-        Dim cmdGROUPS As New OleDb.OleDbDataAdapter("", "")
+        Dim daGROUPS As New OleDb.OleDbDataAdapter("", "")
         Dim tblGROUPS As New DataTable
 
 
         'FIRST, DELETE ALL PREVIOUS LINKS
         tblVIEW.Clear()
-        cmdSELECT.SelectCommand.Connection.ConnectionString = g_database_name
-        cmdSELECT.SelectCommand.CommandText = "SELECT * FROM GROUPLINK WHERE CONTACT_ID=?"
+        daGROUPLINK.SelectCommand.Connection.ConnectionString = g_database_name
+        daGROUPLINK.SelectCommand.CommandText = "SELECT * FROM GROUPLINK WHERE CONTACT_ID=?"
         ' OLE DB binds parameters by position, so the "?" name is not used.
-        cmdSELECT.SelectCommand.Parameters.AddWithValue("?", CDbl(lblCONTACT_ID.Text))
-        cmdSELECT.Fill(tblVIEW)
+        daGROUPLINK.SelectCommand.Parameters.AddWithValue("?", CDbl(lblCONTACT_ID.Text))
+        daGROUPLINK.Fill(tblVIEW)
 
 
         If tblVIEW.Rows.Count > 0 Then
@@ -45,13 +45,13 @@ Friend Class frmGROUPS
             For J = 0 To .Items.Count - 1
                 If .GetItemChecked(J) Then
                     tblGROUPS.Clear()
-                    cmdGROUPS.SelectCommand.Connection.ConnectionString = g_database_name
-                    cmdGROUPS.SelectCommand.CommandText = "SELECT * FROM GROUPS WHERE GROUPNAME=?"
+                    daGROUPS.SelectCommand.Connection.ConnectionString = g_database_name
+                    daGROUPS.SelectCommand.CommandText = "SELECT * FROM GROUPS WHERE GROUPNAME=?"
                     ' The adapter is reused for every ticked item, so old parameters must be
                     ' cleared first or they pile up.
-                    cmdGROUPS.SelectCommand.Parameters.Clear()
-                    cmdGROUPS.SelectCommand.Parameters.AddWithValue("?", .Items.Item(J))
-                    cmdGROUPS.Fill(tblGROUPS)
+                    daGROUPS.SelectCommand.Parameters.Clear()
+                    daGROUPS.SelectCommand.Parameters.AddWithValue("?", .Items.Item(J))
+                    daGROUPS.Fill(tblGROUPS)
 
                     ' If no group has this name, the tick is dropped. If several do, only the
                     ' first GROUP_ID is linked.
@@ -67,8 +67,8 @@ Friend Class frmGROUPS
 
         ' The builder must exist before Update so it can generate DELETE and INSERT from the
         ' SELECT. One Update sends the deletions and the new links together.
-        cmd = New OleDb.OleDbCommandBuilder(cmdSELECT)
-        cmdSELECT.Update(tblVIEW)
+        cmd = New OleDb.OleDbCommandBuilder(daGROUPLINK)
+        daGROUPLINK.Update(tblVIEW)
 
         Me.Close()
     End Sub
@@ -85,15 +85,15 @@ Friend Class frmGROUPS
 	End Sub
 	
 	Private Sub REFRESH_GROUPS()
-        Dim cmdGROUPS As New OleDb.OleDbDataAdapter("", "")
+        Dim daGROUPS As New OleDb.OleDbDataAdapter("", "")
         Dim dtrROW As DataRow
         Dim tblGROUPS As New DataTable
 
 
         tblGROUPS.Clear()
-        cmdGROUPS.SelectCommand.Connection.ConnectionString = g_database_name
-		cmdGROUPS.SelectCommand.CommandText = "SELECT * FROM GROUPS ORDER BY GROUPNAME"
-		cmdGROUPS.Fill(tblGROUPS)
+        daGROUPS.SelectCommand.Connection.ConnectionString = g_database_name
+		daGROUPS.SelectCommand.CommandText = "SELECT * FROM GROUPS ORDER BY GROUPNAME"
+		daGROUPS.Fill(tblGROUPS)
 		
 		
 		lstGROUPS.Items.Clear()
@@ -107,38 +107,38 @@ Friend Class frmGROUPS
 	
 	Private Sub SELECT_GROUPS()
 		
-        Dim J As Long, cmdSELECT As New OleDb.OleDbDataAdapter("", "")
-        Dim cmdGROUPS As New OleDb.OleDbDataAdapter("", "")
+        Dim J As Long, daGROUPLINK As New OleDb.OleDbDataAdapter("", "")
+        Dim daGROUPS As New OleDb.OleDbDataAdapter("", "")
         Dim dtrVIEW, dtrROW As DataRow
         Dim tblGROUPS As New DataTable
         Dim tblVIEW As New DataTable
 		
-		Dim ORDER_ID As Long
+		Dim GROUP_ID As Long
 		Dim SQL As Object
 		
         tblGROUPS.Clear()
-        cmdGROUPS.SelectCommand.Connection.ConnectionString = g_database_name
-		cmdGROUPS.SelectCommand.CommandText = "SELECT * FROM GROUPS ORDER BY GROUPNAME"
-		cmdGROUPS.Fill(tblGROUPS)
+        daGROUPS.SelectCommand.Connection.ConnectionString = g_database_name
+		daGROUPS.SelectCommand.CommandText = "SELECT * FROM GROUPS ORDER BY GROUPNAME"
+		daGROUPS.Fill(tblGROUPS)
 		
 		SQL = "SELECT * FROM GROUPLINK WHERE CONTACT_ID=?"
 		
 		'READ DATA BASED UPON SQL STRING
 		tblVIEW.Clear()
-        cmdSELECT.SelectCommand.Connection.ConnectionString = g_database_name
-		cmdSELECT.SelectCommand.CommandText = SQL
-		cmdSELECT.SelectCommand.Parameters.AddWithValue("?", CDbl(lblCONTACT_ID.Text))
-		cmdSELECT.Fill(tblVIEW)
+        daGROUPLINK.SelectCommand.Connection.ConnectionString = g_database_name
+		daGROUPLINK.SelectCommand.CommandText = SQL
+		daGROUPLINK.SelectCommand.Parameters.AddWithValue("?", CDbl(lblCONTACT_ID.Text))
+		daGROUPLINK.Fill(tblVIEW)
 		
 		'iterate through recordset for group links
 		J = 0
 		' J counts rows in the same ORDER BY GROUPNAME order REFRESH_GROUPS used to fill the list,
 		' so row J is list item J. Changing either query's order ticks the wrong groups.
 		For Each dtrROW In tblGROUPS.Rows
-			ORDER_ID = CLng(dtrROW("GROUP_ID"))
+			GROUP_ID = CLng(dtrROW("GROUP_ID"))
 			
 			For Each dtrVIEW In tblVIEW.Rows
-				If dtrVIEW("GROUP_ID") = ORDER_ID Then lstGROUPS.SetItemChecked(J, True)
+				If dtrVIEW("GROUP_ID") = GROUP_ID Then lstGROUPS.SetItemChecked(J, True)
 			Next dtrVIEW
 			J = J + 1
 		Next dtrROW
@@ -155,30 +155,29 @@ Friend Class frmGROUPS
 	End Sub
 	
 	Public Sub MENU_DELETE_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU_DELETE.Click
-        Dim dtrROW As DataRow
-        Dim cmdGROUP As New OleDb.OleDbDataAdapter("", "")
+        Dim daGROUP As New OleDb.OleDbDataAdapter("", "")
 		
 		
 		Dim GROUPNAME As String
-        Dim ORDER_ID As Long
+        Dim GROUP_ID As Long
         Dim tblGROUP As New DataTable
 		
 		If lstGROUPS.SelectedIndex < 0 Then Exit Sub
 		
 		tblGROUP.Clear()
-        cmdGROUP.SelectCommand.Connection.ConnectionString = g_database_name
-		cmdGROUP.SelectCommand.CommandText = "SELECT * FROM GROUPS ORDER BY GROUPNAME"
-		cmdGROUP.Fill(tblGROUP)
+        daGROUP.SelectCommand.Connection.ConnectionString = g_database_name
+		daGROUP.SelectCommand.CommandText = "SELECT * FROM GROUPS ORDER BY GROUPNAME"
+		daGROUP.Fill(tblGROUP)
 		
 		GROUPNAME = lstGROUPS.Text
 		' SelectedIndex picks the GROUP_ID only because this query sorts exactly as the list was
 		' filled.
-		ORDER_ID = CLng(tblGROUP.Rows(lstGROUPS.SelectedIndex)("GROUP_ID"))
+		GROUP_ID = CLng(tblGROUP.Rows(lstGROUPS.SelectedIndex)("GROUP_ID"))
 		
-		If MsgBox("Delete Group '" & GROUPNAME & "'?", vbYesNo, "Msg: " & ORDER_ID) = MsgBoxResult.Yes Then
+		If MsgBox("Delete Group '" & GROUPNAME & "'?", vbYesNo, "Msg: " & GROUP_ID) = MsgBoxResult.Yes Then
 			' Links go first so no GROUPLINK row is left pointing at a removed group.
-			DELETE_FROM_TABLE("GROUPLINK", "GROUP_ID", ORDER_ID)
-			DELETE_FROM_TABLE("GROUPS", "GROUP_ID", ORDER_ID)
+			DELETE_FROM_TABLE("GROUPLINK", "GROUP_ID", GROUP_ID)
+			DELETE_FROM_TABLE("GROUPS", "GROUP_ID", GROUP_ID)
 			
 			REFRESH_GROUPS()
 			SELECT_GROUPS()
@@ -186,22 +185,21 @@ Friend Class frmGROUPS
 	End Sub
 	
 	Public Sub MENU_RENAME_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MENU_RENAME.Click
-		Dim RTN As Long
+		Dim SEL_INDEX As Long
         Dim tblGROUP As New DataTable
-		Dim dtrROW As DataRow
-        Dim cmdGROUP As New OleDb.OleDbDataAdapter("", "")
+        Dim daGROUP As New OleDb.OleDbDataAdapter("", "")
 		Dim frm As New frmRENAMEGROUP
 		
-		RTN = lstGROUPS.SelectedIndex
-		If RTN < 0 Then Exit Sub
+		SEL_INDEX = lstGROUPS.SelectedIndex
+		If SEL_INDEX < 0 Then Exit Sub
 		
 		tblGROUP.Clear()
-        cmdGROUP.SelectCommand.Connection.ConnectionString = g_database_name
-		cmdGROUP.SelectCommand.CommandText = "SELECT * FROM GROUPS WHERE GROUPNAME = ?"
-		cmdGROUP.SelectCommand.Parameters.AddWithValue("?", lstGROUPS.Items(RTN))
-		cmdGROUP.Fill(tblGROUP)
+        daGROUP.SelectCommand.Connection.ConnectionString = g_database_name
+		daGROUP.SelectCommand.CommandText = "SELECT * FROM GROUPS WHERE GROUPNAME = ?"
+		daGROUP.SelectCommand.Parameters.AddWithValue("?", lstGROUPS.Items(SEL_INDEX))
+		daGROUP.Fill(tblGROUP)
 		
-		frm.lblGROUPNAME.Text = lstGROUPS.Items(RTN)
+		frm.lblGROUPNAME.Text = lstGROUPS.Items(SEL_INDEX)
 		' Rows(0) needs at least one group still named as listed.
 		frm.lblGROUP_ID.Text = tblGROUP.Rows(0)("GROUP_ID")
 		frm.ShowDialog()

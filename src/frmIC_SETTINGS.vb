@@ -42,13 +42,13 @@ Friend Class frmIC_SETTINGS
         g_my_companylogo = txtCOMPANY_LOGO.Text
         g_my_businessphone = txtMY_BUSINESSPHONE.Text
         g_my_areacode = txtAREACODE.Text
-        ' CheckState 1 is Checked; any other state, including Indeterminate (2), is saved as "N".
-        g_hide_icpro_on_start = IIf(chkHIDE_ICPRO_ON_START.CheckState = 1, "Y", "N")
-        g_autopopup_timeclock = IIf(chkAUTOMATICALLY_POPUP_TC.CheckState = 1, "Y", "N")
-        g_exit_timeclock_when_clockout = IIf(chkEXIT_TIMECLOCK_WHEN_CLOCKOUT.CheckState = 1, "Y", "N")
-        g_exit_icpro_when_clockout = IIf(chkEXIT_ICPRO_WHEN_CLOCKOUT.CheckState = 1, "Y", "N")
-        g_quit_icpro_when_closingtc = IIf(chkQUIT_ICPRO_WHEN_CLOSINGTC.CheckState = 1, "Y", "N")
-        g_formatcontactfields = IIf(chkAutoFormatContact.CheckState = 1, "Y", "N")
+        ' Only Checked is saved as "Y"; any other state, including Indeterminate, is saved as "N".
+        g_hide_icpro_on_start = IIf(chkHIDE_ICPRO_ON_START.CheckState = CheckState.Checked, "Y", "N")
+        g_autopopup_timeclock = IIf(chkAUTOMATICALLY_POPUP_TC.CheckState = CheckState.Checked, "Y", "N")
+        g_exit_timeclock_when_clockout = IIf(chkEXIT_TIMECLOCK_WHEN_CLOCKOUT.CheckState = CheckState.Checked, "Y", "N")
+        g_exit_icpro_when_clockout = IIf(chkEXIT_ICPRO_WHEN_CLOCKOUT.CheckState = CheckState.Checked, "Y", "N")
+        g_quit_icpro_when_closingtc = IIf(chkQUIT_ICPRO_WHEN_CLOSINGTC.CheckState = CheckState.Checked, "Y", "N")
+        g_formatcontactfields = IIf(chkAutoFormatContact.CheckState = CheckState.Checked, "Y", "N")
 
         INI_SAVE(g_inifile, "MYCOMPANY", "COMPANY_NAME", g_my_company)
         INI_SAVE(g_inifile, "MYCOMPANY", "ADDRESS", g_my_address)
@@ -123,12 +123,12 @@ Friend Class frmIC_SETTINGS
         txtMY_BUSINESSPHONE.Text = g_my_businessphone
         txtAREACODE.Text = g_my_areacode
         ' Only an exact "Y" shows as checked, so a missing or blank key appears unchecked.
-        chkHIDE_ICPRO_ON_START.CheckState = IIf(g_hide_icpro_on_start = "Y", 1, 0)
-        chkAUTOMATICALLY_POPUP_TC.CheckState = IIf(g_autopopup_timeclock = "Y", 1, 0)
-        chkEXIT_ICPRO_WHEN_CLOCKOUT.CheckState = IIf(g_exit_icpro_when_clockout = "Y", 1, 0)
-        chkEXIT_TIMECLOCK_WHEN_CLOCKOUT.CheckState = IIf(g_exit_timeclock_when_clockout = "Y", 1, 0)
-        chkQUIT_ICPRO_WHEN_CLOSINGTC.CheckState = IIf(g_quit_icpro_when_closingtc = "Y", 1, 0)
-        chkAutoFormatContact.CheckState = IIf(g_formatcontactfields = "Y", 1, 0)
+        chkHIDE_ICPRO_ON_START.CheckState = IIf(g_hide_icpro_on_start = "Y", CheckState.Checked, CheckState.Unchecked)
+        chkAUTOMATICALLY_POPUP_TC.CheckState = IIf(g_autopopup_timeclock = "Y", CheckState.Checked, CheckState.Unchecked)
+        chkEXIT_ICPRO_WHEN_CLOCKOUT.CheckState = IIf(g_exit_icpro_when_clockout = "Y", CheckState.Checked, CheckState.Unchecked)
+        chkEXIT_TIMECLOCK_WHEN_CLOCKOUT.CheckState = IIf(g_exit_timeclock_when_clockout = "Y", CheckState.Checked, CheckState.Unchecked)
+        chkQUIT_ICPRO_WHEN_CLOSINGTC.CheckState = IIf(g_quit_icpro_when_closingtc = "Y", CheckState.Checked, CheckState.Unchecked)
+        chkAutoFormatContact.CheckState = IIf(g_formatcontactfields = "Y", CheckState.Checked, CheckState.Unchecked)
         txtDATABASE_PATH.Text = g_access_mdb
 
         ' The globals are reloaded from the configuration file after the controls are filled.
@@ -157,12 +157,10 @@ Friend Class frmIC_SETTINGS
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As System.Windows.Forms.Message, ByVal keyData As System.Windows.Forms.Keys) As Boolean
-        Dim i As Long
         ' Close the form on ESCAPE
-        i = msg.WParam.ToInt32
         ' Escape closes the form without saving, the same as Cancel. Returning True marks the key
         ' as handled.
-        If i = System.Windows.Forms.Keys.Escape Then
+        If msg.WParam.ToInt32 = System.Windows.Forms.Keys.Escape Then
             Me.Close()
             Return True
         Else

@@ -27,11 +27,11 @@ Friend Class frmIMPORT
         Dim i As Integer
 
         If txtFILE.Text.Trim = "" Or Not System.IO.File.Exists(txtFILE.Text) Then
-            MsgBox("Please select a file to import.", 0, "Import")
+            MsgBox("Please select a file to import.", MsgBoxStyle.OkOnly, "Import")
             Exit Sub
         End If
         If txtBATCH.Text.Trim = "" Then
-            MsgBox("Please type in a batch name.", 0, "Import")
+            MsgBox("Please type in a batch name.", MsgBoxStyle.OkOnly, "Import")
             txtBATCH.Focus()
             Exit Sub
         End If
@@ -88,9 +88,9 @@ Friend Class frmIMPORT
             End While
         End Using
 
-        Dim xx As New OleDbCommandBuilder(xconn)
+        Dim xbuilder As New OleDbCommandBuilder(xconn)
         xconn.Update(dtable)
-        MsgBox(dtable.Rows.Count & " contact(s) imported.", 0, "Import")
+        MsgBox(dtable.Rows.Count & " contact(s) imported.", MsgBoxStyle.OkOnly, "Import")
     End Sub
 
     Private Sub cmdCLOSE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCLOSE.Click
@@ -98,8 +98,8 @@ Friend Class frmIMPORT
     End Sub
 
     Protected Overrides Function ProcessCmdKey(ByRef msg As Message, ByVal keyData As Keys) As Boolean
-        ' 27 is the Escape key code, so Escape closes the dialog from any control.
-        If msg.WParam.ToInt32() = 27 Then
+        ' Escape closes the dialog from any control.
+        If msg.WParam.ToInt32() = Keys.Escape Then
             Me.Close()
             Return True
         End If
