@@ -73,7 +73,7 @@ Public Class frmSELECTCONTACT
     ''' GROUPS.GROUPTYPE.
     ''' </summary>
     Private Sub SET_VIEW_TYPE(ByVal p_type As String)
-        Dim c As String
+        Dim sSQL As String
 
         If p_type = "P" Then
             Me.MENU_BUSINESS.Checked = False
@@ -95,8 +95,8 @@ Public Class frmSELECTCONTACT
         l_type = p_type
 
         'save the change for the group
-        c = "UPDATE GROUPS SET GROUPTYPE='" & p_type & "' WHERE GROUPNAME='" & Replace(l_group, "'", "''") & "'"
-        execute_sql(c)
+        sSQL = "UPDATE GROUPS SET GROUPTYPE='" & p_type & "' WHERE GROUPNAME='" & Replace(l_group, "'", "''") & "'"
+        execute_sql(sSQL)
 
         ' Reload so a later MENU_GROUP_CLICK reads the GROUPTYPE that was just written.
         LOAD_GROUP_FROM_DB()
@@ -129,7 +129,7 @@ Public Class frmSELECTCONTACT
     End Sub
 
     Private Sub frmSELECTCONTACT_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim g_mnu(1) As System.Windows.Forms.MenuItem
+        Dim grp_mnu(1) As System.Windows.Forms.MenuItem
         Dim i_mnu(1) As System.Windows.Forms.MenuItem
 
         Dim i, id As Integer
@@ -148,34 +148,34 @@ Public Class frmSELECTCONTACT
 
 
         'ALL GROUPS
-        g_mnu(0) = New System.Windows.Forms.MenuItem
-        g_mnu(0).Text = "*All Groups"
-        g_mnu(0).Checked = True
-        g_mnu(0).Index = -1
-        AddHandler g_mnu(0).Click, AddressOf MENU_GROUP_CLICK
-        Me.mnuGROUPS.MenuItems.Add(g_mnu(0))
+        grp_mnu(0) = New System.Windows.Forms.MenuItem
+        grp_mnu(0).Text = "*All Groups"
+        grp_mnu(0).Checked = True
+        grp_mnu(0).Index = -1
+        AddHandler grp_mnu(0).Click, AddressOf MENU_GROUP_CLICK
+        Me.mnuGROUPS.MenuItems.Add(grp_mnu(0))
 
         ' Menu order is "*All Groups", then one item per GROUPS row, then "*Not Grouped".
         ' MENU_GROUP_CLICK depends on this layout.
         If dtGroups.Rows.Count > 0 Then
             For i = 0 To dtGroups.Rows.Count - 1
-                ReDim g_mnu(i + 1)
-                g_mnu(i + 1) = New System.Windows.Forms.MenuItem
+                ReDim grp_mnu(i + 1)
+                grp_mnu(i + 1) = New System.Windows.Forms.MenuItem
 
-                g_mnu(i + 1).Text = dtGroups.Rows(i).Item("GROUPNAME")
-                g_mnu(i + 1).Checked = False
-                AddHandler g_mnu(i + 1).Click, AddressOf MENU_GROUP_CLICK
-                Me.mnuGROUPS.MenuItems.Add(g_mnu(i + 1))
+                grp_mnu(i + 1).Text = dtGroups.Rows(i).Item("GROUPNAME")
+                grp_mnu(i + 1).Checked = False
+                AddHandler grp_mnu(i + 1).Click, AddressOf MENU_GROUP_CLICK
+                Me.mnuGROUPS.MenuItems.Add(grp_mnu(i + 1))
             Next
         End If
 
         'NO GROUP
-        ReDim g_mnu(dtGroups.Rows.Count + 1)
-        g_mnu(dtGroups.Rows.Count + 1) = New System.Windows.Forms.MenuItem
-        g_mnu(dtGroups.Rows.Count + 1).Text = "*Not Grouped"
-        g_mnu(dtGroups.Rows.Count + 1).Checked = False
-        AddHandler g_mnu(dtGroups.Rows.Count + 1).Click, AddressOf MENU_GROUP_CLICK
-        Me.mnuGROUPS.MenuItems.Add(g_mnu(dtGroups.Rows.Count + 1))
+        ReDim grp_mnu(dtGroups.Rows.Count + 1)
+        grp_mnu(dtGroups.Rows.Count + 1) = New System.Windows.Forms.MenuItem
+        grp_mnu(dtGroups.Rows.Count + 1).Text = "*Not Grouped"
+        grp_mnu(dtGroups.Rows.Count + 1).Checked = False
+        AddHandler grp_mnu(dtGroups.Rows.Count + 1).Click, AddressOf MENU_GROUP_CLICK
+        Me.mnuGROUPS.MenuItems.Add(grp_mnu(dtGroups.Rows.Count + 1))
 
 
 
@@ -246,7 +246,7 @@ Public Class frmSELECTCONTACT
         ' The caption is taken from the text after the first "Text:" in the MenuItem's ToString.
         Dim t As Integer = InStr(ugrp, "Text:")
 
-        Dim gid As Long = -1
+        Dim grp_row As Long = -1
 
 
         egrp = Trim(Mid(ugrp, t + 5, Len(ugrp)))
@@ -261,7 +261,7 @@ Public Class frmSELECTCONTACT
                     ' Position 0 is "*All Groups", so it gives -1. Positions 1..n give GROUPS rows
                     ' 0..n-1, and "*Not Grouped" gives n. A caption matching nothing leaves -1 and
                     ' is treated as All Groups.
-                    gid = t - 1
+                    grp_row = t - 1
 
                 Else
                     Me.mnuGROUPS.MenuItems(t).Checked = False
@@ -269,15 +269,15 @@ Public Class frmSELECTCONTACT
             Next t
         End If
 
-        Select Case gid
+        Select Case grp_row
             Case -1
                 l_type = INI_GET(g_inifile, "CONFIG", "ALL_GROUPS", "P")
-            ' Case -1 is tested first, so with no groups "*Not Grouped" (gid 0) still reaches this
+            ' Case -1 is tested first, so with no groups "*Not Grouped" (grp_row 0) still reaches this
             ' case.
             Case dtGroups.Rows.Count
                 l_type = INI_GET(g_inifile, "CONFIG", "NOT_GROUPED", "P")
             Case Else
-                l_type = FN(dtGroups.Rows(gid).Item("GROUPTYPE"))
+                l_type = FN(dtGroups.Rows(grp_row).Item("GROUPTYPE"))
         End Select
 
         INI_SAVE(g_inifile, "CONFIG", "DEFAULTGROUP", egrp)
@@ -309,11 +309,11 @@ Public Class frmSELECTCONTACT
 
     Private Sub GENERATE_QUERY(ByVal p_keycode As Long, ByVal p_force As Boolean)
 
-        Dim my_query, q_type As String
-        Dim my_cnt_query, my_group_query, q_sa As String
+        Dim my_query, q_caption As String
+        Dim my_business_query, my_personal_query, q_from As String
 
         Dim sid As Long
-        Dim cny, cnb As Long
+        Dim cnt_business, cnt_personal As Long
 
 
         Dim dadapter As OleDbDataAdapter
@@ -326,7 +326,7 @@ Public Class frmSELECTCONTACT
         ' A name with no GROUPS row, such as "*Not Grouped" or an import batch, queries CONTACTS
         ' alone without the GROUPLINK join.
         If l_group = "*All Groups" Then
-            q_sa = "CONTACTS"
+            q_from = "CONTACTS"
             gSQL = ""
 
         Else
@@ -341,11 +341,11 @@ Public Class frmSELECTCONTACT
 
             If dt.Rows.Count > 0 Then
                 sid = dt.Rows(0).Item("GROUP_ID")
-                q_sa = "CONTACTS,GROUPLINK"
+                q_from = "CONTACTS,GROUPLINK"
                 gSQL = " AND CONTACTS.CONTACT_ID=GROUPLINK.CONTACT_ID"
                 gSQL = gSQL & " AND GROUPLINK.GROUP_ID=" & sid
             Else
-                q_sa = "CONTACTS"
+                q_from = "CONTACTS"
                 gSQL = ""
             End If
 
@@ -354,33 +354,33 @@ Public Class frmSELECTCONTACT
         ' Picks the type with more contacts. Type "A" counts on both sides, and a tie gives "B".
         ' Example: 12 P, 30 B and 5 A give 17 against 35, so the result is "B".
         If p_force = True Then
-            my_group_query = "SELECT COUNT(*) AS CNT FROM " & q_sa & " WHERE"
-            my_group_query = my_group_query & " CONTACTS.TYPE IN ('P','A')"
-            my_group_query += gSQL
-            my_group_query = my_group_query & " AND CONTACTS.INACTIVE <> 'Y' "
+            my_personal_query = "SELECT COUNT(*) AS CNT FROM " & q_from & " WHERE"
+            my_personal_query = my_personal_query & " CONTACTS.TYPE IN ('P','A')"
+            my_personal_query += gSQL
+            my_personal_query = my_personal_query & " AND CONTACTS.INACTIVE <> 'Y' "
 
             dt.Clear()
             dadapter.SelectCommand.Connection.ConnectionString = g_database_name
-            dadapter.SelectCommand.CommandText = my_group_query
+            dadapter.SelectCommand.CommandText = my_personal_query
             dadapter.Fill(dt)
 
-            cnb = dt.Rows(0).Item("CNT")
+            cnt_personal = dt.Rows(0).Item("CNT")
 
 
-            my_cnt_query = "SELECT COUNT(*) AS CNT FROM " & q_sa & " WHERE"
-            my_cnt_query = my_cnt_query & " CONTACTS.TYPE IN ('B','A')"
-            my_cnt_query += gSQL
-            my_cnt_query = my_cnt_query & " AND CONTACTS.INACTIVE <> 'Y' "
+            my_business_query = "SELECT COUNT(*) AS CNT FROM " & q_from & " WHERE"
+            my_business_query = my_business_query & " CONTACTS.TYPE IN ('B','A')"
+            my_business_query += gSQL
+            my_business_query = my_business_query & " AND CONTACTS.INACTIVE <> 'Y' "
 
             dt.Clear()
             dadapter.SelectCommand.Connection.ConnectionString = g_database_name
-            dadapter.SelectCommand.CommandText = my_cnt_query
+            dadapter.SelectCommand.CommandText = my_business_query
             dadapter.Fill(dt)
 
 
-            cny = dt.Rows(0).Item("CNT")
+            cnt_business = dt.Rows(0).Item("CNT")
 
-            If cnb > cny Then
+            If cnt_personal > cnt_business Then
                 l_type = "P"
             Else
                 l_type = "B"
@@ -391,29 +391,29 @@ Public Class frmSELECTCONTACT
 
         'PERSONAL
         If l_type = "P" Then
-            q_type = "Select Contact - " & l_group & " (Individual)"
+            q_caption = "Select Contact - " & l_group & " (Individual)"
             Me.MENU_PERSONAL.Checked = True
             Me.MENU_BUSINESS.Checked = False
         End If
 
         'BUSINESS
         If l_type = "B" Then
-            q_type = "Select Contact - " & l_group & " (Business)"
+            q_caption = "Select Contact - " & l_group & " (Business)"
             Me.MENU_PERSONAL.Checked = False
             Me.MENU_BUSINESS.Checked = True
         End If
 
         'IMPORTED
         If l_type = "I" Then
-            q_type = "Select Contact - " & l_group & " (Imported)"
+            q_caption = "Select Contact - " & l_group & " (Imported)"
             Me.MENU_PERSONAL.Checked = False
             Me.MENU_BUSINESS.Checked = True
         End If
 
-        Me.Text = q_type
+        Me.Text = q_caption
 
         Dim q_sort As String
-        Dim w_sort As String
+        Dim w_type As String
 
         Dim MyTableStyle As DataGridTableStyle
         Dim TextCol As DataGridTextBoxColumn
@@ -434,23 +434,23 @@ Public Class frmSELECTCONTACT
 
         Select Case l_type
             Case "P"
-                w_sort = w_sort & " AND CONTACTS.TYPE IN ('P','A')"
+                w_type = w_type & " AND CONTACTS.TYPE IN ('P','A')"
                 q_sort = "ORDER BY LASTNAME"
             Case "B"
-                w_sort = w_sort & " AND CONTACTS.TYPE IN ('B','A')"
+                w_type = w_type & " AND CONTACTS.TYPE IN ('B','A')"
                 q_sort = "ORDER BY COMPANY"
             Case "I"
                 ' This is the only "?" in the text. It appears once in both the count query and
                 ' the row query, and the parameter added below binds to it.
                 gSQL = gSQL & " AND CONTACTS.IMPORTBATCH=?"
                 dadapter.SelectCommand.Parameters.Add("IMPORTBATCH", OleDbType.VarWChar).Value = l_group
-                w_sort = w_sort & " AND CONTACTS.TYPE IN ('P','B','A')"
+                w_type = w_type & " AND CONTACTS.TYPE IN ('P','B','A')"
                 q_sort = "ORDER BY COMPANY"
         End Select
 
         ' Key codes 65-90 are A-Z, so Chr gives the first letter. Example: 77 gives LIKE "M%".
         ' Individuals are filtered on LASTNAME; businesses and imports on COMPANY.
-        If p_keycode >= 65 And p_keycode <= 90 Then
+        If p_keycode >= Keys.A And p_keycode <= Keys.Z Then
             If l_type = "P" Then
                 my_query = my_query & " CONTACTS.LASTNAME LIKE " & """" & Chr(p_keycode) & "%" & """"
             Else
@@ -465,9 +465,9 @@ Public Class frmSELECTCONTACT
 
         ' The clause order must stay: letter filter, type filter, group join, inactive filter,
         ' then ORDER BY last.
-        i_SELECT_COUNT = "SELECT COUNT(*) AS CNT FROM " & q_sa & " WHERE"
+        i_SELECT_COUNT = "SELECT COUNT(*) AS CNT FROM " & q_from & " WHERE"
         i_SELECT_COUNT = i_SELECT_COUNT & my_query
-        i_SELECT_COUNT = i_SELECT_COUNT & w_sort
+        i_SELECT_COUNT = i_SELECT_COUNT & w_type
         i_SELECT_COUNT = i_SELECT_COUNT & gSQL
         i_SELECT_COUNT = i_SELECT_COUNT & " AND CONTACTS.INACTIVE <> 'Y' "
 
@@ -479,9 +479,9 @@ Public Class frmSELECTCONTACT
         ' The label shows the full match count, while the grid below is cut to five rows.
         Me.lblCNT.Text = dt.Rows(0).Item("CNT")
 
-        i_SELECT = "SELECT * FROM " & q_sa & " WHERE"
+        i_SELECT = "SELECT * FROM " & q_from & " WHERE"
         i_SELECT = i_SELECT & my_query
-        i_SELECT = i_SELECT & w_sort
+        i_SELECT = i_SELECT & w_type
         i_SELECT = i_SELECT & gSQL
         i_SELECT = i_SELECT & " AND CONTACTS.INACTIVE <> 'Y' "
         i_SELECT = i_SELECT & q_sort
@@ -618,10 +618,10 @@ Public Class frmSELECTCONTACT
 
         myDT = Me.DataGrid1.DataSource
         For I = 0 To myDT.Columns.Count - 1
-            If myDT.Columns(I).ColumnName.ToString = "CONTACT_ID" Then
+            If myDT.Columns(I).ColumnName = "CONTACT_ID" Then
                 myCID = "CONTACT_ID"
             End If
-            If myDT.Columns(I).ColumnName.ToString = "CONTACTS.CONTACT_ID" Then
+            If myDT.Columns(I).ColumnName = "CONTACTS.CONTACT_ID" Then
                 myCID = "CONTACTS.CONTACT_ID"
             End If
 
@@ -639,10 +639,10 @@ Public Class frmSELECTCONTACT
 
         myDT = Me.DataGrid1.DataSource
         For I = 0 To myDT.Columns.Count - 1
-            If myDT.Columns(I).ColumnName.ToString = "CONTACT_ID" Then
+            If myDT.Columns(I).ColumnName = "CONTACT_ID" Then
                 myCID = "CONTACT_ID"
             End If
-            If myDT.Columns(I).ColumnName.ToString = "CONTACTS.CONTACT_ID" Then
+            If myDT.Columns(I).ColumnName = "CONTACTS.CONTACT_ID" Then
                 myCID = "CONTACTS.CONTACT_ID"
             End If
 
@@ -660,21 +660,21 @@ Public Class frmSELECTCONTACT
         ' handling.
         Dim t As Long = msg.WParam.ToInt32
 
-        If t >= 65 And t <= 90 And (keyData And (Keys.Control Or Keys.Alt)) = 0 Then
+        If t >= Keys.A And t <= Keys.Z And (keyData And (Keys.Control Or Keys.Alt)) = 0 Then
             GENERATE_QUERY(t, False)
             Return True
         End If
 
 
-        ' Space (32) and Backspace (8) fall outside 65-90, so the query runs without a letter
+        ' Space and Backspace fall outside A-Z, so the query runs without a letter
         ' filter.
-        If t = 32 Or t = 8 Then
+        If t = Keys.Space Or t = Keys.Back Then
             GENERATE_QUERY(t, False)
             Return True
         End If
-        ' Enter (13) picks the current row, the same way a click does; with no rows it does
+        ' Enter picks the current row, the same way a click does; with no rows it does
         ' nothing.
-        If t = 13 Then
+        If t = Keys.Enter Then
             Dim myDT As DataTable
             Dim i As Integer
             Dim myCID As String
@@ -682,10 +682,10 @@ Public Class frmSELECTCONTACT
             myDT = Me.DataGrid1.DataSource
             If myDT.Rows.Count = 0 Then Return True
             For i = 0 To myDT.Columns.Count - 1
-                If myDT.Columns(i).ColumnName.ToString = "CONTACT_ID" Then
+                If myDT.Columns(i).ColumnName = "CONTACT_ID" Then
                     myCID = "CONTACT_ID"
                 End If
-                If myDT.Columns(i).ColumnName.ToString = "CONTACTS.CONTACT_ID" Then
+                If myDT.Columns(i).ColumnName = "CONTACTS.CONTACT_ID" Then
                     myCID = "CONTACTS.CONTACT_ID"
                 End If
 
@@ -696,8 +696,8 @@ Public Class frmSELECTCONTACT
             Me.Close()
             Return True
         End If
-        ' Escape (27) closes the form without setting g_contact_id.
-        If t = 27 Then
+        ' Escape closes the form without setting g_contact_id.
+        If t = Keys.Escape Then
             Me.Close()
             Return True
         End If
@@ -717,10 +717,10 @@ Public Class frmSELECTCONTACT
 
             myDT = Me.DataGrid1.DataSource
             For i = 0 To myDT.Columns.Count - 1
-                If myDT.Columns(i).ColumnName.ToString = "CONTACT_ID" Then
+                If myDT.Columns(i).ColumnName = "CONTACT_ID" Then
                     myCID = "CONTACT_ID"
                 End If
-                If myDT.Columns(i).ColumnName.ToString = "CONTACTS.CONTACT_ID" Then
+                If myDT.Columns(i).ColumnName = "CONTACTS.CONTACT_ID" Then
                     myCID = "CONTACTS.CONTACT_ID"
                 End If
 

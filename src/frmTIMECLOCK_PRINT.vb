@@ -86,7 +86,7 @@ Friend Class frmTIMECLOCK_PRINT
 	
 	Private Sub cmdPREVIEW_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPREVIEW.Click
 		Dim frmPRINTDOC As frmPRINT
-		Dim workstring As String
+		Dim optstring As String
 		
 		' The designer default is "-1", so the caller must set a contact ID here first or every
 		' action stops at this message.
@@ -97,9 +97,9 @@ Friend Class frmTIMECLOCK_PRINT
 		Else
 			frmPRINTDOC = New frmPRINT
 			
-			workstring = "ALL"
-			If optDATERANGE.Checked = True Then workstring = "DATERANGE"
-			If optWEEK.Checked = True Then workstring = "WEEK"
+			optstring = "ALL"
+			If optDATERANGE.Checked = True Then optstring = "DATERANGE"
+			If optWEEK.Checked = True Then optstring = "WEEK"
 			frmPRINTDOC.mypreview = True
 			frmPRINTDOC.myreportname = "TIMECLOCK"
 			frmPRINTDOC.mytc_project = lblPROJECT.Text
@@ -107,7 +107,7 @@ Friend Class frmTIMECLOCK_PRINT
 			frmPRINTDOC.mycontact_id = CLng(lblCONTACT_ID.Text)
 			frmPRINTDOC.mytc_datefrom = txtDATEFROM.Text
 			frmPRINTDOC.mytc_dateto = txtDATETO.Text
-			frmPRINTDOC.mytc_opt = workstring
+			frmPRINTDOC.mytc_opt = optstring
 			frmPRINTDOC.mytc_workedon = IIf(chkOnlyShowItems.Checked = True, "Y", "N")
 			If optSHOWNONE.Checked = True Then frmPRINTDOC.mytc_opt2 = "NONE"
 			If optSHOWQUOTEDPRICE.Checked = True Then frmPRINTDOC.mytc_opt2 = "QUOTEDPRICE"
@@ -121,7 +121,7 @@ Friend Class frmTIMECLOCK_PRINT
 	
 	Private Sub cmdPRINT_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdPRINT.Click
 		Dim frmPRINTDOC As frmPRINT
-		Dim workstring As String
+		Dim optstring As String
 		
 		If CDbl(lblCONTACT_ID.Text) <= 0 Then
 			MsgBox("Please select a contact!", MsgBoxStyle.OKOnly, "Job Tracker")
@@ -130,16 +130,16 @@ Friend Class frmTIMECLOCK_PRINT
 		Else
 			frmPRINTDOC = New frmPRINT
 			
-			workstring = "ALL"
-			If optDATERANGE.Checked = True Then workstring = "DATERANGE"
-			If optWEEK.Checked = True Then workstring = "WEEK"
+			optstring = "ALL"
+			If optDATERANGE.Checked = True Then optstring = "DATERANGE"
+			If optWEEK.Checked = True Then optstring = "WEEK"
 			frmPRINTDOC.mypreview = False
 			frmPRINTDOC.myprintername = cboSELPRINTER.Text
 			frmPRINTDOC.myreportname = "TIMECLOCK"
 			frmPRINTDOC.mycontact_id = CLng(lblCONTACT_ID.Text)
 			frmPRINTDOC.mytc_datefrom = txtDATEFROM.Text
 			frmPRINTDOC.mytc_dateto = txtDATETO.Text
-			frmPRINTDOC.mytc_opt = workstring
+			frmPRINTDOC.mytc_opt = optstring
 			' WE DON'T WANT TO PRINT THE WHOLE MESS
             frmPRINTDOC.mytc_filtproj = IIf(Not cboPROJECT_PHASE.Text.Trim = "(All)", True, False)
 			frmPRINTDOC.mytc_project = lblPROJECT.Text
@@ -158,7 +158,6 @@ Friend Class frmTIMECLOCK_PRINT
 	End Sub
 	
 	Private Sub cboProject_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboProject.SelectedIndexChanged
-		Dim lb As Long
         Dim myproject As String
 
         ' The project name is copied to lblPROJECT, which is what the report and import read.
@@ -170,10 +169,10 @@ Friend Class frmTIMECLOCK_PRINT
 	End Sub
 	
 	Private Sub cmdIMPORT_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdIMPORT.Click
-        Dim DBSBCMD As OleDb.OleDbDataAdapter
-		DBSBCMD = New OleDb.OleDbDataAdapter("", "")
-        Dim DBSBCMD_PRJPH As OleDb.OleDbDataAdapter
-        DBSBCMD_PRJPH = New OleDb.OleDbDataAdapter("", "")
+        Dim daTC As OleDb.OleDbDataAdapter
+		daTC = New OleDb.OleDbDataAdapter("", "")
+        Dim daPRJPH As OleDb.OleDbDataAdapter
+        daPRJPH = New OleDb.OleDbDataAdapter("", "")
 		Dim dr As DataRow
 		Dim dr_item As DataRow
 		Dim dr_proj_phases As DataRow
@@ -181,10 +180,8 @@ Friend Class frmTIMECLOCK_PRINT
 		dtTC = New DataTable
 		Dim dtPRJPH As DataTable
 		dtPRJPH = New DataTable
-		Dim workstring As String
 		Dim optstring As String
 		Dim sqlstring As String
-		Dim lb As String
 		
 		If CDbl(lblCONTACT_ID.Text) <= 0 Then
 			MsgBox("Please select a contact!", MsgBoxStyle.OKOnly, "Job Tracker")
@@ -199,32 +196,31 @@ Friend Class frmTIMECLOCK_PRINT
 			
 			' Notes are only replaced for a week or date range; for all dates g_addtnotes keeps
 			' its previous value.
-			workstring = ""
 			If optstring = "DATERANGE" Then
-				g_addtnotes = "For Date Range: " & txtDATEFROM.Text & " - " & txtDATETO.Text & Chr(13) & Chr(10)
+				g_addtnotes = "For Date Range: " & txtDATEFROM.Text & " - " & txtDATETO.Text & vbCrLf
 				g_addtnotes = g_addtnotes & "Please See Attached Time Log"
 			End If
 			If optstring = "WEEK" Then
-				g_addtnotes = "For Week Ranging: " & txtDATEFROM.Text & " - " & txtDATETO.Text & Chr(13) & Chr(10)
+				g_addtnotes = "For Week Ranging: " & txtDATEFROM.Text & " - " & txtDATETO.Text & vbCrLf
 				g_addtnotes = g_addtnotes & "Please See Attached Time Log"
 			End If
 			
             dtPRJPH.Clear()
-            DBSBCMD_PRJPH.SelectCommand.Connection.ConnectionString = g_database_name
+            daPRJPH.SelectCommand.Connection.ConnectionString = g_database_name
 
             ' OleDb binds "?" by position, so the parameters must be added in this same order.
-            DBSBCMD_PRJPH.SelectCommand.CommandText = "SELECT * FROM TIMECLOCK_PROJECT_PHASES WHERE CONTACT_ID=? and PROJECT=? ORDER BY PHASE_ORDER"
-            DBSBCMD_PRJPH.SelectCommand.Parameters.AddWithValue("CONTACT_ID", CLng(lblCONTACT_ID.Text))
-            DBSBCMD_PRJPH.SelectCommand.Parameters.AddWithValue("PROJECT", lblPROJECT.Text)
-            DBSBCMD_PRJPH.Fill(dtPRJPH)
+            daPRJPH.SelectCommand.CommandText = "SELECT * FROM TIMECLOCK_PROJECT_PHASES WHERE CONTACT_ID=? and PROJECT=? ORDER BY PHASE_ORDER"
+            daPRJPH.SelectCommand.Parameters.AddWithValue("CONTACT_ID", CLng(lblCONTACT_ID.Text))
+            daPRJPH.SelectCommand.Parameters.AddWithValue("PROJECT", lblPROJECT.Text)
+            daPRJPH.Fill(dtPRJPH)
 
             dtTC.Clear()
             ' SET CONNECTION STR
-            DBSBCMD.SelectCommand.Connection.ConnectionString = g_database_name
+            daTC.SelectCommand.Connection.ConnectionString = g_database_name
             ' SET SQL COMMAND STR
-            DBSBCMD.SelectCommand.CommandText = sqlstring
+            daTC.SelectCommand.CommandText = sqlstring
             ' EXECUTE THE SQL CMD
-            DBSBCMD.Fill(dtTC)
+            daTC.Fill(dtTC)
 
             ' LOOP THROUGH TIMECLOCK HOURS DATA AND PLACE THEM AS ITEMS (IF ANY)
             For Each dr_proj_phases In dtPRJPH.Rows

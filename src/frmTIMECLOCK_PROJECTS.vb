@@ -35,9 +35,9 @@ Friend Class frmTIMECLOCK_PROJECTS
             ' DataGridCell is a structure, so RowNumber stays 0. Any CurrentCellChanged this
             ' raises fills the editors from a row. CLEAR_SCREEN below blanks them and sets lblPOS
             ' back to -1, so the next Add appends.
-            Dim currrow As DataGridCell
-            currrow.ColumnNumber = 10
-            dgPROJECT_PHASES.CurrentCell = currrow
+            Dim currcell As DataGridCell
+            currcell.ColumnNumber = 10
+            dgPROJECT_PHASES.CurrentCell = currcell
 
             lblPOS.Text = -1
             CLEAR_SCREEN()
@@ -171,9 +171,7 @@ Friend Class frmTIMECLOCK_PROJECTS
 
         Dim i As Long = dgPROJECT_PHASES.CurrentRowIndex
         If i >= 0 Then
-            Dim j As Long
-            j = dgPROJECT_PHASES.CurrentRowIndex
-            With dtTCPROJ2.DefaultView.Item(j)
+            With dtTCPROJ2.DefaultView.Item(i)
                 ' Marks the row for deletion. It leaves the view now, and leaves the database only
                 ' on Save.
                 .Delete()
@@ -189,21 +187,21 @@ Friend Class frmTIMECLOCK_PROJECTS
     Private Sub CALC_PROJ_COST()
         '' CALC COST
         Dim TMP_PROJ_COST As Double = 0.0#
-    For Each TRPJRW As DataRowView In dtTCPROJ2.DefaultView
+    For Each drv As DataRowView In dtTCPROJ2.DefaultView
       ' The default view leaves out deleted rows, so removed phases drop out of the total. For
       ' example, 1000 + 250.5 shows as "1250.50".
-      TMP_PROJ_COST = TMP_PROJ_COST + TRPJRW.Item("COST")
+      TMP_PROJ_COST = TMP_PROJ_COST + drv.Item("COST")
     Next
     txtPROJECT_COST.Text = Format(TMP_PROJ_COST, "#####0.00")
   End Sub
-  Private Sub txtPROJECT_NAME_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPROJECT_PHASE.Enter
+  Private Sub txtPROJECT_PHASE_Enter(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtPROJECT_PHASE.Enter
 
     ' Pressing Enter in the phase box then triggers Add.
     AcceptButton = cmdADD
 
   End Sub
 
-  Private Sub txtPROJECT_RATE_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtCOST.Leave
+  Private Sub txtCOST_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtCOST.Leave
     Try
     Catch
     End Try
@@ -365,9 +363,9 @@ Friend Class frmTIMECLOCK_PROJECTS
 
             ' As in cmdADD_Click, CLEAR_SCREEN follows so the editors start blank with lblPOS at
             ' -1.
-            Dim currrow As DataGridCell
-            currrow.ColumnNumber = 10
-            dgPROJECT_PHASES.CurrentCell = currrow
+            Dim currcell As DataGridCell
+            currcell.ColumnNumber = 10
+            dgPROJECT_PHASES.CurrentCell = currcell
             CLEAR_SCREEN()
         End If
   End Sub
@@ -492,14 +490,12 @@ Friend Class frmTIMECLOCK_PROJECTS
 
     da_cb = New OleDb.OleDbCommandBuilder(da)
     da.Update(dtTCPROJ)
-      Dim L_FOUND As Long
       'finally we need to save the TC_PROJECT_ITEMS
-      L_FOUND = 1
       ' Now pointed at TIMECLOCK_PROJECT_PHASES so the phase rows are saved to that table.
       SQL = "SELECT * FROM TIMECLOCK_PROJECT_PHASES WHERE CONTACT_ID = -1"
       da.SelectCommand.Connection.ConnectionString = g_database_name
       da.SelectCommand.CommandText = SQL
-      Dim DA_CB4 As OleDbCommandBuilder = New OleDbCommandBuilder(da)
+      Dim da_cb_phases As OleDbCommandBuilder = New OleDbCommandBuilder(da)
 
       ' A new project has no name as loaded: its phases may have been added before the name was
       ' typed, so they take it here too.
@@ -629,7 +625,6 @@ Friend Class frmTIMECLOCK_PROJECTS
                 txtPROJECT_PHASE.Focus()
                 Exit Sub
             End If
-        Dim i As Long = 0
       ' The grid row index is used as a DefaultView index throughout. This holds only because the
       ' grid is bound to dtTCPROJ2.DefaultView with grid sorting off.
       Dim drv As DataRowView = Me.dtTCPROJ2.DefaultView.Item(l_currentrow)
