@@ -74,8 +74,8 @@ Module basLIBRARY
     End Sub
 
     'trims and returns length
-    Public Function TLEN(ByVal LP1 As String)
-        TLEN = Len(Trim(LP1))
+    Public Function TLEN(ByVal st As String)
+        TLEN = Len(Trim(st))
     End Function
 
     ''' <summary>
@@ -144,18 +144,18 @@ Module basLIBRARY
     End Function
 
     'file extraction from string functions (reverse search)
-    Public Function GET_FILE_FROM_PATH(ByVal f1 As String) As String
+    Public Function GET_FILE_FROM_PATH(ByVal p_path As String) As String
         Dim i As Long
         Dim ch As String
         GET_FILE_FROM_PATH = ""
         ' Backslashes and this machine's separator count: "C:\jobs\a.ini" gives "a.ini", while no
         ' separator or a trailing one gives "".
-        If Len(f1) > 0 Then
-            i = Len(f1)
+        If Len(p_path) > 0 Then
+            i = Len(p_path)
             While i >= 1
-                ch = Mid(f1, i, 1)
+                ch = Mid(p_path, i, 1)
                 If ch = "\" Or ch = IO.Path.DirectorySeparatorChar Then
-                    GET_FILE_FROM_PATH = Mid(f1, i + 1, Len(f1))
+                    GET_FILE_FROM_PATH = Mid(p_path, i + 1, Len(p_path))
                     Exit While
                 End If
                 i = i - 1

@@ -342,7 +342,6 @@ Module basMAIN
 	
 	Function TIMECLOCK_GETHOURS(ByVal p_contact_id As Long, ByVal p_project As String, ByVal p_projectphase As String) As Double
         Dim data_adapter As New OleDbDataAdapter("", "")
-        Dim row As DataRow
         Dim table As DataTable = New DataTable()
         Dim st As Object
 
@@ -373,7 +372,6 @@ Module basMAIN
 	
 	Function TIMECLOCK_GETPHASERATE(ByVal p_contact_id As Long, ByVal p_project As String, ByVal p_projectphase As String) As Double
         Dim data_adapter As New OleDbDataAdapter("", "")
-        Dim row As DataRow
         Dim table As DataTable = New DataTable()
         Dim st As Object
 
@@ -401,7 +399,6 @@ Module basMAIN
 	
     Sub ADJUST_WEEK(ByVal p_weekrange As String, ByVal cbo As System.Windows.Forms.ComboBox)
         Dim data_adapter As New OleDbDataAdapter("", "")
-        Dim row As DataRow
         Dim table As DataTable = New DataTable()
         Dim st As String
         Dim mindt As Date
@@ -416,38 +413,38 @@ Module basMAIN
             mindt = Now
         End Try
         Dim mydday As Integer = Weekday(Now)
-        Dim mydday2 As Integer
+        Dim daysback As Integer
         '1:Sunday, 2:Monday, 3:Tuesday, 4:Wednesday, 5:Thursday, 6:Friday, 7:Saturday
         Select Case p_weekrange
             Case "Sat - Fri"
                 If mydday = 7 Then
-                    mydday2 = 0 'SATURDAY OF THE WEEK
+                    daysback = 0 'SATURDAY OF THE WEEK
                 Else
-                    mydday2 = mydday 'SATURDAY OF LAST WEEK
+                    daysback = mydday 'SATURDAY OF LAST WEEK
                 End If
             Case "Sun - Sat"
-                mydday2 = mydday - 1 'SUNDAY OF THE WEEK
+                daysback = mydday - 1 'SUNDAY OF THE WEEK
             Case "Mon - Sun"
-                mydday2 = mydday - 2 'MONDAY OF THE WEEK
+                daysback = mydday - 2 'MONDAY OF THE WEEK
             Case "Tue - Mon"
-                mydday2 = mydday - 3 'TUESDAY OF THE WEEK
+                daysback = mydday - 3 'TUESDAY OF THE WEEK
             Case "Wed - Tue"
-                mydday2 = mydday - 4 'WEDNESDAY OF THE WEEK
+                daysback = mydday - 4 'WEDNESDAY OF THE WEEK
             Case "Thu - Wed"
-                mydday2 = mydday - 5 'THURSDAY OF THE WEEK
+                daysback = mydday - 5 'THURSDAY OF THE WEEK
             Case "Fri - Thu"
-                mydday2 = mydday - 6
+                daysback = mydday - 6
         End Select
         Dim cumstrdate As String
-        Dim weeksince As Long = DateDiff(DateInterval.Day, mindt, Now)
+        Dim dayssince As Long = DateDiff(DateInterval.Day, mindt, Now)
         Dim i As Long
         ' Runs at least twice, so the current and previous week are listed even when the table is
         ' empty. With the earliest entry 20 days back, i takes 0, 7, 14 and 21, giving four weeks,
         ' newest first.
-        For i = 0 To weeksince + 7 Step 7
-            ' Each entry spans seven days, from today less mydday2 and i days to six days later;
+        For i = 0 To dayssince + 7 Step 7
+            ' Each entry spans seven days, from today less daysback and i days to six days later;
             ' the format drops the time of day.
-            cumstrdate = Format(DateAdd(DateInterval.Day, 0 - mydday2 - i, Now), "M/dd/yyyy") & " - " & Format(DateAdd(DateInterval.Day, 6 - mydday2 - i, Now), "M/dd/yyyy")
+            cumstrdate = Format(DateAdd(DateInterval.Day, 0 - daysback - i, Now), "M/dd/yyyy") & " - " & Format(DateAdd(DateInterval.Day, 6 - daysback - i, Now), "M/dd/yyyy")
             ' The combo box is not cleared here, so the caller must clear it or repeated calls add
             ' the weeks again.
             cbo.Items.Add(cumstrdate)
@@ -577,11 +574,11 @@ Module basMAIN
         ' and is left alone.
         v = v & " " 'LAST WORD FOR VFP
         'replace all ii, iii with II, III.
-        v = Replace(CStr(v), " Ii ", " II ")
-        v = Replace(CStr(v), " Iii ", " III ")
-        v = Replace(CStr(v), " Iv ", " IV ")
-        v = Replace(CStr(v), " Vi ", " VI ")
-        v = Trim(CStr(v))
+        v = Replace(v, " Ii ", " II ")
+        v = Replace(v, " Iii ", " III ")
+        v = Replace(v, " Iv ", " IV ")
+        v = Replace(v, " Vi ", " VI ")
+        v = Trim(v)
         ' Re-added for the same reason: an ordinal at the end, such as "5Th", needs a following
         ' space to be lowercased back.
         v = v & " " 'LAST WORD FOR VFP
@@ -590,32 +587,29 @@ Module basMAIN
             For y = 48 To 57
                 strin = Chr(y) & "Th "
                 strout = LCase(strin)
-                v = Replace(CStr(v), strin, strout)
+                v = Replace(v, strin, strout)
                 strin = Chr(y) & "St "
                 strout = LCase(strin)
-                v = Replace(CStr(v), strin, strout)
+                v = Replace(v, strin, strout)
                 strin = Chr(y) & "Nd "
                 strout = LCase(strin)
-                v = Replace(CStr(v), strin, strout)
+                v = Replace(v, strin, strout)
                 strin = Chr(y) & "Rd "
                 strout = LCase(strin)
-                v = Replace(CStr(v), strin, strout)
+                v = Replace(v, strin, strout)
             Next
         End If
-        v = Trim(CStr(v))
-        FORMAT_NAME_ADD = CStr(v)
+        v = Trim(v)
+        FORMAT_NAME_ADD = v
     End Function
 	
 	Sub execute_sql(ByVal p_sql As String)
         Dim data_adapter As New OleDbDataAdapter("", "")
-        Dim row As DataRow
         Dim table As DataTable = New DataTable()
         Try
-            Dim st As String
-            st = p_sql
             table.Clear()
             data_adapter.SelectCommand.Connection.ConnectionString = g_database_name
-            data_adapter.SelectCommand.CommandText = st
+            data_adapter.SelectCommand.CommandText = p_sql
             data_adapter.Fill(table)
         Catch ex As Exception
             ' Errors are shown with the query in the title and not passed on, so callers cannot

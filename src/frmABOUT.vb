@@ -29,19 +29,19 @@ Public Class frmABOUT
     Private Sub lblcapATKWEB_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblcapATKWEB.LinkClicked
         Dim KEY_PATH As String
         Dim Reg As New CReg
-        Dim xV As Object
+        Dim browserpath As Object
 
-        xV = ""
+        browserpath = ""
         KEY_PATH = "SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\IEXPLORE.EXE"
-        Reg.ReadValue(Reg.HKeyLocalMachine, KEY_PATH, "", xV)
+        Reg.ReadValue(Reg.HKeyLocalMachine, KEY_PATH, "", browserpath)
 
-        If xV = "" Then
+        If browserpath = "" Then
             KEY_PATH = "SOFTWARE\Microsoft\Windows\CurrentVersion\App Paths\NETSCP.EXE"
-            Reg.ReadValue(Reg.HKeyLocalMachine, KEY_PATH, "", xV)
+            Reg.ReadValue(Reg.HKeyLocalMachine, KEY_PATH, "", browserpath)
         End If
         ' With no path found the click does nothing; quoting keeps paths with spaces intact.
-        If xV <> "" Then
-            Shell(""""c & xV & """"c & " http://www.samplesoftware.example", AppWinStyle.NormalFocus)
+        If browserpath <> "" Then
+            Shell(""""c & browserpath & """"c & " http://www.samplesoftware.example", AppWinStyle.NormalFocus)
         End If
     End Sub
 

@@ -46,12 +46,12 @@ Public Class frmMAIN
     Private Sub CHECK_BDAY()
         Dim da As OleDbDataAdapter = New OleDbDataAdapter("", "")
         Dim da1 As OleDbDataAdapter = New OleDbDataAdapter("", "")
-        Dim i, e As Object
+        Dim i, indent As Object
         Dim sql, sql1, bl As String
         Dim d, r1 As DataRow
         Dim dt As DateTime
         Dim m, dy As Object
-        Dim con As Long
+        Dim prevcontactid As Long
         Dim dt_tmp As New DataTable
         Dim cmax As Long = 18
 
@@ -76,12 +76,12 @@ Public Class frmMAIN
         da.Fill(dtbday)
         bl = ""
         ' -1 ensures the first non-birthday row always gets a name header.
-        con = -1
+        prevcontactid = -1
         lstBDAY.Items.Clear()
         i = 0
-        e = ""
+        indent = ""
         For Each d In dtbday.Rows
-            e = ""
+            indent = ""
             ' Each list line has its contact ID at the same index, so a double-click can map the
             ' selected line back to a contact.
             dtbday_contactid(i) = d("CONTACT_ID")
@@ -89,8 +89,8 @@ Public Class frmMAIN
                 ' A name header is added only when this row's contact differs from the previous
                 ' row's, so a contact whose dates are not consecutive in the sort gets another
                 ' header.
-                If Not con = d("contact_id") Then
-                    con = d("contact_id")
+                If Not prevcontactid = d("contact_id") Then
+                    prevcontactid = d("contact_id")
                     sql1 = "SELECT * FROM CONTACTS WHERE CONTACT_ID = ?"
                     dt_tmp.Clear()
                     da1.SelectCommand.Connection.ConnectionString = g_database_name
@@ -110,10 +110,10 @@ Public Class frmMAIN
                 End If
                 ' Non-birthday dates are indented under their contact's name header. Birthdays
                 ' stand alone.
-                e = "    "
+                indent = "    "
             End If
             bl = FN(d("SPECIAL_OCCASION")) & " - " & FN(d("SPECIAL_NAME")) & " - " & d("SPECIAL_MONTH") & "/" & d("SPECIAL_DAY")
-            bl = e & bl
+            bl = indent & bl
             lstBDAY.Items.Add(bl)
             i = i + 1
         Next
@@ -188,8 +188,8 @@ Public Class frmMAIN
     End Sub
 
     Private Sub frmMAIN_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        ' 4 asks Yes/No and 6 is Yes. The keyboard is unhooked only when closing goes ahead.
-        If MsgBox("Are you sure you want to close Job Tracker?", 4, "Job Tracker") = 6 Then
+        ' The keyboard is unhooked only when closing goes ahead.
+        If MsgBox("Are you sure you want to close Job Tracker?", MsgBoxStyle.YesNo, "Job Tracker") = MsgBoxResult.Yes Then
             Call UnhookKeyboard()
         Else
             eventArgs.Cancel = True 'Closing code
